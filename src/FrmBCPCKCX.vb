@@ -1,0 +1,14 @@
+Public Class FrmBCPCKCX
+    Dim dv As DataView
+    Dim db As DataBase
+    Dim dt As DataTable
+    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
+        Me.Close()
+    End Sub
+    ''' <summary>
+    ''' Fires after each row paints, so dgvNo draws over the finished row.
+    ''' </summary>
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
+        dgvNo(dgvInfo, e)
+    End Sub
+End Class

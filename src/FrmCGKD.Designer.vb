@@ -1,0 +1,97 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmCGKD
+    Inherits System.Windows.Forms.Form
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtDJ As System.Windows.Forms.TextBox
+    Friend WithEvents txtSL As System.Windows.Forms.TextBox
+    Friend WithEvents lblJJ As System.Windows.Forms.Label
+    Friend WithEvents cboCK As System.Windows.Forms.ComboBox
+    Friend WithEvents lblNum As System.Windows.Forms.Label
+    Friend WithEvents txtDW As System.Windows.Forms.TextBox
+    Friend WithEvents txtGG As System.Windows.Forms.TextBox
+    Friend WithEvents txtMC As System.Windows.Forms.TextBox
+    Friend WithEvents txtHP As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnit As System.Windows.Forms.Label
+    Friend WithEvents tsbSaveP As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tslJE As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel8 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslSL As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel9 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsbJD As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents gbHW As System.Windows.Forms.GroupBox
+    Friend WithEvents txtBZ As System.Windows.Forms.TextBox
+    Friend WithEvents lblGG As System.Windows.Forms.Label
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents lblBM As System.Windows.Forms.Label
+    Friend WithEvents cboYWY As System.Windows.Forms.ComboBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbDel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents txtSHR As System.Windows.Forms.TextBox
+    Friend WithEvents dgvCP As System.Windows.Forms.DataGridView
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents cboBM As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtZD As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents dtpFKRQ As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents dgvGYS As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvInfo As System.Windows.Forms.DataGridView
+    Friend WithEvents gbKH As System.Windows.Forms.GroupBox
+    Friend WithEvents txtZY As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents cboJSZH As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtHTH As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents cboFPLX As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtCGDH As System.Windows.Forms.TextBox
+    Friend WithEvents lblID As System.Windows.Forms.Label
+    Friend WithEvents dtpDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblDate As System.Windows.Forms.Label
+    Friend WithEvents txtGYS As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnitQY As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents txtDDBH As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtBHG As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtHD As System.Windows.Forms.TextBox
+    Friend WithEvents txtZL As System.Windows.Forms.TextBox
+    Friend WithEvents txtRZ As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents grbDD As System.Windows.Forms.GroupBox
+    Friend WithEvents btnFind As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents pnlInfo As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlCtrl As System.Windows.Forms.Panel
+    Friend WithEvents Splitter2 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents grbYSD As System.Windows.Forms.GroupBox
+    Friend WithEvents dgvYSD As System.Windows.Forms.DataGridView
+    Friend WithEvents btnDel_all As System.Windows.Forms.Button
+    Friend WithEvents btnDel1 As System.Windows.Forms.Button
+    Friend WithEvents btnAdd_all As System.Windows.Forms.Button
+    Friend WithEvents btnAdd1 As System.Windows.Forms.Button
+End Class

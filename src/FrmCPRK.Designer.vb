@@ -1,0 +1,83 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmCPRK
+    Inherits System.Windows.Forms.Form
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents tbBZ As System.Windows.Forms.TextBox
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents txtID As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripStatusLabel9 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents dtpDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dgvInfo As System.Windows.Forms.DataGridView
+    Friend WithEvents lblID As System.Windows.Forms.Label
+    Friend WithEvents dgvName As System.Windows.Forms.DataGridView
+    Friend WithEvents lblDate As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtYG As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnitQY As System.Windows.Forms.Label
+    Friend WithEvents tslSum As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsbClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsbAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbDel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents proBar As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents tsbSaveP As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tslJJ As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslCE As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel8 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslLS As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtYXQ As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbJXCJ As System.Windows.Forms.TextBox
+    Friend WithEvents lblJXCJ As System.Windows.Forms.Label
+    Friend WithEvents tbLSJE As System.Windows.Forms.TextBox
+    Friend WithEvents lblPrice As System.Windows.Forms.Label
+    Friend WithEvents txtPrice As System.Windows.Forms.TextBox
+    Friend WithEvents tbJJJE As System.Windows.Forms.TextBox
+    Friend WithEvents txtJJ As System.Windows.Forms.TextBox
+    Friend WithEvents txtNum As System.Windows.Forms.TextBox
+    Friend WithEvents txtPH As System.Windows.Forms.TextBox
+    Friend WithEvents lblYXQ As System.Windows.Forms.Label
+    Friend WithEvents lblJJJE As System.Windows.Forms.Label
+    Friend WithEvents lblJJ As System.Windows.Forms.Label
+    Friend WithEvents lblNum As System.Windows.Forms.Label
+    Friend WithEvents lblPH As System.Windows.Forms.Label
+    Friend WithEvents txtCD As System.Windows.Forms.TextBox
+    Friend WithEvents txtUnit As System.Windows.Forms.TextBox
+    Friend WithEvents txtGG As System.Windows.Forms.TextBox
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents txtBM As System.Windows.Forms.TextBox
+    Friend WithEvents lblCD As System.Windows.Forms.Label
+    Friend WithEvents lblUnit As System.Windows.Forms.Label
+    Friend WithEvents lblGG As System.Windows.Forms.Label
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents lblBM As System.Windows.Forms.Label
+    Friend WithEvents tsbClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents dgvCP As System.Windows.Forms.DataGridView
+    Friend WithEvents tsbPrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents chkPG As System.Windows.Forms.CheckBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtHDJ As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtBLD As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtXXJ As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtLTJ As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtCSJ As System.Windows.Forms.TextBox
+    Friend WithEvents lblDepartment As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+End Class

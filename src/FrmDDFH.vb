@@ -1,0 +1,38 @@
+Imports System.Data.SqlClient
+
+
+Public Class FrmDDFH
+    Private cn As DataBase
+    Private MvDV, mvKDV, MvCDV As DataView
+    Private dt As DataTable
+    Private iNum As Integer
+    Private mvBH, MvCG, mvCX As String
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Close()
+    End Sub
+
+    Private Sub FrmMember11_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    ''' <summary>
+    ''' Hiding on lost focus keeps the lookup grid visible only while a choice is being made.
+    ''' </summary>
+    Private Sub dgvKH_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        dgvKH.Visible = False
+    End Sub
+
+    Private Sub DataGridView1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        dgvCP.Visible = False
+    End Sub
+
+
+    ''' <summary>
+    ''' Runs after each row is painted, so anything dgvNo draws here is not painted over by that
+    ''' row.
+    ''' </summary>
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
+        dgvNo(dgvInfo, e)
+    End Sub
+End Class

@@ -1,0 +1,35 @@
+Imports UserControlmh
+Public Class FrmDDRK
+    Dim db As DataBase
+    Dim dvInfo As DataView
+    Dim dvKH As DataView
+    Dim dvCGD As DataView
+    Private conn As System.Data.SqlClient.SqlConnection
+    Dim dtInfo, dtDetail As DataTable
+    Dim strSQL, strWhere, strKey As String
+    Dim intRow As Integer
+
+    Shared Sub New()
+        ZalbeRa.Startup()
+    End Sub
+
+    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
+
+        ' Redraws the row number each time a row is repainted.
+        dgvNo(Me.dgvInfo, e)
+
+
+    End Sub
+
+    ''' <summary>
+    ''' No Handles clause; its EventHandler signature lets AddHandler attach it to any event.
+    ''' </summary>
+    Private Sub HideDgvCGD(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        dgvCGD.Visible = False
+    End Sub
+End Class

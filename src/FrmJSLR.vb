@@ -1,0 +1,27 @@
+Imports System.Data.SqlClient
+Public Class FrmJSLR
+    Dim DB As DataBase
+    Private dv As DataView
+    Private DT As DataTable
+    Dim sCurMB, sCurLs As String
+    Dim dSum As Double
+
+    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' No Handles clause, so this runs only if attached with AddHandler.
+    ''' </summary>
+    Private Sub dgvRY_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        dgvRY.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Fires for every visible row on each repaint, so dgvNo runs often.
+    ''' </summary>
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs)
+        Call dgvNo(dgvInfo, e)
+    End Sub
+
+End Class

@@ -1,0 +1,35 @@
+Imports System.Data
+Imports System.Data.SqlClient
+Imports System.Data.SqlDbType
+Public Class FrmMPCKCX
+    Dim db As New DataBase '数据连接对象
+    Private dvList As DataView
+    Dim dtList As DataTable
+    Dim strTLDH As String '投料单号
+    Dim strRWMXID As String '任务明细ID
+    Dim strRWMXBH As String '任务明细编号
+
+    ''' <summary>
+    ''' Runs once per class before the first instance, so ZalbeRa.Startup is not repeated for each
+    ''' form opened.
+    ''' </summary>
+    Shared Sub New()
+        ZalbeRa.Startup()
+    End Sub
+
+    ''' <summary>
+    ''' Wired to btnQuit, not a toolbar button.
+    ''' </summary>
+    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
+        Me.Close()
+    End Sub
+
+
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
+        dgvNo(dgvInfo, e)
+    End Sub
+
+    Private Sub dgvCP_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        dgvCP.Visible = False
+    End Sub
+End Class

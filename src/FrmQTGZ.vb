@@ -1,0 +1,29 @@
+Imports System.Data.SqlClient
+Public Class FrmQTGZ
+    Private db As DataBase
+    Private dv As DataView
+    Private dt As DataTable
+
+    Private strValue1 As String
+    Private strValue2 As String
+    Private strValue3 As String
+
+    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Has no Handles clause, so it runs only for events it is attached to with AddHandler.
+    ''' </summary>
+    Private Sub HideRY(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.dgvRY.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Runs after the row's default painting.
+    ''' </summary>
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
+        Call dgvNo(dgvInfo, e)
+    End Sub
+
+End Class

@@ -1,0 +1,15 @@
+Option Strict On
+Imports Microsoft.Reporting.WinForms
+''' <summary>
+''' Receipt report form: warehouse box, date range or number filter; controls live in the designer
+''' partial.
+''' </summary>
+Public Class FrmYLRKCX
+    Dim DVInfo As DataView
+    Dim Db As DataBase
+    Dim ComboDT As DataTable
+    Dim sqlstr As String
+    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,23 @@
+Imports System.Windows.Forms
+
+''' <summary>
+''' Lists business documents by date.
+''' </summary>
+Public Class FrmYWZD
+    Dim db As DataBase
+
+    ''' <summary>
+    ''' Wired to btnClose by its Handles clause, not to anything named btnExit.
+    ''' </summary>
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub DGV_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+
+    End Sub
+
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
+        dgvNo(dgvInfo, e)
+    End Sub
+End Class
