@@ -24,4 +24,7 @@ Public Class FrmBHGYY
         Module1.dgvNo(dgvInfo, e)
     End Sub
 
+    Private Sub tsbEdit_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
 End Class

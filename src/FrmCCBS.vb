@@ -36,4 +36,8 @@ Partial Public Class FrmCCBS
     Private Sub dgvYP_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvYP.DoubleClick
         dgvYP.Visible = False
     End Sub
+
+    Private Sub ChooseCustomer(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/C.md
+    End Sub
 End Class

@@ -55,4 +55,20 @@ Public Class FrmCGYSD
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         DeleteItem(Nothing, Nothing)
     End Sub
+
+    Private Sub AuditReceipt()
+        ' TODO: gaps/C.md
+    End Sub
+
+    Private Sub RefreshQuery()
+        ' TODO: gaps/C.md
+    End Sub
+
+    Private Sub SaveItem(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/C.md
+    End Sub
+
+    Private Sub DeleteItem(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/C.md
+    End Sub
 End Class

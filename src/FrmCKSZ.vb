@@ -28,4 +28,8 @@ Public Partial Class FrmCKSZ
     Private Sub txtPY_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPY.GotFocus
         Me.btnSave.Focus()
     End Sub
+
+    Private Sub tsbEdit_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
 End Class

@@ -62,4 +62,24 @@ Public Class FrmCPGX
     Private Sub tsmclose_cp_click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Call btun_select(Nothing, Nothing)
     End Sub
+
+    Private Sub dgvValueChanged(ByVal dgv As DataGridView)
+        ' TODO: gaps/B.md
+    End Sub
+
+    Private Sub btun_del_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
+
+    Private Sub btun_del_SXBCP(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
+
+    Private Sub btun_del_CCBCP(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
+
+    Private Sub btun_select(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
 End Class

@@ -38,4 +38,11 @@ Public Class FrmCPSZ
 
     End Sub
 
+    Private Sub Ol0l1l1O00l1O(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
+
+    Private Sub O0O10l(ByVal strFilter As String)
+        ' TODO: gaps/B.md
+    End Sub
 End Class

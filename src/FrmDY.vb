@@ -20,4 +20,12 @@ Public Class FrmDY
         ' Both arguments are Nothing, so ConfirmSelection must not rely on them.
         ConfirmSelection(Nothing, Nothing)
     End Sub
+
+    Private Sub FilterData()
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub ConfirmSelection(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
 End Class

@@ -53,4 +53,20 @@ Public Class FrmFHDCX
     Private Sub csmFHSH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csmFHSH.Click
         tsmFHSH_Click(Nothing, Nothing)
     End Sub
+
+    Private Sub OpenForm()
+        ' TODO: gaps/C.md
+    End Sub
+
+    Private Sub ReprintBill(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/C.md
+    End Sub
+
+    Private Sub dgvInfo_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/C.md
+    End Sub
+
+    Private Sub tsmFHSH_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/C.md
+    End Sub
 End Class

@@ -41,5 +41,11 @@ Public Class FrmHPXX
         tsbEdit_Click(Nothing, Nothing)
     End Sub
 
+    Private Sub tsbEdit_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
 
+    Private Sub Save()
+        ' TODO: gaps/B.md
+    End Sub
 End Class

@@ -19,4 +19,8 @@ Public Class FrmJGLB
     Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs)
         dgvNo(Me.dgvInfo, e)
     End Sub
+
+    Private Sub tsbEdit_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
 End Class

@@ -19,4 +19,7 @@ Public Class FrmJGMX
         dgvNo(Me.dgvInfo, e)
     End Sub
 
+    Private Sub tsbEdit_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
 End Class

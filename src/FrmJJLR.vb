@@ -265,4 +265,8 @@ Public Class FrmJJLR
     Private Sub dgvMX_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
         dgvMX.Visible = False
     End Sub
+
+    Private Sub tsbEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' TODO: gaps/E.md
+    End Sub
 End Class

@@ -63,4 +63,8 @@ Public Class FrmMPCK
     Private Sub dgvGX_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         dgvGX.Visible = False
     End Sub
+
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' TODO: gaps/D.md
+    End Sub
 End Class

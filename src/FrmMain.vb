@@ -135,4 +135,60 @@ Partial Public Class FrmMain
     Private Sub MenuSelection7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         OpenSelection7()
     End Sub
+
+    Private Sub ShowFeature1(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub ShowFeature2(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub ShowFeature3(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub ShowFeature4(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub ShowFeature5(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub ShowFeature6(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub ShowFeature7(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub OpenSelection1()
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub OpenSelection2()
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub OpenSelection3()
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub OpenSelection4()
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub OpenSelection5()
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub OpenSelection6()
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub OpenSelection7()
+        ' TODO: gaps/A.md
+    End Sub
 End Class

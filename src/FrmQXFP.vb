@@ -22,4 +22,7 @@ Public Class FrmQXFP
         Me.Close()
     End Sub
 
+    Private Sub LoadList()
+        ' TODO: gaps/A.md
+    End Sub
 End Class

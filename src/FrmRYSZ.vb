@@ -42,7 +42,7 @@ Public Class FrmRYSZ
         Call dgvStyle1(dgvInfo)
         ' Strings.Left keeps at most 4 characters, e.g. "单位:ABCDEF" becomes "ABCD"; shorter text
         ' is kept whole.
-        tstFind.Text = Strings.Left(FrmMain.lblXYDW.Text.Replace("单位:", ""), 4)
+        tstFind.Text = Strings.Left(FrmMain.tslUnit.Text.Replace("单位:", ""), 4)
 
         Call BindRYGWcbo(Me.cboRYGW, DB)
 
@@ -178,5 +178,21 @@ Public Class FrmRYSZ
     End Sub
     Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         dgvNo(dgvInfo, e)
+    End Sub
+
+    Private Sub AddRec()
+        ' TODO: gaps/B.md
+    End Sub
+
+    Private Sub Editrec()
+        ' TODO: gaps/B.md
+    End Sub
+
+    Private Sub DelRec()
+        ' TODO: gaps/B.md
+    End Sub
+
+    Private Sub SaveData(ByVal intFlag As Integer)
+        ' TODO: gaps/B.md
     End Sub
 End Class

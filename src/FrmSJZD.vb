@@ -38,4 +38,16 @@ Public Class FrmSJZD
     Private Sub dgvInfo_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvInfo.Validated
         cboRYLB.Visible = False
     End Sub
+
+    Private Sub AddCategory(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub SaveCategory(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
+
+    Private Sub DeleteCategory(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/A.md
+    End Sub
 End Class

@@ -36,4 +36,11 @@ Public Class FrmWLDW
         tstPY.Focus()
     End Sub
 
+    Private Sub tsbEdit_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ' TODO: gaps/B.md
+    End Sub
+
+    Private Sub LoadData(ByVal strFilter As String)
+        ' TODO: gaps/B.md
+    End Sub
 End Class

@@ -180,4 +180,7 @@ Public Class FrmXSDDGL
         tsmBD_Click(Nothing, Nothing)
     End Sub
 
+    Private Sub UpdateFormSJ()
+        ' TODO: gaps/C.md
+    End Sub
 End Class

@@ -68,4 +68,11 @@ Public Class FrmYBB
         Me.Close()
     End Sub
 
+    Private Sub cxdg()
+        ' TODO: gaps/C.md
+    End Sub
+
+    Private Sub updategd(ByVal pnl As Panel)
+        ' TODO: gaps/C.md
+    End Sub
 End Class

@@ -11,4 +11,140 @@ Imports System.Drawing.Printing 'PrintDocument
 Module Module1
     Public sqlDeciaml As String
     Public strEncrypt, strDialog As String
+    Public Const myreg As String = "Software\企业管理系统"
+    ''' <summary>
+    ''' The last "select * from" that DataBase.Binddata built.
+    ''' </summary>
+    Public mysql As String
+    ''' <summary>
+    ''' The server date that FrmJJLR's query runs up to.
+    ''' </summary>
+    Public TopRQ As Date
+    ''' <summary>
+    ''' The toolbar state of the entry forms: cleared, and which of save, edit and delete apply.
+    ''' </summary>
+    Public tsbtClear, tsbtSave, tsbtEdit, tsbtDel As Boolean
+
+    ''' <summary>
+    ''' Puts the row number in the row header; called from RowPostPaint.
+    ''' </summary>
+    Public Sub dgvNo(ByVal dgv As DataGridView, ByVal e As DataGridViewRowPostPaintEventArgs)
+        Dim strNo As String = (e.RowIndex + 1).ToString()
+        Dim cell As DataGridViewRowHeaderCell = dgv.Rows(e.RowIndex).HeaderCell
+        If strNo <> CStr(cell.Value) Then cell.Value = strNo
+    End Sub
+
+    ''' <summary>
+    ''' The list style: read-only, whole rows selected one at a time, alternate rows shaded.
+    ''' </summary>
+    Public Sub dgvStyle1(ByVal dgv As DataGridView)
+        dgv.ReadOnly = True
+        dgv.AllowUserToAddRows = False
+        dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+        dgv.MultiSelect = False
+        dgv.AlternatingRowsDefaultCellStyle.BackColor = Color.AliceBlue
+    End Sub
+
+    ''' <summary>
+    ''' dgvStyle1 with the columns sized to their contents.
+    ''' </summary>
+    Public Sub SetDgv(ByVal dgv As DataGridView)
+        dgvStyle1(dgv)
+        dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
+    End Sub
+
+    ''' <summary>
+    ''' Appends, after the table's columns, a 部门 column that shows the department name of strColumn.
+    ''' </summary>
+    Public Sub BindAColumn(ByVal dgv As DataGridView, ByVal strColumn As String, ByRef sql As String)
+        Dim col As New DataGridViewComboBoxColumn
+        col.HeaderText = "部门"
+        col.DataPropertyName = strColumn
+        col.DataSource = SQLHelper.ExecuteDataTable("select ID,名称 from 部门表 order by 编码")
+        col.DisplayMember = "名称"
+        col.ValueMember = "ID"
+        col.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing
+        dgv.Columns.Add(col)
+    End Sub
+
+    Public Sub BindBMCbo(ByVal cbo As ComboBox, ByVal db As DataBase)
+        cbo.DataSource = db.GetDataTable("select ID,名称 from 部门表 order by 编码")
+        cbo.DisplayMember = "名称"
+        cbo.ValueMember = "ID"
+        cbo.SelectedIndex = -1
+    End Sub
+
+    Public Sub BindRYGWcbo(ByVal cbo As ComboBox, ByVal db As DataBase)
+        cbo.Items.Clear()
+        For Each dr As DataRow In db.GetDataTable("select distinct 岗位 from 员工信息表 where 岗位 is not null order by 岗位").Rows
+            cbo.Items.Add(dr.Item(0).ToString)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Selects the first row whose column intCol starts with strText.
+    ''' </summary>
+    Public Sub QuickFindRec(ByVal dgv As DataGridView, ByVal strText As String, ByVal intCol As Integer)
+        For Each row As DataGridViewRow In dgv.Rows
+            If (row.Cells(intCol).Value & "").ToString.StartsWith(strText) Then
+                SelectRow(dgv, row)
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Selects the first row with a visible cell that contains strText.
+    ''' </summary>
+    Public Sub FindRec(ByVal dgv As DataGridView, ByVal strText As String)
+        For Each row As DataGridViewRow In dgv.Rows
+            For Each cell As DataGridViewCell In row.Cells
+                If cell.Visible AndAlso (cell.FormattedValue & "").ToString.Contains(strText) Then
+                    SelectRow(dgv, row)
+                    Exit Sub
+                End If
+            Next
+        Next
+    End Sub
+
+    Private Sub SelectRow(ByVal dgv As DataGridView, ByVal row As DataGridViewRow)
+        For Each cell As DataGridViewCell In row.Cells
+            If cell.Visible Then
+                dgv.CurrentCell = cell
+                Exit For
+            End If
+        Next
+        row.Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' Writes one value under HKEY_CURRENT_USER\strPath.
+    ''' </summary>
+    Public Sub SetKey(ByVal strName As String, ByVal strValue As String, ByVal strPath As String)
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(strPath)
+            key.SetValue(strName, strValue)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The usual designer Dispose body; components may be Nothing.
+    ''' </summary>
+    Public Sub mDispose(ByVal disposing As Boolean, ByVal components As System.ComponentModel.IContainer)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Shows, without blocking, the print preview of the report rdlc beside the exe: view as the data
+    ''' source strName, and detail, when given, as the source PrintDetail.
+    ''' </summary>
+    Public Sub OpenPrintView(ByVal view As DataView, ByVal rdlc As String, ByVal strName As String, ByVal detail As DataTable)
+        Dim frm As New Form With {.Text = "打印预览", .Size = New Size(800, 600)}
+        Dim rv As New Microsoft.Reporting.WinForms.ReportViewer With {.Dock = DockStyle.Fill}
+        frm.Controls.Add(rv)
+        rv.LocalReport.ReportPath = IO.Path.Combine(ZalbeRa.AppFolder, rdlc)
+        rv.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource(strName, view))
+        If detail IsNot Nothing Then rv.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource("PrintDetail", detail))
+        rv.RefreshReport()
+        frm.Show()
+    End Sub
 End Module

@@ -1,0 +1,3 @@
+' The type of the unused fields FrmMain.notifier and FrmLogin.DevNotify; nothing calls a member of it.
+Public Class DeviceNotify
+End Class
