@@ -7,6 +7,14 @@ Public Class FrmCPKC
 
     Dim sqlstring As String
 
+    Private Sub FrmCPKC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        sqlstring = "select * from 冷库管理 where 类型=1 order by 编码"
+        dt = db.GetDataTable(sqlstring)
+        dv = New DataView(dt)
+        dgvInfo.DataSource = dv
+    End Sub
+
     Private Sub tsbexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
