@@ -146,5 +146,93 @@ Partial Class FrmMain
     Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tsmYLCK As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmXMHS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmCPRK, tsmCCBS, tsmCPTK, tsmCPTKCX, tsmYWZD, tsmDY As System.Windows.Forms.ToolStripMenuItem
 
+    Private Function MI(ByVal strText As String, Optional ByVal strForm As String = Nothing) As ToolStripMenuItem
+        Return New ToolStripMenuItem(strText) With {.Tag = strForm}
+    End Function
+
+    Private Function MT(ByVal strText As String, ByVal ParamArray items() As ToolStripItem) As ToolStripMenuItem
+        MT = MI(strText)
+        MT.DropDownItems.AddRange(items)
+    End Function
+
+    Private Sub Tree(ByVal tab As TabPage, ByVal strText As String, ByVal trv As TreeView, ByVal tsm As ToolStripMenuItem)
+        tab.Text = strText
+        Dim root As TreeNode = trv.Nodes.Add(tsm.Text)
+        For Each it As ToolStripItem In tsm.DropDownItems
+            root.Nodes.Add(New TreeNode(it.Text) With {.Tag = it.Tag})
+        Next
+        root.Expand()
+        tab.Controls.Add(trv)
+        TabLeft.TabPages.Add(tab)
+    End Sub
+
+    Private Sub InitializeComponent()
+        Me.tsmXSDD = MI("销售订单", "FrmXSDD") : Me.tsmXSDDGL = MI("销售订单管理", "FrmXSDDGL")
+        Me.tsmDDGL = MT("订单管理", tsmXSDD, tsmXSDDGL)
+        Me.tsmCGKD = MI("采购开单", "FrmCGKD") : Me.tsmCGYS = MI("采购验收", "FrmCGYSD")
+        Me.tsmCGGL = MT("采购管理", tsmCGKD, tsmCGYS)
+        Me.tsmDDRK = MI("订单入库", "FrmDDRK") : Me.tsmYLCK = MI("原料出库", "FrmYLCK") : Me.tsmMPCK = MI("毛坯出库", "FrmMPCK")
+        Me.tsmYLRKCX = MI("原料入库查询", "FrmYLRKCX") : Me.tsmYLCKCX = MI("原料出库查询", "FrmYLCKCX")
+        Me.tsmMPCKCX = MI("毛坯出库查询", "FrmMPCKCX") : Me.tsmYLXQ = MI("原料效期", "FrmYLYXQ")
+        Me.tsmYLGL = MT("原料管理", tsmDDRK, tsmYLCK, tsmMPCK, tsmYLRKCX, tsmYLCKCX, tsmMPCKCX, tsmYLXQ)
+        Me.tsmBCPRK = MI("半成品入库", "FrmBCPRK") : Me.tsmBCPRKCX = MI("半成品入库查询", "FrmBCPRKCX")
+        Me.tsmBCPCKCX = MI("半成品出库查询", "FrmBCPCKCX") : Me.tsmBCPKC = MI("半成品库存", "FrmBCPKC")
+        Me.ToolStripMenuItem7 = MT("半成品管理", tsmBCPRK, tsmBCPRKCX, tsmBCPCKCX, tsmBCPKC)
+        Me.tsmSJLR = MI("数据录入", "FrmJJLR") : Me.tsmJJKJ = MI("快捷录入", "FrmKJLR") : Me.tsmJSGZ = MI("计时工资", "FrmJSLR")
+        Me.tsmQTGZ = MI("其他工资", "FrmQTGZ") : Me.tsmLRJL = MI("录入记录", "FrmLRCX") : Me.tsmJSJL = MI("计时记录", "FrmJSCX")
+        Me.tsmJJGZ = MI("计件工资", "FrmJJGZ") : Me.tsmBYGZ = MI("本月工资", "FrmYGZ") : Me.tsmGRJJ = MI("个人计件", "FrmGRMX")
+        Me.tsmGRHZ = MI("个人汇总", "FrmGRHZ")
+        Me.tsmGZ = MT("工资管理", tsmSJLR, tsmJJKJ, tsmJSGZ, tsmQTGZ, tsmLRJL, tsmJSJL, tsmJJGZ, tsmBYGZ, tsmGRJJ, tsmGRHZ)
+        Me.tsmCPRK = MI("产品入库", "FrmCPRK") : Me.tsmCCBS = MI("产品出库", "FrmCCBS") : Me.tsmCPTK = MI("产品退库", "FrmCPTK")
+        Me.tsmDDFH = MI("订单发货", "FrmDDFH") : Me.tsmRKCX = MI("入库查询", "FrmCPRKCX") : Me.tsmFHCX = MI("发货查询", "FrmFHDCX")
+        Me.tsmCPTKCX = MI("退库查询", "FrmCPTKCX") : Me.tsmCPKC = MI("产品库存", "FrmCPKC")
+        Me.tsmCPGL = MT("产品管理", tsmCPRK, tsmCCBS, tsmCPTK, tsmDDFH, tsmRKCX, tsmFHCX, tsmCPTKCX, tsmCPKC)
+        Me.tsmBMSZ = MI("部门设置", "FrmBMSZ") : Me.tsmRYSZ = MI("人员设置", "FrmRYSZ") : Me.tsmCPSZ = MI("产品设置", "FrmCPSZ")
+        Me.tsmCPGX = MI("产品工序", "FrmCPGX") : Me.tsmCPYL = MI("产品原料", "FrmCPYL") : Me.tsmJGLB = MI("价格类别", "FrmJGLB")
+        Me.tsmJGMX = MI("价格明细", "FrmJGMX") : Me.tsmGZSZ = MI("工资设置", "FrmGZXM") : Me.tsmBHGYY = MI("不合格原因", "FrmBHGYY")
+        Me.tsmCKSZ = MI("仓库设置", "FrmCKSZ") : Me.tsmHPXX = MI("货品信息", "FrmHPXX") : Me.tsmWLDW = MI("往来单位", "FrmWLDW")
+        Me.tsmSJZD = MI("数据字典", "FrmSJZD") : Me.tsmYHGL = MI("用户管理", "FrmUser") : Me.tsmQXFP = MI("权限分配", "FrmQXFP")
+        Me.tsmXGMM = MI("修改密码", "FrmXGMM") : Me.tsmOption = MI("选项", "FrmOption") : Me.tsmSJBF = MI("数据备份", "FrmBakUp")
+        Me.tsmJCSZ = MT("基础设置", tsmBMSZ, tsmRYSZ, tsmCPSZ, tsmCPGX, tsmCPYL, tsmJGLB, tsmJGMX, tsmGZSZ, tsmBHGYY, tsmCKSZ, tsmHPXX, tsmWLDW, tsmSJZD, tsmYHGL, tsmQXFP, tsmXGMM, tsmOption, tsmSJBF)
+        Me.tsmRBB = MI("日报表", "FrmRBB") : Me.tsmYBB = MI("月报表", "FrmYBB") : Me.tsmGXRBB = MI("工序日报表", "FrmGXRBB")
+        Me.tsmNYTJB = MI("年月统计表", "FrmNYTJB") : Me.tsmCPCX = MI("产品查询", "FrmCPCX") : Me.tsmCPMX = MI("产品明细", "FrmCPMX")
+        Me.tsmBHGCP = MI("不合格产品", "FrmBHGCX") : Me.tsmXMCX = MI("项目查询", "FrmXMCX") : Me.tsmXMHS = MI("项目核算", "FrmXMHS")
+        Me.tsmYWZD = MI("业务帐单", "FrmYWZD") : Me.tsmDY = MI("资料调用", "FrmDY")
+        Me.tsmCX = MT("查询统计", tsmRBB, tsmYBB, tsmGXRBB, tsmNYTJB, tsmCPCX, tsmCPMX, tsmBHGCP, tsmXMCX, tsmXMHS, tsmYWZD, tsmDY)
+        Me.tsmCD = MI("层叠") : Me.tsmSPPP = MI("水平平铺") : Me.tsmCZPP = MI("垂直平铺") : Me.tsmPLTB = MI("排列图标")
+        Me.tsmWindows = MT("窗口", tsmCD, tsmSPPP, tsmCZPP, tsmPLTB)
+        Me.tsmRJZC = MI("软件注册", "FrmReg") : Me.tsmAbout = MI("关于", "AboutBox1")
+        Me.tsmHelp = MT("帮助", tsmRJZC, tsmAbout)
+        Me.MenuInfo = New MenuStrip With {.MdiWindowListItem = tsmWindows}
+        Me.MenuInfo.Items.AddRange(New ToolStripItem() {tsmDDGL, tsmCGGL, tsmYLGL, ToolStripMenuItem7, tsmGZ, tsmCPGL, tsmJCSZ, tsmCX, tsmWindows, tsmHelp})
+        Me.tsbJJLR = New ToolStripButton("计件录入") : Me.tsbRBB = New ToolStripButton("日报表") : Me.tsbCPSZ = New ToolStripButton("产品设置")
+        Me.tsbRYSZ = New ToolStripButton("人员设置") : Me.tsbJGMX = New ToolStripButton("价格明细") : Me.tsbQJLR = New ToolStripButton("快捷录入")
+        Me.tsbCPGX = New ToolStripButton("产品工序") : Me.tsbExit = New ToolStripButton("退出")
+        Me.Tools = New ToolStrip
+        Me.Tools.Items.AddRange(New ToolStripItem() {tsbJJLR, tsbRBB, tsbCPSZ, tsbRYSZ, tsbJGMX, tsbQJLR, tsbCPGX, tsbExit})
+        Me.tslUnit = New ToolStripStatusLabel("单位:")
+        Me.stsZT = New StatusStrip
+        Me.stsZT.Items.Add(tslUnit)
+        Me.TabLeft = New TabControl With {.Dock = DockStyle.Left, .Width = 180}
+        Me.TabDDGL = New TabPage : Me.TabCGGL = New TabPage : Me.TabYLGL = New TabPage : Me.TabBCP = New TabPage
+        Me.TabJJGL = New TabPage : Me.TabCPGL = New TabPage : Me.TabJCSZ = New TabPage
+        Me.trvDD = New TreeView With {.Dock = DockStyle.Fill} : Me.trvCG = New TreeView With {.Dock = DockStyle.Fill}
+        Me.trvYL = New TreeView With {.Dock = DockStyle.Fill} : Me.trvBCP = New TreeView With {.Dock = DockStyle.Fill}
+        Me.trvJJ = New TreeView With {.Dock = DockStyle.Fill} : Me.trvCP = New TreeView With {.Dock = DockStyle.Fill}
+        Me.trvGL = New TreeView With {.Dock = DockStyle.Fill}
+        Tree(TabDDGL, "订单管理", trvDD, tsmDDGL) : Tree(TabCGGL, "采购管理", trvCG, tsmCGGL) : Tree(TabYLGL, "原料管理", trvYL, tsmYLGL)
+        Tree(TabBCP, "半成品管理", trvBCP, ToolStripMenuItem7) : Tree(TabJJGL, "计件管理", trvJJ, tsmGZ)
+        Tree(TabCPGL, "产品管理", trvCP, tsmCPGL) : Tree(TabJCSZ, "基础设置", trvGL, tsmJCSZ)
+        Me.IsMdiContainer = True
+        Me.Controls.Add(Me.TabLeft)
+        Me.Controls.Add(Me.stsZT)
+        Me.Controls.Add(Me.Tools)
+        Me.Controls.Add(Me.MenuInfo)
+        Me.MainMenuStrip = Me.MenuInfo
+        Me.ClientSize = New System.Drawing.Size(1000, 680)
+        Me.WindowState = FormWindowState.Maximized
+        Me.Text = "企业管理系统"
+    End Sub
 End Class
