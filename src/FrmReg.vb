@@ -53,7 +53,7 @@ Public Class FrmReg
         End If
     End Sub
 
-    Private Sub txtXLH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtXLH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtXLH.KeyPress
         If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
             Me.txtReg.Focus()
         End If
