@@ -5,9 +5,9 @@ Public Class FrmQXFP
     Private dvList As DataView
 
     ''' <summary>
-    ''' Has no Handles clause, so it runs only when attached with AddHandler.
+    ''' Runs when the selected user changes, so the permission list follows it.
     ''' </summary>
-    Private Sub OnReload(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnReload(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvInfo.SelectionChanged
         Call LoadList()
     End Sub
 
@@ -22,7 +22,24 @@ Public Class FrmQXFP
         Me.Close()
     End Sub
 
+    Private Sub FrmQXFP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dv = db.GetDataView("select 用户编码,用户名 from 用户表 order by 用户编码")
+        dgvInfo.DataSource = dv
+        LoadList()
+    End Sub
+
     Private Sub LoadList()
-        ' TODO: gaps/A.md
+        Dim strBM As String = ""
+        If dgvInfo.CurrentRow IsNot Nothing Then
+            strBM = dgvInfo.CurrentRow.Cells("用户编码").Value & ""
+        ElseIf dv IsNot Nothing AndAlso dv.Count > 0 Then
+            strBM = dv(0)("用户编码") & ""
+        End If
+        dvList = New DataView(SQLHelper.ExecuteDataTable("select 权限名称 from 权限表 where 用户编码=@bm order by 权限名称", New SqlParameter("@bm", strBM)))
+        clbList.Items.Clear()
+        For Each drv As DataRowView In dvList
+            clbList.Items.Add(drv("权限名称") & "", True)
+        Next
     End Sub
 End Class

@@ -23,4 +23,16 @@ Partial Class FrmUser
     Friend WithEvents lblYHBM As System.Windows.Forms.Label
     Friend WithEvents btnReturn As System.Windows.Forms.Button
     Friend WithEvents btnYSJC As System.Windows.Forms.Button
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.Panel1 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Bottom, .Height = 40}
+        Me.btnReturn = New System.Windows.Forms.Button With {.Text = "返回", .Location = New Point(200, 7), .Size = New Size(75, 26)}
+        Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(290, 7), .Size = New Size(75, 26)}
+        Me.Panel1.Controls.AddRange(New Control() {btnReturn, btnQuit})
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.Panel1)
+        Me.ClientSize = New System.Drawing.Size(400, 300)
+        Me.Text = "用户管理"
+    End Sub
 End Class
