@@ -16,4 +16,11 @@ Partial Class FrmBakUp
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents lblBak As System.Windows.Forms.Label
     Friend WithEvents btnYSJC As System.Windows.Forms.Button
+
+    Private Sub InitializeComponent()
+        Me.btnClose = New System.Windows.Forms.Button With {.Text = "关闭", .Location = New Point(300, 150), .Size = New Size(75, 26)}
+        Me.Controls.Add(Me.btnClose)
+        Me.ClientSize = New System.Drawing.Size(400, 190)
+        Me.Text = "数据备份"
+    End Sub
 End Class

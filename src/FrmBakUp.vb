@@ -4,7 +4,7 @@ Public Class FrmBakUp
     ''' <summary>
     ''' Closes the backup window without starting a backup.
     ''' </summary>
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Close()
     End Sub
 End Class

@@ -18,4 +18,13 @@ Partial Class FrmOption
     Friend WithEvents chkGXJG As System.Windows.Forms.CheckBox
     Friend WithEvents chkYGXX As System.Windows.Forms.CheckBox
     Friend WithEvents chkAutoBak As System.Windows.Forms.CheckBox
+
+    Private Sub InitializeComponent()
+        Me.Panel2 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Bottom, .Height = 40}
+        Me.btnClose = New System.Windows.Forms.Button With {.Text = "关闭", .Location = New Point(300, 7), .Size = New Size(75, 26)}
+        Me.Panel2.Controls.Add(Me.btnClose)
+        Me.Controls.Add(Me.Panel2)
+        Me.ClientSize = New System.Drawing.Size(400, 260)
+        Me.Text = "选项"
+    End Sub
 End Class
