@@ -33,4 +33,25 @@ Partial Class FrmSJZD
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tslClose_lb As System.Windows.Forms.ToolStripMenuItem
 
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.cmsZDLB = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.tsmAdd_lb = New ToolStripMenuItem("添加类别") : Me.tsmDel_lb = New ToolStripMenuItem("删除类别") : Me.tsmSave_lb = New ToolStripMenuItem("保存类别")
+        Me.cmsZDLB.Items.AddRange(New ToolStripItem() {tsmAdd_lb, tsmDel_lb, tsmSave_lb})
+        Me.Tools = New System.Windows.Forms.ToolStrip
+        Me.tsbAdd = New ToolStripButton("添加") : Me.tsbSave = New ToolStripButton("保存") : Me.tsbDel = New ToolStripButton("删除") : Me.tsbClose = New ToolStripButton("关闭")
+        Me.Tools.Items.AddRange(New ToolStripItem() {tsbAdd, tsbSave, tsbDel, tsbClose})
+        Me.SplitContainer1 = New System.Windows.Forms.SplitContainer With {.Dock = DockStyle.Fill, .SplitterDistance = 260}
+        Me.dgvLB = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .ContextMenuStrip = cmsZDLB}
+        Me.SplitContainer1.Panel1.Controls.Add(Me.dgvLB)
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill}
+        Me.dgvTemp = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.cboRYLB = New System.Windows.Forms.ComboBox With {.Visible = False}
+        Me.cboGZB = New System.Windows.Forms.ComboBox With {.Visible = False}
+        Me.SplitContainer1.Panel2.Controls.AddRange(New Control() {dgvTemp, cboRYLB, cboGZB, dgvInfo})
+        Me.Controls.Add(Me.SplitContainer1)
+        Me.Controls.Add(Me.Tools)
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "数据字典"
+    End Sub
 End Class
