@@ -20,4 +20,18 @@ Partial Class FrmDY
     Friend WithEvents txtPY As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents dgvInfo As System.Windows.Forms.DataGridView
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .AllowUserToAddRows = False}
+        Me.Panel1 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Top, .Height = 40}
+        Me.Label1 = New System.Windows.Forms.Label With {.Text = "拼音/编码", .Location = New Point(10, 13), .AutoSize = True}
+        Me.txtPY = New System.Windows.Forms.TextBox With {.Location = New Point(80, 9), .Size = New Size(160, 20)}
+        Me.btnEnter = New System.Windows.Forms.Button With {.Text = "确定", .Location = New Point(255, 7), .Size = New Size(75, 26)}
+        Me.Panel1.Controls.AddRange(New Control() {Label1, txtPY, btnEnter})
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.Panel1)
+        Me.KeyPreview = True
+        Me.ClientSize = New System.Drawing.Size(560, 360)
+        Me.Text = "资料调用"
+    End Sub
 End Class

@@ -21,11 +21,31 @@ Public Class FrmDY
         ConfirmSelection(Nothing, Nothing)
     End Sub
 
-    Private Sub FilterData()
-        ' TODO: gaps/A.md
+    Private Sub FrmDY_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        If strSource & "" = "" Then strSource = "员工信息表"
+        db.Binddata(Nothing, strSource, mysql)
+        dvInfo = db.GetDataView(mysql)
+        dgvInfo.DataSource = dvInfo
+        txtPY.Text = strPY
+        FilterData()
     End Sub
 
-    Private Sub ConfirmSelection(ByVal sender As Object, ByVal e As EventArgs)
-        ' TODO: gaps/A.md
+    Private Sub FilterData()
+        strPY = txtPY.Text
+        Dim s As String = System.Text.RegularExpressions.Regex.Replace(strPY.Replace("'", "''"), "[*%\[\]]", "[$0]")
+        Dim lst As New List(Of String)
+        For Each col As DataColumn In dvInfo.Table.Columns
+            If col.DataType Is GetType(String) Then lst.Add("[" & col.ColumnName & "] like '%" & s & "%'")
+        Next
+        dvInfo.RowFilter = If(strPY = "", "", String.Join(" or ", lst.ToArray()))
+    End Sub
+
+    Private Sub ConfirmSelection(ByVal sender As Object, ByVal e As EventArgs) Handles btnEnter.Click
+        If dgvInfo.CurrentRow Is Nothing Then Exit Sub
+        dtXX = dvInfo.Table.Clone()
+        dtXX.ImportRow(CType(dgvInfo.CurrentRow.DataBoundItem, DataRowView).Row)
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
     End Sub
 End Class
