@@ -6,6 +6,10 @@ Imports System.Data.SqlClient
 Public Class DataBase
     Private cn As New SqlConnection(ZalbeRa.ConnectionString)
 
+    Shared Sub New()
+        ZalbeRa.Startup()
+    End Sub
+
     ''' <summary>
     ''' The table is named, so a DataView can take it as its Table.
     ''' </summary>

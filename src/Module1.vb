@@ -54,17 +54,17 @@ Module Module1
     End Sub
 
     ''' <summary>
-    ''' Appends, after the table's columns, a 部门 column that shows the department name of strColumn.
+    ''' Appends, after the table's columns, a 部门 column with the department name of strColumn.
     ''' </summary>
     Public Sub BindAColumn(ByVal dgv As DataGridView, ByVal strColumn As String, ByRef sql As String)
-        Dim col As New DataGridViewComboBoxColumn
-        col.HeaderText = "部门"
-        col.DataPropertyName = strColumn
-        col.DataSource = SQLHelper.ExecuteDataTable("select ID,名称 from 部门表 order by 编码")
-        col.DisplayMember = "名称"
-        col.ValueMember = "ID"
-        col.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing
-        dgv.Columns.Add(col)
+        Dim dt As DataTable = CType(dgv.DataSource, DataTable)
+        Dim dtBM As DataTable = SQLHelper.ExecuteDataTable("select ID,名称 from 部门表")
+        dtBM.TableName = "部门表"
+        dt.DataSet.Tables.Add(dtBM)
+        dt.DataSet.Relations.Add("部门", dtBM.Columns("ID"), dt.Columns(strColumn), False)
+        dt.Columns.Add("部门", GetType(String), "Parent(部门).名称")
+        dgv.DataSource = Nothing
+        dgv.DataSource = dt
     End Sub
 
     Public Sub BindBMCbo(ByVal cbo As ComboBox, ByVal db As DataBase)

@@ -4,6 +4,10 @@ Imports System.Data.SqlClient
 ''' Runs SQL on the database of start.ini; new SQL passes its values as @name parameters.
 ''' </summary>
 Public Class SQLHelper
+    Shared Sub New()
+        ZalbeRa.Startup()
+    End Sub
+
     Public Shared Function ExecuteDataTable(ByVal sql As String, ByVal ParamArray ps() As SqlParameter) As DataTable
         Dim dt As New DataTable("Table")
         Using cn As New SqlConnection(ZalbeRa.ConnectionString), da As New SqlDataAdapter(sql, cn)
