@@ -16,7 +16,7 @@ Partial Class FrmQXFP
 
     Private Sub InitializeComponent()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox With {.Text = "用户", .Dock = DockStyle.Fill}
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
         Me.GroupBox2.Controls.Add(Me.dgvInfo)
         Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Text = "权限", .Dock = DockStyle.Right, .Width = 220}
         Me.clbList = New System.Windows.Forms.CheckedListBox With {.Dock = DockStyle.Fill}

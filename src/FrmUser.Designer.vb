@@ -25,7 +25,7 @@ Partial Class FrmUser
     Friend WithEvents btnYSJC As System.Windows.Forms.Button
 
     Private Sub InitializeComponent()
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.Panel1 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Bottom, .Height = 40}
         Me.btnReturn = New System.Windows.Forms.Button With {.Text = "返回", .Location = New Point(200, 7), .Size = New Size(75, 26)}
         Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(290, 7), .Size = New Size(75, 26)}

@@ -14,7 +14,7 @@ Partial Class FrmZDY
     Friend WithEvents dgvInfo As System.Windows.Forms.DataGridView
 
     Private Sub InitializeComponent()
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.Panel1 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Top, .Height = 40}
         Me.Label1 = New System.Windows.Forms.Label With {.Text = "字段", .Location = New Point(10, 13), .AutoSize = True}
         Me.cboZD = New System.Windows.Forms.ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(50, 9), .Size = New Size(120, 20)}
