@@ -44,7 +44,7 @@ Partial Class FrmSJZD
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer With {.Dock = DockStyle.Fill, .SplitterDistance = 260}
         Me.dgvLB = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .ContextMenuStrip = cmsZDLB}
         Me.SplitContainer1.Panel1.Controls.Add(Me.dgvLB)
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .RowHeadersVisible = False}
         Me.dgvTemp = New System.Windows.Forms.DataGridView With {.Visible = False}
         Me.cboRYLB = New System.Windows.Forms.ComboBox With {.Visible = False}
         Me.cboGZB = New System.Windows.Forms.ComboBox With {.Visible = False}
