@@ -45,7 +45,7 @@ Public Class FrmJJLR
 
         dgvRY.AutoGenerateColumns = False
         dgvRY.ReadOnly = True
-        dvRY = New DataView
+        dvRY = New DataView(dtRY)
         dvRY.Sort = "ID desc"
         dgvRY.DataSource = dvRY
 
@@ -62,7 +62,7 @@ Public Class FrmJJLR
         dgvYY.AutoGenerateColumns = False
         dgvYY.ReadOnly = True
 
-        dv = New DataView
+        dv = New DataView(db.GetDataTable("SELECT * FROM 检索冷藏"))
         dv.Sort = "进库日期 desc"
         dgvInfo.DataSource = dv
         dgvInfo.AutoGenerateColumns = False
@@ -94,9 +94,9 @@ Public Class FrmJJLR
     Private Sub Query()
         Dim filter As String
 
-        ' Both ends are cut to the day and BETWEEN includes both. The range runs from the picker
-        ' date to the server date read at load.
-        filter = "进库日期 between '" & Format(dtpDate.Value, "yyyy-MM-dd") & "' and '" & Format(TopRQ, "yyyy-MM-dd") & "'"
+        ' Both ends are cut to the day and both are included (a RowFilter has no BETWEEN). The range
+        ' runs from the picker date to the server date read at load.
+        filter = "进库日期 >= '" & Format(dtpDate.Value, "yyyy-MM-dd") & "' and 进库日期 <= '" & Format(TopRQ, "yyyy-MM-dd") & "'"
 
         ' Each extra condition is added with AND only when it is set. All are blank after load, so
         ' only the date range applies.
@@ -222,15 +222,15 @@ Public Class FrmJJLR
         txtRY.Focus()
     End Sub
 
-    Private Sub tsbClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Close()
     End Sub
 
-    Private Sub dgvRY_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvRY_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvRY.Leave
         dgvRY.Visible = False
     End Sub
 
-    Private Sub dgvCP_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvCP_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCP.Leave
         dgvCP.Visible = False
     End Sub
 
@@ -258,15 +258,15 @@ Public Class FrmJJLR
         dgvNo(dgvInfo, e)
     End Sub
 
-    Private Sub dgvYY_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvYY_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvYY.Leave
         dgvYY.Visible = False
     End Sub
 
-    Private Sub dgvMX_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvMX_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvMX.Leave
         dgvMX.Visible = False
     End Sub
 
-    Private Sub tsbEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' TODO: gaps/E.md
+    Private Sub tsbEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEdit.Click
+        Call EditInfo()
     End Sub
 End Class
