@@ -18,7 +18,7 @@ Public Class FrmJSCX
         dgvRY.AutoGenerateColumns = False
         dgvRY.ReadOnly = True
 
-        dv = New DataView
+        dv = New DataView(db.GetDataTable("SELECT * FROM 检索冷藏"))
         dv.Sort = "进库日期 desc"
 
         dgvInfo.AutoGenerateColumns = False
@@ -29,8 +29,8 @@ Public Class FrmJSCX
     End Sub
     Private Sub Query()
         Dim filter As String
-        ' Both dates are cut to the day and BETWEEN includes both ends.
-        filter = "进库日期 between '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and '" & Format(dtpEnd.Value, "yyyy-MM-dd") & "'"
+        ' Both dates are cut to the day and both ends are included (a RowFilter has no BETWEEN).
+        filter = "进库日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 进库日期 <= '" & Format(dtpEnd.Value, "yyyy-MM-dd") & "'"
 
         ' The staff condition is added only after a staff member has been chosen.
         If strWhereRY <> "" Then filter = filter & " and " & strWhereRY
