@@ -31,4 +31,15 @@ Partial Class FrmBHGCX
     Friend WithEvents dtpBegin As System.Windows.Forms.DateTimePicker
     Friend WithEvents lblTime As System.Windows.Forms.Label
     Friend WithEvents dgvCP As System.Windows.Forms.DataGridView
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvCP = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
+        Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(10, 17)}
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.btnQuit})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.dgvCP, Me.GroupBox1})
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "不合格产品"
+    End Sub
 End Class

@@ -23,4 +23,10 @@ Public Class FrmBHGCX
         dgvCP.Visible = False
     End Sub
 
+    Private Sub FrmBHGCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dt = db.GetDataTable("select * from 检索冷藏")
+        dv = New DataView(dt)
+        dgvInfo.DataSource = dv
+    End Sub
 End Class

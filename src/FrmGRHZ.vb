@@ -17,4 +17,11 @@ Public Class FrmGRHZ
         ' Runs on every row repaint, so dgvNo must stay cheap.
         Module1.dgvNo(dgvInfo, e)
     End Sub
+
+    Private Sub FrmGRHZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dbo = New DataBase
+        dtHZ = dbo.GetDataTable("select * from 员工考勤汇总表")
+        dv = New DataView(dtHZ)
+        dgvInfo.DataSource = dv
+    End Sub
 End Class

@@ -28,4 +28,16 @@ Partial Class FrmGRMX
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents pgbJD As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents btnHBCX As System.Windows.Forms.Button
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvRY = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
+        Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(10, 17)}
+        Me.btnCopy = New System.Windows.Forms.Button With {.Text = "复制", .Location = New Point(100, 17)}
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.btnQuit, Me.btnCopy})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.dgvRY, Me.GroupBox1})
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "个人计件"
+    End Sub
 End Class

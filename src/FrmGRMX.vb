@@ -24,4 +24,11 @@ Public Class FrmGRMX
         ' Runs on every row repaint, so dgvNo must stay cheap.
         Module1.dgvNo(dgvInfo, e)
     End Sub
+
+    Private Sub FrmGRMX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dbo = New DataBase
+        dtMX = dbo.GetDataTable("select * from 出勤明细表")
+        dv = New DataView(dtMX)
+        dgvInfo.DataSource = dv
+    End Sub
 End Class

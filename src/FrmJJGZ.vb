@@ -8,10 +8,14 @@ Public Class FrmJJGZ
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' Has no Handles clause, so it runs only when attached with AddHandler.
-    ''' </summary>
-    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs)
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         dgvNo(Me.dgvInfo, e)
+    End Sub
+
+    Private Sub FrmJJGZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Connection = New DataBase
+        dt = Connection.GetDataTable("select * from 检索冷藏")
+        dv = New DataView(dt)
+        dgvInfo.DataSource = dv
     End Sub
 End Class

@@ -38,4 +38,15 @@ Partial Class FrmJSLR
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents tsbEdit As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvRY = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.dgvRY, Me.ToolStrip1})
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "计时录入"
+    End Sub
 End Class

@@ -10,18 +10,21 @@ Public Class FrmJSLR
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' No Handles clause, so this runs only if attached with AddHandler.
-    ''' </summary>
-    Private Sub dgvRY_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvRY_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvRY.LostFocus
         dgvRY.Visible = False
     End Sub
 
     ''' <summary>
     ''' Fires for every visible row on each repaint, so dgvNo runs often.
     ''' </summary>
-    Private Sub dgvInfo_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs)
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         Call dgvNo(dgvInfo, e)
     End Sub
 
+    Private Sub FrmJSLR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        DB = New DataBase
+        DT = DB.GetDataTable("select * from 计时工资表")
+        dv = New DataView(DT)
+        dgvInfo.DataSource = dv
+    End Sub
 End Class

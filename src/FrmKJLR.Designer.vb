@@ -41,4 +41,16 @@ Partial Class FrmKJLR
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents txtBarcode As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvCP = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.cboRY_C = New System.Windows.Forms.ComboBox With {.Visible = False}
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.dgvCP, Me.cboRY_C, Me.ToolStrip1})
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "快捷录入"
+    End Sub
 End Class

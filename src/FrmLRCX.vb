@@ -12,14 +12,18 @@ Public Class FrmLRCX
     ''' <summary>
     ''' Fires for every visible row on each repaint, so dgvNo runs often.
     ''' </summary>
-    Private Sub dgvInfo_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs)
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         Call dgvNo(dgvInfo, e)
     End Sub
 
-    ''' <summary>
-    ''' No Handles clause, so this hides dgvCP only if attached with AddHandler.
-    ''' </summary>
-    Private Sub dgvCP_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dgvCP_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvCP.LostFocus
         dgvCP.Visible = False
+    End Sub
+
+    Private Sub FrmLRCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        DB = New DataBase
+        DT = DB.GetDataTable("select * from 检索冷藏")
+        DV = New DataView(DT)
+        dgvInfo.DataSource = DV
     End Sub
 End Class

@@ -39,4 +39,14 @@ Partial Class FrmNYTJB
     Friend WithEvents chkBCHD As System.Windows.Forms.CheckBox
     Friend WithEvents txtBCZL As System.Windows.Forms.TextBox
     Friend WithEvents chkBCZL As System.Windows.Forms.CheckBox
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
+        Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(10, 17)}
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.btnQuit})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.GroupBox1})
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "年月统计表"
+    End Sub
 End Class

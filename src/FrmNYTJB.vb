@@ -15,4 +15,10 @@ Public Class FrmNYTJB
         Me.Close()
     End Sub
 
+    Private Sub FrmNYTJB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dt = db.GetDataTable("select * from 检索冷藏")
+        dv = New DataView(dt)
+        dgvInfo.DataSource = dv
+    End Sub
 End Class

@@ -28,4 +28,15 @@ Partial Class FrmQTGZ
     Friend WithEvents txtXM As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents dgvXM As System.Windows.Forms.DataGridView
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvRY = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.dgvRY, Me.ToolStrip1})
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "其他工资"
+    End Sub
 End Class

@@ -12,10 +12,7 @@ Public Class FrmQTGZ
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' Has no Handles clause, so it runs only for events it is attached to with AddHandler.
-    ''' </summary>
-    Private Sub HideRY(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HideRY(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvRY.Leave
         Me.dgvRY.Visible = False
     End Sub
 
@@ -26,4 +23,10 @@ Public Class FrmQTGZ
         Call dgvNo(dgvInfo, e)
     End Sub
 
+    Private Sub FrmQTGZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dt = db.GetDataTable("select * from 其他工资表")
+        dv = New DataView(dt)
+        dgvInfo.DataSource = dv
+    End Sub
 End Class

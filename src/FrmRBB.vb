@@ -13,4 +13,11 @@ Public Class FrmRBB
     Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         dgvNo(dgvInfo, e)
     End Sub
+
+    Private Sub FrmRBB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        DB = New DataBase
+        DT = DB.GetDataTable("select * from 检索冷藏")
+        DV = New DataView(DT)
+        dgvInfo.DataSource = DV
+    End Sub
 End Class

@@ -26,4 +26,13 @@ Partial Class FrmXMCX
     Friend WithEvents dgvInfo As System.Windows.Forms.DataGridView
     Friend WithEvents btnPrint As System.Windows.Forms.Button
 
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
+        Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(10, 17)}
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.btnQuit})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.GroupBox1})
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "项目查询"
+    End Sub
 End Class

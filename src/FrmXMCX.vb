@@ -17,4 +17,11 @@ Public Class FrmXMCX
     Private Sub dgvItem_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         dgvNo(dgvInfo, e)
     End Sub
+
+    Private Sub FrmXMCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dt = db.GetDataTable("select * from 项目表")
+        dv = New DataView(dt)
+        dgvInfo.DataSource = dv
+    End Sub
 End Class

@@ -16,4 +16,9 @@ Partial Public Class FrmXMHS
         dgvNo(Me.dgvInfo, e)
     End Sub
 
+    Private Sub FrmXMHS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        DT = db.GetDataTable("select * from 项目表")
+        dgvInfo.DataSource = DT
+    End Sub
 End Class
