@@ -2,6 +2,12 @@ Public Class FrmBCPCKCX
     Dim dv As DataView
     Dim db As DataBase
     Dim dt As DataTable
+    Private Sub FrmBCPCKCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dt = db.GetDataTable("select * from 出库表 where 类型='半成品' order by 日期 desc")
+        dv = New DataView(dt)
+        dgvInfo.DataSource = dv
+    End Sub
     Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub

@@ -30,4 +30,15 @@ Partial Class FrmBCPKC
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents cboCK As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "半成品库存"
+    End Sub
 End Class

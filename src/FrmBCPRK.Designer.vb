@@ -67,4 +67,13 @@ Partial Class FrmBCPRK
     Friend WithEvents lblBM As System.Windows.Forms.Label
     Friend WithEvents dgvCP As System.Windows.Forms.DataGridView
     Friend WithEvents tsbDel As System.Windows.Forms.ToolStripButton
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvRY = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.dgvRY)
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "半成品入库"
+    End Sub
 End Class

@@ -20,7 +20,14 @@ Public Class FrmBCPRK
     Dim str4 As String
     Dim num As Integer
 
-    Private Sub FrmBCPRK_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmBCPRK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dt = db.GetDataTable("select * from 入库表 where 类型='半成品' order by 日期 desc")
+        dv1 = New DataView(dt)
+        dgvInfo.DataSource = dv1
+    End Sub
+
+    Private Sub FrmBCPRK_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         Me.Close()
     End Sub
 

@@ -11,11 +11,18 @@ Public Class FrmBCPRKCX
     Dim db As DataBase
     Dim dt As DataTable
 
-    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmBCPRKCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dt = db.GetDataTable("select * from 入库表 where 类型='半成品' order by 日期 desc")
+        dv = New DataView(dt)
+        dgvInfo.DataSource = dv
+    End Sub
+
+    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Close()
     End Sub
 
-    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs)
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         dgvNo(dgvInfo, e)
     End Sub
 

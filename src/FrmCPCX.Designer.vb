@@ -30,4 +30,15 @@ Partial Class FrmCPCX
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents dtpBegin As System.Windows.Forms.DateTimePicker
     Friend WithEvents lblTime As System.Windows.Forms.Label
+
+    Private Sub InitializeComponent()
+        Me.Panel1 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Top, .Height = 40}
+        Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New System.Drawing.Point(10, 8)}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.Panel1.Controls.Add(Me.btnQuit)
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.Panel1)
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "产品查询"
+    End Sub
 End Class

@@ -4,6 +4,12 @@ Public Partial Class FrmCPCX
     Private dvInfo As System.Data.DataView
     Private dtInfo As System.Data.DataTable
     Private dvPrint As System.Data.DataView
+    Private Sub FrmCPCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dtInfo = db.GetDataTable("select * from 检索冷藏 order by 进库日期 desc")
+        dvInfo = New DataView(dtInfo)
+        dgvInfo.DataSource = dvInfo
+    End Sub
 
     Private Sub btnQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
         Me.Close()

@@ -16,6 +16,12 @@ Public Class FrmCPMX
     Dim sType As String
 
     Private SkipEvents As Boolean
+    Private Sub FrmCPMX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dt = db.GetDataTable("select * from 检索冷藏 order by 进库日期 desc")
+        dv = New DataView(dt)
+        dgvInfo.DataSource = dv
+    End Sub
 
     ''' <summary>
     ''' Bound to btnQuit despite its name. Renaming that designer field breaks this Handles clause.
@@ -33,7 +39,7 @@ Public Class FrmCPMX
     End Sub
 
     '隐藏datagrid
-    Private Sub Label1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.MouseEnter
         dgvCP.Visible = False
     End Sub
 

@@ -80,4 +80,22 @@ Partial Class FrmCPRK
     Friend WithEvents txtCSJ As System.Windows.Forms.TextBox
     Friend WithEvents lblDepartment As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
+
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
+        Me.lblBM = New System.Windows.Forms.Label With {.Text = "编码", .AutoSize = True, .Location = New System.Drawing.Point(10, 22)}
+        Me.txtBM = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(50, 18), .Width = 120}
+        Me.lblName = New System.Windows.Forms.Label With {.Text = "名称", .AutoSize = True, .Location = New System.Drawing.Point(190, 22)}
+        Me.txtName = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(230, 18), .Width = 160}
+        Me.dgvName = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.dgvCP = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.GroupBox2.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblBM, Me.txtBM, Me.lblName, Me.txtName})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.dgvInfo, Me.dgvName, Me.dgvCP, Me.GroupBox2, Me.ToolStrip1})
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "产品入库"
+    End Sub
 End Class

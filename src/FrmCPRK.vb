@@ -22,7 +22,13 @@ Partial Public Class FrmCPRK
     Private actualStock As Double
     '----------- 安全库存数量 ------------
     Private safetyStock As Double
-    Private Sub tsbClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmCPRK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dbHelper = New DataBase
+        dtData = dbHelper.GetDataTable("select * from 入库表 where 类型='产品' order by 日期 desc")
+        dvData1 = New DataView(dtData)
+        dgvInfo.DataSource = dvData1
+    End Sub
+    Private Sub tsbClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
 
@@ -30,13 +36,13 @@ Partial Public Class FrmCPRK
 
     End Sub
 
-    Private Sub txtName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.LostFocus
         dgvName.Visible = False
     End Sub
     ''' <summary>
     ''' Leaving the code box hides the dgvCP grid, just as leaving the name box hides dgvName.
     ''' </summary>
-    Private Sub txtBM_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtBM_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBM.LostFocus
         dgvCP.Visible = False
     End Sub
 End Class

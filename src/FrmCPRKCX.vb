@@ -12,7 +12,14 @@ Public Class FrmCPRKCX
         ZalbeRa.Startup()
     End Sub
 
-    Private Sub Close_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmCPRKCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dtInfo = db.GetDataTable("select * from 入库表 where 类型='产品' order by 日期 desc")
+        dvInfo = New DataView(dtInfo)
+        dgvInfo.DataSource = dvInfo
+    End Sub
+
+    Private Sub Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
 

@@ -34,4 +34,14 @@ Partial Class FrmCPTK
     Friend WithEvents dgvXS As System.Windows.Forms.DataGridView
     Friend WithEvents btnPrint As System.Windows.Forms.Button
 
+    Private Sub InitializeComponent()
+        Me.Panel1 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Top, .Height = 40}
+        Me.btnClose = New System.Windows.Forms.Button With {.Text = "关闭", .Location = New System.Drawing.Point(10, 8)}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.Panel1.Controls.Add(Me.btnClose)
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.Panel1)
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "产品退库"
+    End Sub
 End Class

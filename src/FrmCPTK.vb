@@ -8,6 +8,11 @@ Public Class FrmCPTK
     Dim cn As SqlClient.SqlConnection
     Dim dt As DataTable
     Dim bm As String
+    Private Sub FrmCPTK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dt = MyDB.GetDataTable("select * from 退库表 order by 日期 desc")
+        MyDV = New DataView(dt)
+        dgvInfo.DataSource = MyDV
+    End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()

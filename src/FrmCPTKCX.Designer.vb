@@ -41,4 +41,14 @@ Partial Class FrmCPTKCX
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents tsbClose As System.Windows.Forms.ToolStripButton
 
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "退库查询"
+    End Sub
 End Class

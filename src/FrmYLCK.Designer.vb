@@ -61,4 +61,15 @@ Partial Class FrmYLCK
     Friend WithEvents txtKC As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents chkZero As System.Windows.Forms.CheckBox
+
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "原料出库"
+    End Sub
 End Class

@@ -13,6 +13,12 @@ Public Class FrmYLCK
     Private number1 As Integer
     Private number2 As Integer
     Private value1 As Double
+    Private Sub FrmYLCK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        table = db.GetDataTable("select * from 出库表 where 类型='原料' order by 日期 desc")
+        dataView1 = New DataView(table)
+        dgvInfo.DataSource = dataView1
+    End Sub
     Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         ' Raises FormClosing first, which can still cancel.
         Me.Close()

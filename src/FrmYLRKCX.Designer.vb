@@ -38,4 +38,15 @@
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tsljd As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tsbJD As System.Windows.Forms.ToolStripProgressBar
+
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "原料入库查询"
+    End Sub
 End Class

@@ -32,4 +32,15 @@
     Friend WithEvents tsbOut As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents dtpDate As System.Windows.Forms.DateTimePicker
+
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Controls.Add(Me.dgvInfo)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "原料效期"
+    End Sub
 End Class

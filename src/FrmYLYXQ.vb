@@ -8,6 +8,11 @@ Public Class FrmYLYXQ
     Dim DVInfo As DataView
     Dim Db As DataBase
     Dim ComboDT As DataTable
+    Private Sub FrmYLYXQ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Db = New DataBase
+        DVInfo = Db.GetDataView("select * from 冷库管理 where 类型=3 order by 有效期")
+        dgvInfo.DataSource = DVInfo
+    End Sub
 
     Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
