@@ -61,4 +61,37 @@ Partial Class FrmMPCK
     Friend WithEvents cboBCPCK As System.Windows.Forms.ComboBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents cboYLCK As System.Windows.Forms.ComboBox
+
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
+        Me.Panel1 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Top, .Height = 80}
+        Me.Label7 = New System.Windows.Forms.Label With {.Text = "日期", .AutoSize = True, .Location = New System.Drawing.Point(10, 14)}
+        Me.dtpDate = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New System.Drawing.Point(70, 10), .Width = 110}
+        Me.Label12 = New System.Windows.Forms.Label With {.Text = "单据号", .AutoSize = True, .Location = New System.Drawing.Point(195, 14)}
+        Me.txtDJH = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(255, 10), .Width = 110}
+        Me.lblID = New System.Windows.Forms.Label With {.Text = "订单编号", .AutoSize = True, .Location = New System.Drawing.Point(380, 14)}
+        Me.txtDDBH = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(440, 10), .Width = 110}
+        Me.Label1 = New System.Windows.Forms.Label With {.Text = "人员", .AutoSize = True, .Location = New System.Drawing.Point(565, 14)}
+        Me.txtRY = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(625, 10), .Width = 110}
+        Me.Label2 = New System.Windows.Forms.Label With {.Text = "产品", .AutoSize = True, .Location = New System.Drawing.Point(10, 49)}
+        Me.txtCP = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(70, 45), .Width = 110}
+        Me.Label3 = New System.Windows.Forms.Label With {.Text = "工序", .AutoSize = True, .Location = New System.Drawing.Point(195, 49)}
+        Me.txtGX = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(255, 45), .Width = 110}
+        Me.Label4 = New System.Windows.Forms.Label With {.Text = "数量", .AutoSize = True, .Location = New System.Drawing.Point(380, 49)}
+        Me.txtSL = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(440, 45), .Width = 110}
+        Me.Label13 = New System.Windows.Forms.Label With {.Text = "备注", .AutoSize = True, .Location = New System.Drawing.Point(565, 49)}
+        Me.txtBZ = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(625, 45), .Width = 110}
+        Me.btnAdd = New System.Windows.Forms.Button With {.Text = "添加", .Location = New System.Drawing.Point(750, 44)}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvRY = New System.Windows.Forms.DataGridView With {.Location = New System.Drawing.Point(625, 110), .Size = New System.Drawing.Size(200, 120)}
+        Me.dgvCP = New System.Windows.Forms.DataGridView With {.Location = New System.Drawing.Point(70, 110), .Size = New System.Drawing.Size(200, 120)}
+        Me.dgvGX = New System.Windows.Forms.DataGridView With {.Location = New System.Drawing.Point(255, 110), .Size = New System.Drawing.Size(200, 120)}
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label7, Me.dtpDate, Me.Label12, Me.txtDJH, Me.lblID, Me.txtDDBH, Me.Label1, Me.txtRY, _
+            Me.Label2, Me.txtCP, Me.Label3, Me.txtGX, Me.Label4, Me.txtSL, Me.Label13, Me.txtBZ, Me.btnAdd})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.dgvRY, Me.dgvCP, Me.dgvGX, Me.dgvInfo, Me.Panel1, Me.ToolStrip1})
+        Me.ClientSize = New System.Drawing.Size(840, 460)
+        Me.Text = "毛坯出库"
+    End Sub
 End Class

@@ -40,12 +40,12 @@ Public Class FrmMPCK
     End Sub
 
     '员工列表
-    Private Sub dgvRY_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvRY_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvRY.VisibleChanged
         dgvRY.Visible = False
     End Sub
 
     '产品列表
-    Private Sub dgvCP_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvCP_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCP.VisibleChanged
         dgvCP.Visible = False
     End Sub
 
@@ -60,11 +60,22 @@ Public Class FrmMPCK
     End Sub
 
     '工序列表
-    Private Sub dgvGX_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvGX_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvGX.VisibleChanged
         dgvGX.Visible = False
     End Sub
 
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' TODO: gaps/D.md
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        If txtCP.Text = "" Or Val(txtSL.Text) <= 0 Then
+            MsgBox("请输入产品和数量！")
+            Exit Sub
+        End If
+        SQLHelper.ExecuteNonQuery("insert into 出库表 (ID,类型,单号,日期,订单编号,人员,名称,工序,数量,备注) select coalesce(max(ID),0)+1,'毛坯',@dh,@rq,@dd,@ry,@cp,@gx,@sl,@bz from 出库表", _
+            New SqlParameter("@dh", txtDJH.Text), New SqlParameter("@rq", dtpDate.Value.Date), New SqlParameter("@dd", txtDDBH.Text), New SqlParameter("@ry", txtRY.Text), _
+            New SqlParameter("@cp", txtCP.Text), New SqlParameter("@gx", txtGX.Text), New SqlParameter("@sl", Val(txtSL.Text)), New SqlParameter("@bz", txtBZ.Text))
+        dtList2 = SQLHelper.ExecuteDataTable("select * from 出库表 where 类型='毛坯' and 单号=@dh order by ID", New SqlParameter("@dh", txtDJH.Text))
+        dgvInfo.DataSource = dtList2
+        txtCP.Clear()
+        txtSL.Clear()
+        txtCP.Focus()
     End Sub
 End Class

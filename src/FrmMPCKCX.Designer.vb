@@ -33,4 +33,15 @@ Partial Class FrmMPCKCX
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents dtpBegin As System.Windows.Forms.DateTimePicker
     Friend WithEvents lblTime As System.Windows.Forms.Label
+
+    Private Sub InitializeComponent()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
+        Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New System.Drawing.Point(10, 17)}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvCP = New System.Windows.Forms.DataGridView With {.Visible = False}
+        Me.GroupBox1.Controls.Add(Me.btnQuit)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.dgvInfo, Me.dgvCP, Me.GroupBox1})
+        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Text = "毛坯出库查询"
+    End Sub
 End Class

@@ -8,6 +8,11 @@ Public Class FrmMPCKCX
     Dim strTLDH As String '投料单号
     Dim strRWMXID As String '任务明细ID
     Dim strRWMXBH As String '任务明细编号
+    Private Sub FrmMPCKCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dtList = db.GetDataTable("select * from 出库表 where 类型='毛坯' order by 日期 desc")
+        dvList = New DataView(dtList)
+        dgvInfo.DataSource = dvList
+    End Sub
 
     ''' <summary>
     ''' Runs once per class before the first instance, so ZalbeRa.Startup is not repeated for each
@@ -29,7 +34,7 @@ Public Class FrmMPCKCX
         dgvNo(dgvInfo, e)
     End Sub
 
-    Private Sub dgvCP_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvCP_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCP.VisibleChanged
         dgvCP.Visible = False
     End Sub
 End Class
