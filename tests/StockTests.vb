@@ -9,6 +9,11 @@ Public Class StockTests
         "insert into 冷库管理 (ID,编码,名称,类型,有效期) values (4909,'D9','D9原料存',3,'2025-01-01'); insert into 退库表 (ID,日期,名称) values (4910,'2024-02-01','D9退库'); " & _
         "insert into 进库冷藏 (ID,进库日期,人员) values (4911,'2024-02-01','张三'); insert into 进库冷藏明细 (MXID,ID,KCID,sl,编码,HGS) values (4911,4911,1,1,'D9冷藏',1)"
 
+    ''' <summary>As Sub Main does before any form opens.</summary>
+    Public Sub New()
+        ZalbeRa.Startup()
+    End Sub
+
     ''' <summary>Clicks b while a timer closes the modal box it opens (Mono's MsgBox blocks); True when one was shown.</summary>
     Private Shared Function ClickPastMsgBox(ByVal b As Button) As Boolean
         Dim shown As Boolean = False
