@@ -27,7 +27,7 @@ Public Class FrmBCPRK
         dgvInfo.DataSource = dv1
     End Sub
 
-    Private Sub FrmBCPRK_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+    Private Sub FrmBCPRK_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Close()
     End Sub
 
