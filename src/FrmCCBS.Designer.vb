@@ -70,4 +70,21 @@ Partial Class FrmCCBS
     Friend WithEvents lblGG As System.Windows.Forms.Label
     Friend WithEvents lblName As System.Windows.Forms.Label
     Friend WithEvents lblBM As System.Windows.Forms.Label
+
+    Private Sub InitializeComponent()
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1 = New ToolStrip
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Label1 = New Label With {.Text = "客户", .Location = New Point(12, 12), .Size = New Size(40, 20)}
+        Me.txtPY = New TextBox With {.Location = New Point(56, 9), .Size = New Size(160, 21)}
+        Me.dgvKH = New DataGridView With {.Location = New Point(12, 36), .Size = New Size(420, 110), .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.Panel1 = New Panel With {.Dock = DockStyle.Top, .Height = 150}
+        Me.Panel1.Controls.AddRange(New Control() {Me.Label1, Me.txtPY, Me.dgvKH})
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.dgvYG = New DataGridView With {.Visible = False}
+        Me.dgvYP = New DataGridView With {.Visible = False}
+        Me.Controls.AddRange(New Control() {Me.dgvYG, Me.dgvYP, Me.dgvInfo, Me.Panel1, Me.ToolStrip1})
+        Me.ClientSize = New Size(640, 440)
+        Me.Text = "产品出库"
+    End Sub
 End Class

@@ -14,6 +14,14 @@ Partial Public Class FrmCCBS
         ZalbeRa.Startup()
     End Sub
 
+    Private Sub FrmCCBS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dv1 = db.GetDataView("select * from 出库表 where 类型='产品' order by 日期 desc")
+        dgvInfo.DataSource = dv1
+        dv2 = db.GetDataView("select * from tb_DWXX where DWLX='客户' order by DWBH")
+        dgvKH.DataSource = dv2
+    End Sub
+
     Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
@@ -38,6 +46,8 @@ Partial Public Class FrmCCBS
     End Sub
 
     Private Sub ChooseCustomer(ByVal sender As Object, ByVal e As EventArgs)
-        ' TODO: gaps/C.md
+        If dgvKH.CurrentRow Is Nothing Then Exit Sub
+        txtPY.Text = dgvKH.CurrentRow.Cells("DWMC").Value & ""
+        dgvKH.Visible = False
     End Sub
 End Class

@@ -94,4 +94,23 @@ Partial Class FrmCGKD
     Friend WithEvents btnDel1 As System.Windows.Forms.Button
     Friend WithEvents btnAdd_all As System.Windows.Forms.Button
     Friend WithEvents btnAdd1 As System.Windows.Forms.Button
+
+    Private Sub InitializeComponent()
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1 = New ToolStrip
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.Label5 = New Label With {.Text = "订单编号", .Location = New Point(12, 22), .Size = New Size(60, 20)}
+        Me.txtDDBH = New TextBox With {.Location = New Point(76, 19), .Size = New Size(160, 21)}
+        Me.grbDD = New GroupBox With {.Text = "订单", .Dock = DockStyle.Top, .Height = 50}
+        Me.grbDD.Controls.AddRange(New Control() {Me.Label5, Me.txtDDBH})
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.dgvYSD = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.grbYSD = New GroupBox With {.Text = "验收单", .Dock = DockStyle.Bottom, .Height = 160}
+        Me.grbYSD.Controls.Add(Me.dgvYSD)
+        Me.dgvGYS = New DataGridView With {.Visible = False}
+        Me.dgvCP = New DataGridView With {.Visible = False}
+        Me.Controls.AddRange(New Control() {Me.dgvGYS, Me.dgvCP, Me.dgvInfo, Me.grbYSD, Me.grbDD, Me.ToolStrip1})
+        Me.ClientSize = New Size(640, 440)
+        Me.Text = "采购开单"
+    End Sub
 End Class

@@ -17,11 +17,11 @@ Public Class FrmCGYSD
         RefreshQuery()
     End Sub
 
-    Private Sub Query_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Query_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDDH.TextChanged, dtpBegin.ValueChanged, dtpEnd.ValueChanged, cboStatus.SelectedIndexChanged
         RefreshQuery()
     End Sub
 
-    Private Sub Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click, tsmClose.Click
         Me.Close()
     End Sub
 
@@ -56,19 +56,44 @@ Public Class FrmCGYSD
         DeleteItem(Nothing, Nothing)
     End Sub
 
+    Private Sub FrmCGYSD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        rdbID.Checked = True
+    End Sub
+
     Private Sub AuditReceipt()
-        ' TODO: gaps/C.md
+        If dgvLB.CurrentRow Is Nothing Then Exit Sub
+        If MsgBox("您确定要审核所选的验收单吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Text) <> MsgBoxResult.Yes Then Exit Sub
+        SQLHelper.ExecuteNonQuery("update 验收单表 set 状态='已审核' where 单号=@dh", New SqlClient.SqlParameter("@dh", dgvLB.CurrentRow.Cells("单号").Value))
+        MsgBox("验收单审核成功！", MsgBoxStyle.Information, Text)
+        RefreshQuery()
     End Sub
 
     Private Sub RefreshQuery()
-        ' TODO: gaps/C.md
+        Dim parts As New List(Of String)
+        If rdbID.Checked Then parts.Add("单号 like '" & System.Text.RegularExpressions.Regex.Replace(txtDDH.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "%'")
+        If rdbDate.Checked Then parts.Add("日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'")
+        If cboStatus.SelectedIndex >= 0 Then parts.Add("状态='" & cboStatus.Text & "'")
+        GroupBox1.Enabled = rdbDate.Checked
+        dtList = db.GetDataTable("select * from 验收单表 order by 单号")
+        dvList = New DataView(dtList) With {.RowFilter = String.Join(" and ", parts)}
+        dgvLB.DataSource = dvList
+        dtDetail = db.GetDataTable("select m.*, h.日期, h.状态 from 验收明细表 as m, 验收单表 as h where m.单号=h.单号")
+        dvDetail = New DataView(dtDetail) With {.RowFilter = String.Join(" and ", parts)}
+        dgvMX.DataSource = dvDetail
     End Sub
 
     Private Sub SaveItem(ByVal sender As Object, ByVal e As EventArgs)
-        ' TODO: gaps/C.md
+        If dgvMX.CurrentRow Is Nothing Then Exit Sub
+        SQLHelper.ExecuteNonQuery("update 验收明细表 set 验收数量=@sl,验收单价=@dj,备注=@bz where ID=@id", New SqlClient.SqlParameter("@sl", Val(txtYSSL.Text)), _
+            New SqlClient.SqlParameter("@dj", Val(txtYSDJ.Text)), New SqlClient.SqlParameter("@bz", txtBZ.Text), New SqlClient.SqlParameter("@id", dgvMX.CurrentRow.Cells("ID").Value))
+        RefreshQuery()
     End Sub
 
     Private Sub DeleteItem(ByVal sender As Object, ByVal e As EventArgs)
-        ' TODO: gaps/C.md
+        If dgvMX.CurrentRow Is Nothing Then Exit Sub
+        If MsgBox("您确定要删除所选的验收明细吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Text) <> MsgBoxResult.Yes Then Exit Sub
+        SQLHelper.ExecuteNonQuery("delete from 验收明细表 where ID=@id", New SqlClient.SqlParameter("@id", dgvMX.CurrentRow.Cells("ID").Value))
+        RefreshQuery()
     End Sub
 End Class

@@ -82,4 +82,16 @@ Partial Class FrmDDFH
     Friend WithEvents txtPZH As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents btnFind As System.Windows.Forms.Button
+
+    Private Sub InitializeComponent()
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1 = New ToolStrip
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.dgvKH = New DataGridView With {.Visible = False}
+        Me.dgvCP = New DataGridView With {.Visible = False}
+        Me.Controls.AddRange(New Control() {Me.dgvKH, Me.dgvCP, Me.dgvInfo, Me.ToolStrip1})
+        Me.ClientSize = New Size(640, 400)
+        Me.Text = "订单发货"
+    End Sub
 End Class

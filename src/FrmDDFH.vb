@@ -8,7 +8,7 @@ Public Class FrmDDFH
     Private iNum As Integer
     Private mvBH, MvCG, mvCX As String
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
 
@@ -16,14 +16,21 @@ Public Class FrmDDFH
 
     End Sub
 
+    Private Sub FrmDDFH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        cn = New DataBase
+        dt = cn.GetDataTable("select * from 发货明细表")
+        MvDV = New DataView(dt)
+        dgvInfo.DataSource = MvDV
+    End Sub
+
     ''' <summary>
     ''' Hiding on lost focus keeps the lookup grid visible only while a choice is being made.
     ''' </summary>
-    Private Sub dgvKH_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dgvKH_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvKH.LostFocus
         dgvKH.Visible = False
     End Sub
 
-    Private Sub DataGridView1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataGridView1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvCP.LostFocus
         dgvCP.Visible = False
     End Sub
 

@@ -55,4 +55,15 @@ Partial Class FrmDDRK
     Friend WithEvents dgvKH As System.Windows.Forms.DataGridView
     Friend WithEvents btnFind As System.Windows.Forms.Button
     Friend WithEvents dgvCGD As System.Windows.Forms.DataGridView
+
+    Private Sub InitializeComponent()
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1 = New ToolStrip
+        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.dgvCGD = New DataGridView With {.Visible = False}
+        Me.Controls.AddRange(New Control() {Me.dgvCGD, Me.dgvInfo, Me.ToolStrip1})
+        Me.ClientSize = New Size(640, 400)
+        Me.Text = "订单入库"
+    End Sub
 End Class

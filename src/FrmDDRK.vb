@@ -13,6 +13,12 @@ Public Class FrmDDRK
         ZalbeRa.Startup()
     End Sub
 
+    Private Sub FrmDDRK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        dvInfo = db.GetDataView("select * from 入库表 where 类型='原料' order by 日期 desc")
+        dgvInfo.DataSource = dvInfo
+    End Sub
+
     Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
@@ -25,10 +31,7 @@ Public Class FrmDDRK
 
     End Sub
 
-    ''' <summary>
-    ''' No Handles clause; its EventHandler signature lets AddHandler attach it to any event.
-    ''' </summary>
-    Private Sub HideDgvCGD(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HideDgvCGD(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvCGD.Leave
 
         dgvCGD.Visible = False
     End Sub

@@ -55,18 +55,41 @@ Public Class FrmFHDCX
     End Sub
 
     Private Sub OpenForm()
-        ' TODO: gaps/C.md
+        dtDispatch = dbo.GetDataTable("select * from 发货单表 order by 单号")
+        dvDispatch = New DataView(dtDispatch)
+        If rdbID.Checked Then
+            dvDispatch.RowFilter = "单号 like '" & System.Text.RegularExpressions.Regex.Replace(txtDDH.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "%'"
+        ElseIf rdbDate.Checked Then
+            dvDispatch.RowFilter = "日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+        End If
+        GroupBox1.Enabled = rdbDate.Checked
+        dgvInfo.DataSource = dvDispatch
     End Sub
 
     Private Sub ReprintBill(ByVal sender As Object, ByVal e As EventArgs)
-        ' TODO: gaps/C.md
+        Dim dh As String = dgvInfo.CurrentRow.Cells("单号").Value & ""
+        Dim view As New DataView(dtDispatch, "单号 = '" & dh.Replace("'", "''") & "'", "", DataViewRowState.CurrentRows)
+        OpenPrintView(view, "发货单.rdlc", "PrintView", SQLHelper.ExecuteDataTable("select * from 发货明细表 where 单号=@dh", New SqlClient.SqlParameter("@dh", dh)))
     End Sub
 
-    Private Sub dgvInfo_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
-        ' TODO: gaps/C.md
+    Private Sub dgvInfo_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles dgvInfo.DoubleClick
+        If dgvInfo.CurrentRow Is Nothing Then Exit Sub
+        dtMX = dbo.GetDataTable("select * from 发货明细表")
+        dvDDH = New DataView(dtMX)
+        dvDDH.RowFilter = "单号 = '" & Replace(dgvInfo.CurrentRow.Cells("单号").Value & "", "'", "''") & "'"
+        dgvMX.DataSource = dvDDH
     End Sub
 
-    Private Sub tsmFHSH_Click(ByVal sender As Object, ByVal e As EventArgs)
-        ' TODO: gaps/C.md
+    Private Sub tsmFHSH_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmFHSH.Click
+        If dgvInfo.CurrentRow Is Nothing Then Exit Sub
+        If MsgBox("您确定要审核所选的发货单吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Text) <> MsgBoxResult.Yes Then Exit Sub
+        SQLHelper.ExecuteNonQuery("update 发货单表 set 状态='已审核' where 单号=@dh", New SqlClient.SqlParameter("@dh", dgvInfo.CurrentRow.Cells("单号").Value))
+        MsgBox("发货单审核成功！", MsgBoxStyle.Information, Text)
+        OpenForm()
+    End Sub
+
+    Private Sub FrmFHDCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dbo = New DataBase
+        rdbID.Checked = True
     End Sub
 End Class

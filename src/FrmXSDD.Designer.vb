@@ -79,4 +79,13 @@ Partial Class FrmXSDD
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents tsljd As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents tsbJD As System.Windows.Forms.ToolStripProgressBar
+
+    Private Sub InitializeComponent()
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.dgvKH = New DataGridView With {.Visible = False}
+        Me.dgvCP = New DataGridView With {.Visible = False}
+        Me.Controls.AddRange(New Control() {Me.dgvKH, Me.dgvCP, Me.dgvInfo})
+        Me.ClientSize = New Size(640, 400)
+        Me.Text = "销售订单"
+    End Sub
 End Class

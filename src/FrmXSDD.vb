@@ -16,17 +16,23 @@ Partial Public Class FrmXSDD
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
+    Private Sub FrmXSDD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        DT = db.GetDataTable("select * from tb_DDMX")
+        dgvInfo.DataSource = DT
+    End Sub
+
     ''' <summary>
     ''' Hides the customer lookup grid once focus leaves it.
     ''' </summary>
-    Private Sub dgvKH_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvKH_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvKH.Leave
         Me.dgvKH.Visible = False
     End Sub
 
     ''' <summary>
     ''' Despite its name, this hides the goods grid dgvCP, not dgvKH.
     ''' </summary>
-    Private Sub dgvKH_Copy_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvKH_Copy_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCP.Leave
         Me.dgvCP.Visible = False
     End Sub
 

@@ -48,4 +48,35 @@ Partial Class FrmXSDDGL
     Friend WithEvents tsmBD As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tsmClose As System.Windows.Forms.ToolStripMenuItem
+
+    Private Sub InitializeComponent()
+        Me.tsbBegin = New ToolStripButton With {.Text = "查询"}
+        Me.tsmDDSH = New ToolStripButton With {.Text = "审核"}
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1 = New ToolStrip
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbBegin, Me.tsmDDSH, Me.tsbClose})
+        Me.rdbID = New RadioButton With {.Text = "按单号", .Location = New Point(12, 32), .Size = New Size(80, 20)}
+        Me.rdbDate = New RadioButton With {.Text = "按日期", .Location = New Point(12, 56), .Size = New Size(80, 20)}
+        Me.lblDate = New Label With {.Text = "从", .Location = New Point(10, 22), .Size = New Size(20, 20)}
+        Me.dtpBegin = New DateTimePicker With {.Location = New Point(32, 18), .Size = New Size(130, 21)}
+        Me.lblD = New Label With {.Text = "至", .Location = New Point(172, 22), .Size = New Size(20, 20)}
+        Me.dtpEnd = New DateTimePicker With {.Location = New Point(194, 18), .Size = New Size(130, 21)}
+        Me.GroupBox1 = New GroupBox With {.Text = "日期范围", .Location = New Point(100, 28), .Size = New Size(340, 50)}
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.lblDate, Me.dtpBegin, Me.lblD, Me.dtpEnd})
+        Me.tsmSHDD = New ToolStripMenuItem With {.Text = "审核定单"}
+        Me.tsmCKMX = New ToolStripMenuItem With {.Text = "查看明细"}
+        Me.tsmBD = New ToolStripMenuItem With {.Text = "定单取消"}
+        Me.cmsInfo = New ContextMenuStrip
+        Me.cmsInfo.Items.AddRange(New ToolStripItem() {Me.tsmSHDD, Me.tsmCKMX, Me.tsmBD})
+        Me.dgvInfo = New DataGridView With {.ContextMenuStrip = Me.cmsInfo, .Location = New Point(0, 84), .Size = New Size(760, 200), .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.dgvMX = New DataGridView With {.Location = New Point(0, 290), .Size = New Size(760, 168), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.tslSL = New ToolStripStatusLabel With {.Text = "数量："}
+        Me.tslJE = New ToolStripStatusLabel With {.Text = "金额："}
+        Me.StatusStrip2 = New StatusStrip
+        Me.StatusStrip2.Items.AddRange(New ToolStripItem() {Me.tslSL, Me.tslJE})
+        Me.Controls.AddRange(New Control() {Me.dgvMX, Me.dgvInfo, Me.GroupBox1, Me.rdbDate, Me.rdbID, Me.StatusStrip2, Me.ToolStrip1})
+        Me.ClientSize = New Size(760, 480)
+        Me.Text = "销售订单管理"
+        Me.rdbID.Checked = True
+    End Sub
 End Class

@@ -39,7 +39,8 @@ Public Class FrmXSDDGL
     '查询审核后明细表D
     Sub lxdmxd(ByVal DDH As String)
         ' Approving, viewing details and cancelling all reload the detail grid through this query.
-        dtmx = SQLHelper.ExecuteDataTable("SELECT P.[DDMXSNo],P.[DDMXPDM],P.[DDMXSType],P.[DDMXTotalCP],P.[DDMXTotalMoney],P1.[CPMC],P2.[DWMC],(case when DDMXTotalCP=0 then 0 else convert(decimal(18,2),DDMXTotalMoney/DDMXTotalCP) end) as pjdj FROM(SELECT [DCDDMXNo],[DCDDMXPDM],[DCDDMXSType],sum([DCDDMXTotalCP])as DDMXTotalCP,sum([DCDDMXTotalMoney])as DDMXTotalMoney FROM[DB_" & Login.HZDM & "].[dbo].[tb_DCDDMX]where[DCDDMXNo]='" & Replace(DDH, "'", "''") & "' group by [DCDDMXNo],[DCDDMXPDM],[DCDDMXSType])as P,[DB_" & Login.HZDM & "].[dbo].[tb_ZLCP] as P1,[DB_" & Login.zxdbm & "].[dbo].tb_DWXX as P2 where P.[DCDDMXPDM]=P1.[CPDM] and P.[DCDDMXSType]=P2.[DWLXR]")
+        ' It selects the approved lines' DCDDMX columns, the ones the derived table P has.
+        dtmx = SQLHelper.ExecuteDataTable("SELECT P.[DCDDMXNo],P.[DCDDMXPDM],P.[DCDDMXSType],P.[DDMXTotalCP],P.[DDMXTotalMoney],P1.[CPMC],P2.[DWMC],(case when DDMXTotalCP=0 then 0 else convert(decimal(18,2),DDMXTotalMoney/DDMXTotalCP) end) as pjdj FROM(SELECT [DCDDMXNo],[DCDDMXPDM],[DCDDMXSType],sum([DCDDMXTotalCP])as DDMXTotalCP,sum([DCDDMXTotalMoney])as DDMXTotalMoney FROM[DB_" & Login.HZDM & "].[dbo].[tb_DCDDMX]where[DCDDMXNo]='" & Replace(DDH, "'", "''") & "' group by [DCDDMXNo],[DCDDMXPDM],[DCDDMXSType])as P,[DB_" & Login.HZDM & "].[dbo].[tb_ZLCP] as P1,[DB_" & Login.zxdbm & "].[dbo].tb_DWXX as P2 where P.[DCDDMXPDM]=P1.[CPDM] and P.[DCDDMXSType]=P2.[DWLXR]")
         dgvMX.DataSource = dtmx
         UpdateFormSJ()
     End Sub
@@ -181,6 +182,8 @@ Public Class FrmXSDDGL
     End Sub
 
     Private Sub UpdateFormSJ()
-        ' TODO: gaps/C.md
+        Dim sl As Object = dtmx.Compute("sum(DDMXTotalCP)", ""), je As Object = dtmx.Compute("sum(DDMXTotalMoney)", "")
+        tslSL.Text = "数量：" & IIf(IsDBNull(sl), 0, sl)
+        tslJE.Text = "金额：" & Format(IIf(IsDBNull(je), 0, je), "0.00")
     End Sub
 End Class

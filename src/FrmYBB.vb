@@ -69,10 +69,23 @@ Public Class FrmYBB
     End Sub
 
     Private Sub cxdg()
-        ' TODO: gaps/C.md
+        ds = DB.GetDataTable("select k.*, b.名称 as 车间 from 检索冷藏 as k left join 员工信息表 as y on k.人员=y.名称 left join 部门表 as b on y.职位部门ID=b.ID")
+        dv.Table = ds
+        Dim filter As String = "进库日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 进库日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+        If cboLB.SelectedIndex > 0 Then filter &= " and lb='" & Replace(cboLB.Text, "'", "''") & "'"
+        If chkCJ.Checked Then filter &= " and 车间='" & Replace(cboCJ.Text, "'", "''") & "'"
+        dv.RowFilter = filter
+        dgvInfo.DataSource = dv
     End Sub
 
     Private Sub updategd(ByVal pnl As Panel)
-        ' TODO: gaps/C.md
+        For i As Integer = cboLB.Items.Count - 1 To 1 Step -1
+            cboLB.Items.RemoveAt(i)
+        Next
+        For Each dr As DataRow In DB.GetDataTable("select distinct lb from 检索冷藏 where lb is not null order by lb").Rows
+            cboLB.Items.Add(dr.Item(0).ToString)
+        Next
+        BindBMCbo(cboCJ, DB)
+        cxdg()
     End Sub
 End Class

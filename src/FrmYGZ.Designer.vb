@@ -29,4 +29,14 @@ Partial Class FrmYGZ
     Friend WithEvents chkCJ As System.Windows.Forms.CheckBox
     Friend WithEvents cboCJ As System.Windows.Forms.ComboBox
     Friend WithEvents btnPrint As System.Windows.Forms.Button
+
+    Private Sub InitializeComponent()
+        Me.btnQuit = New Button With {.Text = "退出", .Location = New Point(12, 8), .Size = New Size(75, 25)}
+        Me.Panel1 = New Panel With {.Dock = DockStyle.Top, .Height = 40}
+        Me.Panel1.Controls.Add(Me.btnQuit)
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.Panel1})
+        Me.ClientSize = New Size(640, 400)
+        Me.Text = "月工资"
+    End Sub
 End Class

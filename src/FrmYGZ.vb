@@ -8,6 +8,13 @@ Public Class FrmYGZ
     Private ds As DataTable
     Private dv2 As DataView
 
+    Private Sub FrmYGZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        DB = New DataBase
+        ds = DB.GetDataTable("select * from 检索冷藏")
+        dv = New DataView(ds)
+        dgvInfo.DataSource = dv
+    End Sub
+
     Private Sub btnQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
         Me.Close()
     End Sub

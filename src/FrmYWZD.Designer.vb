@@ -28,4 +28,13 @@ Partial Class FrmYWZD
     Friend WithEvents dgvInfo As System.Windows.Forms.DataGridView
     Friend WithEvents Button2 As System.Windows.Forms.Button
 
+    Private Sub InitializeComponent()
+        Me.btnClose = New Button With {.Text = "关闭", .Location = New Point(12, 18), .Size = New Size(75, 25)}
+        Me.GroupBox1 = New GroupBox With {.Dock = DockStyle.Top, .Height = 52}
+        Me.GroupBox1.Controls.Add(Me.btnClose)
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.GroupBox1})
+        Me.ClientSize = New Size(640, 400)
+        Me.Text = "业务帐单"
+    End Sub
 End Class

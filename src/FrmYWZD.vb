@@ -6,6 +6,11 @@ Imports System.Windows.Forms
 Public Class FrmYWZD
     Dim db As DataBase
 
+    Private Sub FrmYWZD_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        db = New DataBase
+        Call db.Binddata(dgvInfo, "业务帐单表", mysql)
+    End Sub
+
     ''' <summary>
     ''' Wired to btnClose by its Handles clause, not to anything named btnExit.
     ''' </summary>
