@@ -58,10 +58,12 @@ Partial Class FrmXSDDGL
         Me.rdbID = New RadioButton With {.Text = "按单号", .Location = New Point(12, 32), .Size = New Size(80, 20)}
         Me.rdbDate = New RadioButton With {.Text = "按日期", .Location = New Point(12, 56), .Size = New Size(80, 20)}
         Me.lblDate = New Label With {.Text = "从", .Location = New Point(10, 22), .Size = New Size(20, 20)}
-        Me.dtpBegin = New DateTimePicker With {.Location = New Point(32, 18), .Size = New Size(130, 21)}
-        Me.lblD = New Label With {.Text = "至", .Location = New Point(172, 22), .Size = New Size(20, 20)}
-        Me.dtpEnd = New DateTimePicker With {.Location = New Point(194, 18), .Size = New Size(130, 21)}
-        Me.GroupBox1 = New GroupBox With {.Text = "日期范围", .Location = New Point(100, 28), .Size = New Size(340, 50)}
+        ' The Load sets the pickers' Text from a Date, which Mono parses exactly in the picker's format.
+        Dim g As Globalization.DateTimeFormatInfo = Globalization.CultureInfo.CurrentCulture.DateTimeFormat
+        Me.dtpBegin = New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = g.ShortDatePattern & " " & g.LongTimePattern, .Location = New Point(32, 18), .Size = New Size(150, 21)}
+        Me.lblD = New Label With {.Text = "至", .Location = New Point(190, 22), .Size = New Size(20, 20)}
+        Me.dtpEnd = New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = g.ShortDatePattern & " " & g.LongTimePattern, .Location = New Point(212, 18), .Size = New Size(150, 21)}
+        Me.GroupBox1 = New GroupBox With {.Text = "日期范围", .Location = New Point(100, 28), .Size = New Size(372, 50)}
         Me.GroupBox1.Controls.AddRange(New Control() {Me.lblDate, Me.dtpBegin, Me.lblD, Me.dtpEnd})
         Me.tsmSHDD = New ToolStripMenuItem With {.Text = "审核定单"}
         Me.tsmCKMX = New ToolStripMenuItem With {.Text = "查看明细"}

@@ -33,21 +33,23 @@ Partial Class FrmYBB
     Friend WithEvents btnPrint As System.Windows.Forms.Button
 
     Private Sub InitializeComponent()
+        ' The Load sets the pickers' Text from a Date, which Mono parses exactly in the picker's format.
+        Dim g As Globalization.DateTimeFormatInfo = Globalization.CultureInfo.CurrentCulture.DateTimeFormat
         Me.lblTime = New Label With {.Text = "日期", .Location = New Point(8, 12), .Size = New Size(34, 20)}
-        Me.dtpBegin = New DateTimePicker With {.Location = New Point(44, 9), .Size = New Size(120, 21)}
-        Me.Label2 = New Label With {.Text = "至", .Location = New Point(168, 12), .Size = New Size(20, 20)}
-        Me.dtpEnd = New DateTimePicker With {.Location = New Point(190, 9), .Size = New Size(120, 21)}
-        Me.Label1 = New Label With {.Text = "类别", .Location = New Point(318, 12), .Size = New Size(34, 20)}
-        Me.cboLB = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(354, 9), .Size = New Size(90, 21)}
+        Me.dtpBegin = New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = g.ShortDatePattern & " " & g.LongTimePattern, .Location = New Point(44, 9), .Size = New Size(150, 21)}
+        Me.Label2 = New Label With {.Text = "至", .Location = New Point(198, 12), .Size = New Size(20, 20)}
+        Me.dtpEnd = New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = g.ShortDatePattern & " " & g.LongTimePattern, .Location = New Point(220, 9), .Size = New Size(150, 21)}
+        Me.Label1 = New Label With {.Text = "类别", .Location = New Point(378, 12), .Size = New Size(34, 20)}
+        Me.cboLB = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(414, 9), .Size = New Size(90, 21)}
         Me.cboLB.Items.Add("全部")
-        Me.chkCJ = New CheckBox With {.Text = "车间", .Location = New Point(454, 10), .Size = New Size(52, 20)}
-        Me.cboCJ = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(508, 9), .Size = New Size(100, 21)}
-        Me.btnQuit = New Button With {.Text = "退出", .Location = New Point(618, 7), .Size = New Size(60, 25)}
+        Me.chkCJ = New CheckBox With {.Text = "车间", .Location = New Point(514, 10), .Size = New Size(52, 20)}
+        Me.cboCJ = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(568, 9), .Size = New Size(100, 21)}
+        Me.btnQuit = New Button With {.Text = "退出", .Location = New Point(678, 7), .Size = New Size(60, 25)}
         Me.Panel1 = New Panel With {.Dock = DockStyle.Top, .Height = 40}
         Me.Panel1.Controls.AddRange(New Control() {Me.lblTime, Me.dtpBegin, Me.Label2, Me.dtpEnd, Me.Label1, Me.cboLB, Me.chkCJ, Me.cboCJ, Me.btnQuit})
         Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
         Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.Panel1})
-        Me.ClientSize = New Size(700, 440)
+        Me.ClientSize = New Size(760, 440)
         Me.Text = "月报表"
     End Sub
 End Class
