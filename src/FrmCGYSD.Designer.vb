@@ -81,9 +81,9 @@ Partial Class FrmCGYSD
         Me.Label2 = New Label With {.Text = "单号", .Location = New Point(84, 9), .Size = New Size(34, 20)}
         Me.txtDDH = New TextBox With {.Location = New Point(120, 6), .Size = New Size(110, 21)}
         Me.lblDate = New Label With {.Text = "从", .Location = New Point(10, 22), .Size = New Size(20, 20)}
-        Me.dtpBegin = New DateTimePicker With {.Location = New Point(32, 18), .Size = New Size(130, 21)}
+        Me.dtpBegin = New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(32, 18), .Size = New Size(130, 21)}
         Me.lblD = New Label With {.Text = "至", .Location = New Point(172, 22), .Size = New Size(20, 20)}
-        Me.dtpEnd = New DateTimePicker With {.Location = New Point(194, 18), .Size = New Size(130, 21)}
+        Me.dtpEnd = New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(194, 18), .Size = New Size(130, 21)}
         Me.GroupBox1 = New GroupBox With {.Text = "日期范围", .Location = New Point(240, 2), .Size = New Size(334, 54)}
         Me.GroupBox1.Controls.AddRange(New Control() {Me.lblDate, Me.dtpBegin, Me.lblD, Me.dtpEnd})
         Me.Label1 = New Label With {.Text = "状态", .Location = New Point(584, 9), .Size = New Size(34, 20)}

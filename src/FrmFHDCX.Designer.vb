@@ -50,9 +50,9 @@ Partial Class FrmFHDCX
         Me.txtDDH = New TextBox With {.Location = New Point(84, 31), .Size = New Size(120, 21)}
         Me.rdbDate = New RadioButton With {.Text = "按日期", .Location = New Point(12, 58), .Size = New Size(70, 20)}
         Me.lblDate = New Label With {.Text = "从", .Location = New Point(10, 22), .Size = New Size(20, 20)}
-        Me.dtpBegin = New DateTimePicker With {.Location = New Point(32, 18), .Size = New Size(130, 21)}
+        Me.dtpBegin = New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(32, 18), .Size = New Size(130, 21)}
         Me.lblD = New Label With {.Text = "至", .Location = New Point(172, 22), .Size = New Size(20, 20)}
-        Me.dtpEnd = New DateTimePicker With {.Location = New Point(194, 18), .Size = New Size(130, 21)}
+        Me.dtpEnd = New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(194, 18), .Size = New Size(130, 21)}
         Me.GroupBox1 = New GroupBox With {.Text = "日期范围", .Location = New Point(220, 28), .Size = New Size(340, 50)}
         Me.GroupBox1.Controls.AddRange(New Control() {Me.lblDate, Me.dtpBegin, Me.lblD, Me.dtpEnd})
         Me.tsmCKMX = New ToolStripMenuItem With {.Text = "查看明细"}
@@ -62,8 +62,8 @@ Partial Class FrmFHDCX
         Me.cmsInfo.Items.AddRange(New ToolStripItem() {Me.tsmCKMX, Me.tsmBD, Me.csmFHSH})
         Me.dgvInfo = New DataGridView With {.ContextMenuStrip = Me.cmsInfo, .Location = New Point(0, 84), .Size = New Size(760, 200), .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
         Me.dgvMX = New DataGridView With {.Location = New Point(0, 290), .Size = New Size(760, 190), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
-        Me.Controls.AddRange(New Control() {Me.dgvMX, Me.dgvInfo, Me.GroupBox1, Me.rdbDate, Me.txtDDH, Me.rdbID, Me.ToolStrip1})
         Me.ClientSize = New Size(760, 480)
+        Me.Controls.AddRange(New Control() {Me.dgvMX, Me.dgvInfo, Me.GroupBox1, Me.rdbDate, Me.txtDDH, Me.rdbID, Me.ToolStrip1})
         Me.Text = "发货单查询"
     End Sub
 End Class

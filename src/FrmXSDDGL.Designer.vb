@@ -76,8 +76,8 @@ Partial Class FrmXSDDGL
         Me.tslJE = New ToolStripStatusLabel With {.Text = "金额："}
         Me.StatusStrip2 = New StatusStrip
         Me.StatusStrip2.Items.AddRange(New ToolStripItem() {Me.tslSL, Me.tslJE})
-        Me.Controls.AddRange(New Control() {Me.dgvMX, Me.dgvInfo, Me.GroupBox1, Me.rdbDate, Me.rdbID, Me.StatusStrip2, Me.ToolStrip1})
         Me.ClientSize = New Size(760, 480)
+        Me.Controls.AddRange(New Control() {Me.dgvMX, Me.dgvInfo, Me.GroupBox1, Me.rdbDate, Me.rdbID, Me.StatusStrip2, Me.ToolStrip1})
         Me.Text = "销售订单管理"
         Me.rdbID.Checked = True
     End Sub
