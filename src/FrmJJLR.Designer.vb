@@ -75,7 +75,7 @@ Partial Class FrmJJLR
         Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbSave, Me.tsbEdit, Me.tsbPrint, Me.tsbDel, Me.tsbClose})
         Me.Panel1 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Top, .Height = 150}
         Me.Label7 = New System.Windows.Forms.Label With {.Text = "日期", .Location = New Point(10, 11), .AutoSize = True}
-        Me.dtpDate = New System.Windows.Forms.DateTimePicker With {.Location = New Point(80, 8), .Size = New Size(130, 21)}
+        Me.dtpDate = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(80, 8), .Size = New Size(130, 21)}
         Me.Label1 = New System.Windows.Forms.Label With {.Text = "人员", .Location = New Point(230, 11), .AutoSize = True}
         Me.txtRY = New System.Windows.Forms.TextBox With {.Location = New Point(300, 8), .Size = New Size(130, 21)}
         Me.Label2 = New System.Windows.Forms.Label With {.Text = "产品", .Location = New Point(450, 11), .AutoSize = True}

@@ -23,9 +23,9 @@ Partial Class FrmJSCX
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
         Me.lblTime = New System.Windows.Forms.Label With {.Text = "日期", .Location = New Point(10, 22), .AutoSize = True}
-        Me.dtpBegin = New System.Windows.Forms.DateTimePicker With {.Location = New Point(50, 18), .Size = New Size(130, 21)}
+        Me.dtpBegin = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(50, 18), .Size = New Size(130, 21)}
         Me.Label2 = New System.Windows.Forms.Label With {.Text = "至", .Location = New Point(190, 22), .AutoSize = True}
-        Me.dtpEnd = New System.Windows.Forms.DateTimePicker With {.Location = New Point(215, 18), .Size = New Size(130, 21)}
+        Me.dtpEnd = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(215, 18), .Size = New Size(130, 21)}
         Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(370, 17)}
         Me.GroupBox1.Controls.AddRange(New Control() {Me.lblTime, Me.dtpBegin, Me.Label2, Me.dtpEnd, Me.btnQuit})
         Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill}
