@@ -30,7 +30,7 @@ Partial Class FrmGRMX
     Friend WithEvents btnHBCX As System.Windows.Forms.Button
 
     Private Sub InitializeComponent()
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.dgvRY = New System.Windows.Forms.DataGridView With {.Visible = False}
         Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
         Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(10, 17)}

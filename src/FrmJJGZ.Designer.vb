@@ -23,7 +23,7 @@ Partial Class FrmJJGZ
     Friend WithEvents btnPrint As System.Windows.Forms.Button
 
     Private Sub InitializeComponent()
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
         Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(10, 17)}
         Me.GroupBox1.Controls.AddRange(New Control() {Me.btnQuit})

@@ -40,7 +40,7 @@ Partial Class FrmJSLR
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
 
     Private Sub InitializeComponent()
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.dgvRY = New System.Windows.Forms.DataGridView With {.Visible = False}
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}

@@ -43,7 +43,7 @@ Partial Class FrmKJLR
     Friend WithEvents Label5 As System.Windows.Forms.Label
 
     Private Sub InitializeComponent()
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.dgvCP = New System.Windows.Forms.DataGridView With {.Visible = False}
         Me.cboRY_C = New System.Windows.Forms.ComboBox With {.Visible = False}
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip

@@ -30,7 +30,7 @@ Partial Class FrmQTGZ
     Friend WithEvents dgvXM As System.Windows.Forms.DataGridView
 
     Private Sub InitializeComponent()
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.dgvRY = New System.Windows.Forms.DataGridView With {.Visible = False}
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
