@@ -68,4 +68,46 @@ Partial Class FrmRYSZ
     Friend WithEvents txtMobile As System.Windows.Forms.TextBox
     Friend WithEvents cboHY As System.Windows.Forms.ComboBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents tsCZ As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+
+    Private Sub InitializeComponent()
+        Me.tsbAdd = New ToolStripButton With {.Text = "增加"}
+        Me.tsbEdit = New ToolStripButton With {.Text = "修改"}
+        Me.tsbDel = New ToolStripButton With {.Text = "删除"}
+        Me.tsCZ = New ToolStripDropDownButton With {.Text = "具体操作"}
+        Me.tsCZ.DropDownItems.Add("自定义查找")
+        Me.tsCZ.DropDownItems.Add("自定义查询")
+        Me.ToolStripLabel1 = New ToolStripLabel With {.Text = "查找:", .Visible = False}
+        Me.tstFind = New ToolStripTextBox With {.Visible = False}
+        Me.tsbFind = New ToolStripButton With {.Text = "快速查找"}
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1 = New ToolStrip
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbAdd, Me.tsbEdit, Me.tsbDel, Me.tsCZ, Me.ToolStripLabel1, Me.tstFind, Me.tsbFind, Me.tsbClose})
+        Me.TreeView1 = New TreeView With {.Dock = DockStyle.Left, .Width = 180}
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.lblID = New Label With {.Text = "编码", .Location = New Point(10, 25), .AutoSize = True}
+        Me.txtBM = New TextBox With {.ReadOnly = True, .Location = New Point(50, 22), .Width = 100}
+        Me.lblName = New Label With {.Text = "姓名", .Location = New Point(170, 25), .AutoSize = True}
+        Me.txtXM = New TextBox With {.ReadOnly = True, .Location = New Point(210, 22), .Width = 100}
+        Me.lblPY = New Label With {.Text = "拼音", .Location = New Point(330, 25), .AutoSize = True}
+        Me.txtPY = New TextBox With {.ReadOnly = True, .Location = New Point(370, 22), .Width = 100}
+        Me.Label4 = New Label With {.Text = "条码", .Location = New Point(490, 25), .AutoSize = True}
+        Me.txtBarcode = New TextBox With {.ReadOnly = True, .Location = New Point(530, 22), .Width = 120}
+        Me.Label2 = New Label With {.Text = "部门", .Location = New Point(10, 25), .AutoSize = True}
+        Me.cboBM = New ComboBox With {.Location = New Point(50, 22), .Width = 120}
+        Me.Label1 = New Label With {.Text = "岗位", .Location = New Point(190, 25), .AutoSize = True}
+        Me.cboRYGW = New ComboBox With {.Location = New Point(230, 22), .Width = 120}
+        Me.Label13 = New Label With {.Text = "婚姻", .Location = New Point(370, 25), .AutoSize = True}
+        Me.cboHY = New ComboBox With {.Location = New Point(410, 22), .Width = 100}
+        Me.GroupBox1 = New GroupBox With {.Enabled = False, .Location = New Point(10, 52), .Size = New Size(530, 58)}
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.Label2, Me.cboBM, Me.Label1, Me.cboRYGW, Me.Label13, Me.cboHY})
+        Me.btnSave = New Button With {.Text = "保存", .Enabled = False, .Location = New Point(560, 70)}
+        Me.btnClose = New Button With {.Text = "取消", .Enabled = False, .Location = New Point(650, 70)}
+        Me.GroupBox2 = New GroupBox With {.Text = "人员信息", .Dock = DockStyle.Bottom, .Height = 120}
+        Me.GroupBox2.Controls.AddRange(New Control() {Me.lblID, Me.txtBM, Me.lblName, Me.txtXM, Me.lblPY, Me.txtPY, Me.Label4, Me.txtBarcode, Me.GroupBox1, Me.btnSave, Me.btnClose})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.TreeView1, Me.GroupBox2, Me.ToolStrip1})
+        Me.ClientSize = New Size(800, 520)
+        Me.Text = "人员设置"
+    End Sub
 End Class

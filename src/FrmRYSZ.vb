@@ -37,6 +37,7 @@ Public Class FrmRYSZ
         DT = DB.GetDataTable(mysql)
         DV = DB.GetDataView(mysql)
         DV1 = DB.GetDataView(mysql)
+        Call LoadTree()
         ' DV starts limited to rows whose 状态 is 'L'.
         DV.RowFilter = "状态='L'"
         Call dgvStyle1(dgvInfo)
@@ -52,7 +53,7 @@ Public Class FrmRYSZ
     End Sub
 
     '具体操作
-    Private Sub tsCZ_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub tsCZ_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsCZ.DropDownItemClicked
         ' Dispatch is by item caption, so renaming an item changes its branch. Any other item
         ' replaces the form's DB with a new instance before opening FrmZDY.
         Select Case e.ClickedItem.Text
@@ -69,7 +70,7 @@ Public Class FrmRYSZ
 
     End Sub
     '单击员工姓名,把该员工的信息显示在人员信息中
-    Private Sub TreeView1_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
+    Private Sub TreeView1_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
         If e.Node.Text <> "" Then
             Dim ff As String
             Dim gg As Integer
@@ -101,7 +102,7 @@ Public Class FrmRYSZ
             End If
         End If
     End Sub
-    Private Sub dgvInfo_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvInfo_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvInfo.SelectionChanged
         If dgvInfo.SelectedRows.Count > 0 Then
             ' Only the first selected row is used; cells 0 and 2 hold the ID and the name.
             Dim Drw As DataGridViewRow = dgvInfo.SelectedRows(0)
@@ -181,18 +182,93 @@ Public Class FrmRYSZ
     End Sub
 
     Private Sub AddRec()
-        ' TODO: gaps/B.md
+        txtBM.Text = "" : txtXM.Text = "" : txtPY.Text = "" : txtBarcode.Text = ""
+        cboBM.SelectedIndex = -1 : cboRYGW.SelectedIndex = -1 : cboHY.SelectedIndex = -1
+        AddNew = True
+        Call EditMode()
+        txtBM.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Enters edit mode: the inverse of btnClose_Click.
+    ''' </summary>
+    Private Sub EditMode()
+        txtBM.ReadOnly = False
+        txtXM.ReadOnly = False
+        txtPY.ReadOnly = False
+        txtBarcode.ReadOnly = False
+        btnSave.Enabled = True
+        btnClose.Enabled = True
+        GroupBox1.Enabled = True
+        ToolStrip1.Enabled = False
     End Sub
 
     Private Sub Editrec()
-        ' TODO: gaps/B.md
+        If Dqduxh = "未选中" Then
+            MsgBox("请先选择员工！")
+            Exit Sub
+        End If
+        DV1.RowFilter = "ID=" & Dqduxh
+        Dim drv As DataRowView = DV1(0)
+        txtBM.Text = drv("编码").ToString
+        txtXM.Text = drv("名称").ToString
+        txtPY.Text = drv("拼音").ToString
+        txtBarcode.Text = drv("条码").ToString
+        cboBM.SelectedValue = drv("职位部门ID")
+        cboRYGW.Text = drv("岗位").ToString
+        cboHY.Text = drv("婚姻").ToString
+        AddNew = False
+        Call EditMode()
     End Sub
 
     Private Sub DelRec()
-        ' TODO: gaps/B.md
+        If Dqduxh = "未选中" Then
+            MsgBox("请先选择员工！")
+            Exit Sub
+        End If
+        If MsgBox("确定删除员工" & RYDR.strYGXM & "吗？", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            SQLHelper.ExecuteNonQuery("delete from 员工信息表 where ID=@id", New SqlParameter("@id", Dqduxh))
+            Dqduxh = "未选中"
+            RYDR.strBH = ""
+            RYDR.strYGXM = ""
+            Call RefreshData()
+        End If
     End Sub
 
+    ''' <summary>
+    ''' 1 inserts a new employee, 2 updates the one in Dqduxh.
+    ''' </summary>
     Private Sub SaveData(ByVal intFlag As Integer)
-        ' TODO: gaps/B.md
+        Dim ps As New List(Of SqlParameter) From {New SqlParameter("@bm", txtBM.Text), New SqlParameter("@mc", txtXM.Text), New SqlParameter("@py", txtPY.Text), _
+            New SqlParameter("@tm", txtBarcode.Text), New SqlParameter("@hy", cboHY.Text), New SqlParameter("@gw", cboRYGW.Text), New SqlParameter("@bmid", If(cboBM.SelectedValue, DBNull.Value))}
+        If intFlag = 1 Then
+            SQLHelper.ExecuteNonQuery("insert into 员工信息表 (ID,编码,名称,拼音,条码,婚姻,岗位,职位部门ID,状态) select coalesce(max(ID),0)+1,@bm,@mc,@py,@tm,@hy,@gw,@bmid,'L' from 员工信息表", ps.ToArray)
+        Else
+            ps.Add(New SqlParameter("@id", Dqduxh))
+            SQLHelper.ExecuteNonQuery("update 员工信息表 set 编码=@bm,名称=@mc,拼音=@py,条码=@tm,婚姻=@hy,岗位=@gw,职位部门ID=@bmid where ID=@id", ps.ToArray)
+        End If
+        Call RefreshData()
+        Call btnClose_Click(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Refills the bound table in place, so BindAColumn's column keeps its place.
+    ''' </summary>
+    Private Sub RefreshData()
+        Dim dtGrid As DataTable = CType(dgvInfo.DataSource, DataTable)
+        dtGrid.Clear()
+        dtGrid.Merge(DB.GetDataTable(mysql))
+        DT = DB.GetDataTable(mysql)
+        DV = DB.GetDataView(mysql)
+        DV.RowFilter = "状态='L'"
+        DV1 = DB.GetDataView(mysql)
+        Call LoadTree()
+    End Sub
+
+    Private Sub LoadTree()
+        TreeView1.Nodes.Clear()
+        For Each dr As DataRow In DT.Rows
+            TreeView1.Nodes.Add("[" & dr("编码").ToString & "]" & dr("名称").ToString)
+        Next
     End Sub
 End Class
