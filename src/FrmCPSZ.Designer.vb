@@ -56,4 +56,31 @@ Partial Class FrmCPSZ
     Friend WithEvents txtRZ As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+
+    Private Sub InitializeComponent()
+        Me.tsbEdit = New ToolStripButton With {.Text = "修改"}
+        Me.tsbBrush = New ToolStripButton With {.Text = "刷新"}
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1 = New ToolStrip
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbEdit, Me.tsbBrush, Me.tsbClose})
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.lblID = New Label With {.Text = "编码", .Location = New Point(10, 25), .AutoSize = True}
+        Me.txtBM = New TextBox With {.Location = New Point(50, 22), .Width = 100}
+        Me.lblName = New Label With {.Text = "名称", .Location = New Point(170, 25), .AutoSize = True}
+        Me.txtMC = New TextBox With {.Location = New Point(210, 22), .Width = 140}
+        Me.lblPY = New Label With {.Text = "拼音", .Location = New Point(370, 25), .AutoSize = True}
+        Me.txtPY = New TextBox With {.Location = New Point(410, 22), .Width = 100}
+        Me.Label1 = New Label With {.Text = "规格", .Location = New Point(10, 57), .AutoSize = True}
+        Me.txtGG = New TextBox With {.Location = New Point(50, 54), .Width = 100}
+        Me.Label7 = New Label With {.Text = "单位", .Location = New Point(170, 57), .AutoSize = True}
+        Me.cboDW = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDown, .Location = New Point(210, 54), .Width = 80}
+        Me.Label8 = New Label With {.Text = "单价", .Location = New Point(370, 57), .AutoSize = True}
+        Me.txtDJ = New TextBox With {.Location = New Point(410, 54), .Width = 100}
+        Me.btnSave = New Button With {.Text = "保存", .Location = New Point(540, 52)}
+        Me.gbInfo = New GroupBox With {.Text = "产品信息", .Dock = DockStyle.Bottom, .Height = 90}
+        Me.gbInfo.Controls.AddRange(New Control() {Me.lblID, Me.txtBM, Me.lblName, Me.txtMC, Me.lblPY, Me.txtPY, Me.Label1, Me.txtGG, Me.Label7, Me.cboDW, Me.Label8, Me.txtDJ, Me.btnSave})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.gbInfo, Me.ToolStrip1})
+        Me.ClientSize = New Size(720, 450)
+        Me.Text = "产品设置"
+    End Sub
 End Class
