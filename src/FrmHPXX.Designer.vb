@@ -66,4 +66,32 @@ Partial Class FrmHPXX
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents txtRZ As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btnQuitYD As System.Windows.Forms.Button
+
+    Private Sub InitializeComponent()
+        Me.tsbEdit = New ToolStripButton With {.Text = "修改"}
+        Me.Tools = New ToolStrip
+        Me.Tools.Items.Add(Me.tsbEdit)
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.btnClose = New Button With {.Text = "关闭", .Dock = DockStyle.Bottom}
+        Me.Label2 = New Label With {.Text = "编码", .Location = New Point(10, 25), .AutoSize = True}
+        Me.txtBM = New TextBox With {.Location = New Point(50, 22), .Width = 100}
+        Me.Label3 = New Label With {.Text = "名称", .Location = New Point(170, 25), .AutoSize = True}
+        Me.txtName = New TextBox With {.Location = New Point(210, 22), .Width = 140}
+        Me.Label9 = New Label With {.Text = "拼音", .Location = New Point(370, 25), .AutoSize = True}
+        Me.txtPY = New TextBox With {.Location = New Point(410, 22), .Width = 100}
+        Me.Label7 = New Label With {.Text = "规格", .Location = New Point(10, 57), .AutoSize = True}
+        Me.txtGG = New TextBox With {.Location = New Point(50, 54), .Width = 100}
+        Me.Label4 = New Label With {.Text = "单位", .Location = New Point(170, 57), .AutoSize = True}
+        Me.cboDW = New ComboBox With {.Location = New Point(210, 54), .Width = 80}
+        Me.GroupBox5 = New GroupBox With {.Text = "货品信息", .Location = New Point(10, 15), .Size = New Size(530, 90)}
+        Me.GroupBox5.Controls.AddRange(New Control() {Me.Label2, Me.txtBM, Me.Label3, Me.txtName, Me.Label9, Me.txtPY, Me.Label7, Me.txtGG, Me.Label4, Me.cboDW})
+        Me.btnSave = New Button With {.Text = "保存", .Location = New Point(560, 30)}
+        Me.btnQuitYD = New Button With {.Text = "取消", .Location = New Point(560, 70)}
+        Me.grpYD = New GroupBox With {.Dock = DockStyle.Bottom, .Height = 115, .Visible = False}
+        Me.grpYD.Controls.AddRange(New Control() {Me.GroupBox5, Me.btnSave, Me.btnQuitYD})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.grpYD, Me.btnClose, Me.Tools})
+        Me.ClientSize = New Size(700, 450)
+        Me.Text = "货品信息"
+    End Sub
 End Class

@@ -78,4 +78,35 @@ Partial Class FrmWLDW
     Friend WithEvents tstPY As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents tsbFind As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+
+    Private Sub InitializeComponent()
+        Me.tsbEdit = New ToolStripButton With {.Text = "修改"}
+        Me.ToolStripLabel1 = New ToolStripLabel With {.Text = "拼音:"}
+        Me.tstPY = New ToolStripTextBox
+        Me.tsbFind = New ToolStripButton With {.Text = "查找"}
+        Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
+        Me.ToolStrip1 = New ToolStrip
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbEdit, Me.ToolStripLabel1, Me.tstPY, Me.tsbFind, Me.tsbClose})
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.lblID = New Label With {.Text = "编号", .Location = New Point(10, 13), .AutoSize = True}
+        Me.txtDWBH = New TextBox With {.Location = New Point(60, 10), .Width = 100}
+        Me.lblName = New Label With {.Text = "名称", .Location = New Point(180, 13), .AutoSize = True}
+        Me.txtDWCM = New TextBox With {.Location = New Point(230, 10), .Width = 160}
+        Me.lblPY = New Label With {.Text = "拼音", .Location = New Point(410, 13), .AutoSize = True}
+        Me.txtPY = New TextBox With {.Location = New Point(460, 10), .Width = 100}
+        Me.Label2 = New Label With {.Text = "类型", .Location = New Point(10, 45), .AutoSize = True}
+        Me.cboLX = New ComboBox With {.Location = New Point(60, 42), .Width = 100}
+        Me.cboLX.Items.AddRange(New Object() {"客户", "供应商"})
+        Me.Label5 = New Label With {.Text = "联系人", .Location = New Point(180, 45), .AutoSize = True}
+        Me.txtLXR = New TextBox With {.Location = New Point(230, 42), .Width = 100}
+        Me.lblTel = New Label With {.Text = "电话", .Location = New Point(410, 45), .AutoSize = True}
+        Me.txtTel = New TextBox With {.Location = New Point(460, 42), .Width = 100}
+        Me.btnSave = New Button With {.Text = "保存", .Location = New Point(590, 8)}
+        Me.btnClose = New Button With {.Text = "关闭", .Location = New Point(590, 40)}
+        Me.Panel1 = New Panel With {.Dock = DockStyle.Bottom, .Height = 75}
+        Me.Panel1.Controls.AddRange(New Control() {Me.lblID, Me.txtDWBH, Me.lblName, Me.txtDWCM, Me.lblPY, Me.txtPY, Me.Label2, Me.cboLX, Me.Label5, Me.txtLXR, Me.lblTel, Me.txtTel, Me.btnSave, Me.btnClose})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.Panel1, Me.ToolStrip1})
+        Me.ClientSize = New Size(700, 450)
+        Me.Text = "往来单位"
+    End Sub
 End Class
