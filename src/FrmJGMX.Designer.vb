@@ -27,4 +27,28 @@ Partial Class FrmJGMX
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents cboLB As System.Windows.Forms.ComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
+
+    Private Sub InitializeComponent()
+        Me.tsbEdit = New ToolStripButton With {.Text = "修改"}
+        Me.ToolStrip1 = New ToolStrip
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbEdit})
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.lblID = New Label With {.Text = "编码", .Location = New Point(10, 25), .AutoSize = True}
+        Me.txtBM = New TextBox With {.Location = New Point(50, 22), .Width = 100}
+        Me.lblName = New Label With {.Text = "名称", .Location = New Point(170, 25), .AutoSize = True}
+        Me.txtMC = New TextBox With {.Location = New Point(210, 22), .Width = 120}
+        Me.lblPY = New Label With {.Text = "拼音", .Location = New Point(350, 25), .AutoSize = True}
+        Me.txtPY = New TextBox With {.Location = New Point(390, 22), .Width = 100}
+        Me.Label2 = New Label With {.Text = "价格", .Location = New Point(10, 57), .AutoSize = True}
+        Me.txtJG = New TextBox With {.Location = New Point(50, 54), .Width = 100}
+        Me.Label3 = New Label With {.Text = "类别", .Location = New Point(170, 57), .AutoSize = True}
+        Me.cboLB = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDown, .Location = New Point(210, 54), .Width = 120}
+        Me.btnSave = New Button With {.Text = "保存", .Location = New Point(510, 20)}
+        Me.btnClose = New Button With {.Text = "关闭", .Location = New Point(595, 20)}
+        Me.gbInfo = New GroupBox With {.Text = "价格明细", .Dock = DockStyle.Bottom, .Height = 90}
+        Me.gbInfo.Controls.AddRange(New Control() {Me.lblID, Me.txtBM, Me.lblName, Me.txtMC, Me.lblPY, Me.txtPY, Me.btnSave, Me.btnClose, Me.Label2, Me.txtJG, Me.Label3, Me.cboLB})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.gbInfo, Me.ToolStrip1})
+        Me.ClientSize = New Size(700, 420)
+        Me.Text = "价格明细"
+    End Sub
 End Class
