@@ -83,4 +83,43 @@ Partial Class FrmCPGX
     Friend WithEvents tsmAdd_SXBCP As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmAdd_CP As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmAdd_CCBCP As System.Windows.Forms.ToolStripMenuItem
+
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.tsmClose_CP = New ToolStripMenuItem With {.Text = "选定产品"}
+        Me.cmsCP = New ContextMenuStrip(Me.components)
+        Me.cmsCP.Items.Add(Me.tsmClose_CP)
+        Me.dgvCP = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False, .ContextMenuStrip = Me.cmsCP}
+        Me.grbCP = New GroupBox With {.Text = "产品", .Dock = DockStyle.Left, .Width = 260}
+        Me.grbCP.Controls.Add(Me.dgvCP)
+        Me.dgvGX = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
+        Me.grbGX = New GroupBox With {.Text = "工序", .Dock = DockStyle.Top, .Height = 120}
+        Me.grbGX.Controls.Add(Me.dgvGX)
+        Me.tsmDel_ycl = New ToolStripMenuItem With {.Text = "删除"}
+        Me.cmsYCL = New ContextMenuStrip(Me.components)
+        Me.cmsYCL.Items.Add(Me.tsmDel_ycl)
+        Me.dgvYCL_SX = New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .ContextMenuStrip = Me.cmsYCL}
+        Me.grbYL = New GroupBox With {.Text = "原材料", .Dock = DockStyle.Top, .Height = 120}
+        Me.grbYL.Controls.Add(Me.dgvYCL_SX)
+        Me.tsmDel_SXBCP = New ToolStripMenuItem With {.Text = "删除"}
+        Me.cmsBCP_SX = New ContextMenuStrip(Me.components)
+        Me.cmsBCP_SX.Items.Add(Me.tsmDel_SXBCP)
+        Me.dgvBCP_SX = New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .ContextMenuStrip = Me.cmsBCP_SX}
+        Me.grbBCP = New GroupBox With {.Text = "投入半成品", .Dock = DockStyle.Top, .Height = 120}
+        Me.grbBCP.Controls.Add(Me.dgvBCP_SX)
+        Me.tsmDel_CCBCP = New ToolStripMenuItem With {.Text = "删除"}
+        Me.cmsBCP_CC = New ContextMenuStrip(Me.components)
+        Me.cmsBCP_CC.Items.Add(Me.tsmDel_CCBCP)
+        Me.dgvBCP_CC = New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .ContextMenuStrip = Me.cmsBCP_CC}
+        Me.grbCCBCP = New GroupBox With {.Text = "产出半成品", .Dock = DockStyle.Fill}
+        Me.grbCCBCP.Controls.Add(Me.dgvBCP_CC)
+        Me.pnlGL = New Panel With {.Dock = DockStyle.Fill}
+        Me.pnlGL.Controls.AddRange(New Control() {Me.grbCCBCP, Me.grbBCP, Me.grbYL})
+        Me.btnClose = New Button With {.Text = "关闭", .Location = New Point(10, 15)}
+        Me.GroupBox1 = New GroupBox With {.Dock = DockStyle.Bottom, .Height = 50}
+        Me.GroupBox1.Controls.Add(Me.btnClose)
+        Me.Controls.AddRange(New Control() {Me.pnlGL, Me.grbGX, Me.grbCP, Me.GroupBox1})
+        Me.ClientSize = New Size(900, 600)
+        Me.Text = "产品工序"
+    End Sub
 End Class

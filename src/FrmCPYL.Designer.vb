@@ -39,4 +39,21 @@ Partial Class FrmCPYL
     Friend WithEvents Splitter2 As System.Windows.Forms.Splitter
     Friend WithEvents cboBZ_C As System.Windows.Forms.ComboBox
 
+    Private Sub InitializeComponent()
+        Me.dgvCP = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
+        Me.grbCP = New GroupBox With {.Text = "产品", .Dock = DockStyle.Left, .Width = 200}
+        Me.grbCP.Controls.Add(Me.dgvCP)
+        Me.dgvYL = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
+        Me.grbGX = New GroupBox With {.Text = "原料", .Dock = DockStyle.Left, .Width = 200}
+        Me.grbGX.Controls.Add(Me.dgvYL)
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.grbInfo = New GroupBox With {.Text = "产品原料", .Dock = DockStyle.Fill}
+        Me.grbInfo.Controls.Add(Me.dgvInfo)
+        Me.btnClose = New Button With {.Text = "关闭", .Location = New Point(10, 15)}
+        Me.GroupBox1 = New GroupBox With {.Dock = DockStyle.Bottom, .Height = 50}
+        Me.GroupBox1.Controls.Add(Me.btnClose)
+        Me.Controls.AddRange(New Control() {Me.grbInfo, Me.grbGX, Me.grbCP, Me.GroupBox1})
+        Me.ClientSize = New Size(860, 480)
+        Me.Text = "产品原料"
+    End Sub
 End Class

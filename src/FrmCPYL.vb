@@ -14,7 +14,12 @@ Public Class FrmCPYL
         dgvNo(dgvCP, e)
     End Sub
 
-    Private Sub dgvYL_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs)
+    Private Sub FrmCPYL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        MyDV = MyDB.GetDataView("select * from 产品原料表 order by 产品编码")
+        dgvInfo.DataSource = MyDV
+    End Sub
+
+    Private Sub dgvYL_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvYL.RowPostPaint
         dgvNo(dgvYL, e)
     End Sub
 
