@@ -80,12 +80,13 @@ Partial Class FrmRYSZ
         Me.tsCZ.DropDownItems.Add("自定义查询")
         Me.ToolStripLabel1 = New ToolStripLabel With {.Text = "查找:", .Visible = False}
         Me.tstFind = New ToolStripTextBox With {.Visible = False}
+        Me.tstFind.TextBox.MinimumSize = New Size(100, 0)
         Me.tsbFind = New ToolStripButton With {.Text = "快速查找"}
         Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
         Me.ToolStrip1 = New ToolStrip
         Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.tsbAdd, Me.tsbEdit, Me.tsbDel, Me.tsCZ, Me.ToolStripLabel1, Me.tstFind, Me.tsbFind, Me.tsbClose})
         Me.TreeView1 = New TreeView With {.Dock = DockStyle.Left, .Width = 180}
-        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False, .ColumnHeadersHeight = 32}
         Me.lblID = New Label With {.Text = "编码", .Location = New Point(10, 25), .AutoSize = True}
         Me.txtBM = New TextBox With {.ReadOnly = True, .Location = New Point(50, 22), .Width = 100}
         Me.lblName = New Label With {.Text = "姓名", .Location = New Point(170, 25), .AutoSize = True}

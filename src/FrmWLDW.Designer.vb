@@ -83,6 +83,7 @@ Partial Class FrmWLDW
         Me.tsbEdit = New ToolStripButton With {.Text = "修改"}
         Me.ToolStripLabel1 = New ToolStripLabel With {.Text = "拼音:"}
         Me.tstPY = New ToolStripTextBox
+        Me.tstPY.TextBox.MinimumSize = New Size(100, 0)
         Me.tsbFind = New ToolStripButton With {.Text = "查找"}
         Me.tsbClose = New ToolStripButton With {.Text = "关闭"}
         Me.ToolStrip1 = New ToolStrip
