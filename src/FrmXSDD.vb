@@ -9,7 +9,7 @@ Partial Public Class FrmXSDD
     Private strBM As String '暂存部门编号
     Private strBH As String '暂存单据编号
 
-    Private Sub FrmXSDD_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+    Private Sub FrmXSDD_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
         Close()
     End Sub
 

@@ -85,6 +85,21 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub ClosingTheOrderLinesAndTheSemiFinishedReceiptsLeavesTheMainWindowWorking()
+        Dim main As FrmMain = Global.企业管理系统.My.MyProject.Forms.FrmMain
+        Shown(main)
+        For Each item As ToolStripMenuItem In {main.tsmXSDD, main.tsmBCPRK}
+            item.PerformClick()
+            Application.DoEvents()
+            main.ActiveMdiChild.Close()
+        Next
+        main.tsmCPKC.PerformClick()
+        Application.DoEvents()
+        Assert.Equal({"FrmCPKC"}, main.MdiChildren.Select(Function(c) c.GetType.Name).ToArray())
+        main.Close()
+    End Sub
+
+    <Fact>
     Public Sub PasswordChangeChecksBothNewOnesAndTheOldOneOfTheSignedInUser()
         AddUser("901", "old")
         Dim texts As List(Of String) = Nothing
