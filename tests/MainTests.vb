@@ -1,28 +1,6 @@
 Imports System.Reflection
 
 Public Class MainTests
-    ''' <summary>Runs act, answering every message box it shows with answer; returns the boxes' texts (Mono's MessageBoxForm).</summary>
-    Friend Shared Function Answered(ByVal answer As DialogResult, ByVal act As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                   If f.GetType.Name = "MessageBoxForm" Then
-                                       texts.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                                       f.DialogResult = answer
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return texts
-    End Function
-
     Private Shared Sub Shown(ByVal f As Form)
         f.Show()
         Application.DoEvents()

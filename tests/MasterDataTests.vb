@@ -1,30 +1,7 @@
 Public Class MasterDataTests
     Public Sub New()
         ZalbeRa.Startup()
-        Dim main As FrmMain = Global.企业管理系统.My.MyProject.Forms.FrmMain
-        If main.tslUnit Is Nothing Then main.tslUnit = New ToolStripStatusLabel("单位:")
     End Sub
-
-    ''' <summary>Runs act while a timer answers each message box with the button named answer; returns the messages.</summary>
-    Private Shared Function Answer(ByVal strButton As String, ByVal act As Action) As List(Of String)
-        Dim shown As New List(Of String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                   If f.GetType.Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
-                                       shown.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                                       f.Controls.OfType(Of Button).First(Function(b) b.Text = strButton).PerformClick()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Dispose()
-        End Try
-        Return shown
-    End Function
 
     Private Shared Function Cell(ByVal sql As String, ByVal id As Integer) As Object
         Return SQLHelper.ExecuteDataTable(sql & " where ID=@id", New SqlParameter("@id", id)).Rows(0)(0)
@@ -87,9 +64,9 @@ Public Class MasterDataTests
         SQLHelper.ExecuteNonQuery("insert into 员工信息表 (ID,编码,名称,状态) values (902,'902','钱二','L')")
         Dim f As FrmRYSZ = Shown(New FrmRYSZ)
         SelectID(f.dgvInfo, 902)
-        Assert.Equal("确定删除员工钱二吗？", Answer("No", Sub() f.tsbDel.PerformClick()).Single)
+        Assert.Equal("确定删除员工钱二吗？", Answered(DialogResult.No, Sub() f.tsbDel.PerformClick()).Single)
         Assert.Equal(1, SQLHelper.ExecuteDataTable("select ID from 员工信息表 where ID=902").Rows.Count)
-        Answer("Yes", Sub() f.tsbDel.PerformClick())
+        Answered(DialogResult.Yes, Sub() f.tsbDel.PerformClick())
         Assert.Equal(0, SQLHelper.ExecuteDataTable("select ID from 员工信息表 where ID=902").Rows.Count)
         Assert.DoesNotContain("[902]钱二", Tree(f))
         Assert.DoesNotContain(f.dgvInfo.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(0).Value.ToString = "902")
@@ -122,7 +99,7 @@ Public Class MasterDataTests
         Dim old As Object = Cell("select " & col & " from " & table, 1)
         Assert.Equal(old.ToString, box.Text)
         box.Text = typed
-        Assert.Equal(If(msg = "", {}, {msg}), Answer("OK", Sub() save.PerformClick()))
+        Assert.Equal(If(msg = "", {}, {msg}), Answered(DialogResult.OK, Sub() save.PerformClick()))
         Assert.Equal(typed, Cell("select " & col & " from " & table, 1).ToString)
         Assert.Contains(dgv.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(col).Value.ToString = typed)
         SQLHelper.ExecuteNonQuery("update " & table & " set " & col & "=@v where ID=1", New SqlParameter("@v", old))
@@ -231,13 +208,13 @@ Public Class MasterDataTests
         f.dgvBCP_SX.CurrentCell = f.dgvBCP_SX.Rows(0).Cells("数量")
         f.dgvBCP_SX.CurrentCell.Value = 7.5
         Assert.Equal(7.5, CDbl(Cell("select 数量 from 工序用料表", 902)))
-        Assert.Equal({"数量必须是数字！"}, Answer("OK", Sub() f.dgvBCP_SX.CurrentCell.Value = DBNull.Value))
+        Assert.Equal({"数量必须是数字！"}, Answered(DialogResult.OK, Sub() f.dgvBCP_SX.CurrentCell.Value = DBNull.Value))
         Assert.Equal(7.5, CDbl(Cell("select 数量 from 工序用料表", 902)))
         Dim dels As ToolStripMenuItem() = {f.tsmDel_ycl, f.tsmDel_SXBCP, f.tsmDel_CCBCP}
         For i As Integer = 0 To 2
             Dim del As ToolStripMenuItem = dels(i)
             grids(i).CurrentCell = grids(i).Rows(0).Cells("数量")
-            Assert.Equal({"确定删除吗？"}, Answer("Yes", Sub() del.PerformClick()))
+            Assert.Equal({"确定删除吗？"}, Answered(DialogResult.Yes, Sub() del.PerformClick()))
             Assert.Equal(0, grids(i).Rows.Count)
             Assert.Equal(0, SQLHelper.ExecuteDataTable("select ID from 工序用料表 where ID=" & (901 + i)).Rows.Count)
         Next

@@ -1,22 +1,4 @@
 Public Class OrderTests
-    ''' <summary>Runs act while a timer answers each modal message box with answer; returns how many it answered.</summary>
-    Friend Shared Function Answering(ByVal answer As DialogResult, ByVal act As Action) As Integer
-        Dim n As Integer = 0
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal Then f.DialogResult = answer : n += 1 : Exit For
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Dispose()
-        End Try
-        Return n
-    End Function
-
     Private Shared Function Scalar(ByVal sql As String) As Object
         Return SQLHelper.ExecuteDataTable(sql).Rows(0).Item(0)
     End Function
@@ -65,9 +47,9 @@ Public Class OrderTests
         SQLHelper.ExecuteNonQuery("insert into tb_DDB values ('DD901', '2024-02-01', '本地', ''); insert into tb_DDMX values ('DD901', 'CP001', '李四', 2, 4); insert into tb_DDMX values ('DD901', 'CP001', '李四', 1, 6)")
         Dim f As FrmXSDDGL = Shown(Of FrmXSDDGL)()
         Pick(f.dgvInfo, "DDDM", "DD901")
-        Assert.Equal(1, Answering(DialogResult.No, Sub() f.tsmDDSH.PerformClick()))
+        Assert.Equal(1, Answered(DialogResult.No, Sub() f.tsmDDSH.PerformClick()).Count)
         Assert.Equal(0, CInt(Scalar("select count(*) from tb_DCDDOC where DCDDMXNo='DD901'")))
-        Assert.Equal(2, Answering(DialogResult.Yes, Sub() f.tsmDDSH.PerformClick()))
+        Assert.Equal(2, Answered(DialogResult.Yes, Sub() f.tsmDDSH.PerformClick()).Count)
         Assert.Equal(2, CInt(Scalar("select count(*) from tb_DCDDMX where DCDDMXNo='DD901'")))
         Assert.Equal("1", Scalar("select DCDDMXState from tb_DCDDOC where DCDDMXNo='DD901'"))
         f.dgvMX.DataSource = Nothing
@@ -125,9 +107,9 @@ Public Class OrderTests
         SQLHelper.ExecuteNonQuery("insert into 发货单表 values (902, 'FH902', '2023-06-10', '客户一', '未审核')")
         Dim f As FrmFHDCX = Shown(Of FrmFHDCX)()
         Pick(f.dgvInfo, "单号", "FH902")
-        Assert.Equal(1, Answering(DialogResult.No, Sub() f.tsmFHSH.PerformClick()))
+        Assert.Equal(1, Answered(DialogResult.No, Sub() f.tsmFHSH.PerformClick()).Count)
         Assert.Equal("未审核", Scalar("select 状态 from 发货单表 where ID=902"))
-        Assert.Equal(2, Answering(DialogResult.Yes, Sub() f.tsmFHSH.PerformClick()))
+        Assert.Equal(2, Answered(DialogResult.Yes, Sub() f.tsmFHSH.PerformClick()).Count)
         Assert.Equal("已审核", Scalar("select 状态 from 发货单表 where ID=902"))
         Assert.Equal("已审核", f.dgvInfo.Rows(Array.IndexOf(Column(f.dgvInfo, "单号"), "FH902")).Cells("状态").Value)
         f.Close()
@@ -161,7 +143,7 @@ Public Class OrderTests
         SQLHelper.ExecuteNonQuery("insert into 验收单表 values (902, 'YS902', '2023-06-10', '供应商一', '未审核')")
         Dim f As FrmCGYSD = Shown(Of FrmCGYSD)()
         f.txtDDH.Text = "YS902"
-        Assert.Equal(2, Answering(DialogResult.Yes, Sub() f.tsmYSSH.PerformClick()))
+        Assert.Equal(2, Answered(DialogResult.Yes, Sub() f.tsmYSSH.PerformClick()).Count)
         Assert.Equal("已审核", Scalar("select 状态 from 验收单表 where ID=902"))
         Assert.Equal("已审核", f.dgvLB.Rows(0).Cells("状态").Value)
         f.Close()
@@ -180,10 +162,10 @@ Public Class OrderTests
         Assert.Equal({8.0, 3.5}, {CDbl(r(0)), CDbl(r(1))})
         Assert.Equal("破损", r(2))
         Pick(f.dgvMX, "ID", "904")
-        Assert.Equal(1, Answering(DialogResult.No, Sub() f.btnDelete.PerformClick()))
+        Assert.Equal(1, Answered(DialogResult.No, Sub() f.btnDelete.PerformClick()).Count)
         Assert.Equal(2, f.dgvMX.Rows.Count)
         Pick(f.dgvMX, "ID", "904")
-        Assert.Equal(1, Answering(DialogResult.Yes, Sub() f.btnDelete.PerformClick()))
+        Assert.Equal(1, Answered(DialogResult.Yes, Sub() f.btnDelete.PerformClick()).Count)
         Assert.Equal(0, CInt(Scalar("select count(*) from 验收明细表 where ID=904")))
         Assert.Equal({"903"}, Column(f.dgvMX, "ID"))
         f.Close()
@@ -223,7 +205,7 @@ Public Class OrderTests
         f.chkCJ.Checked = True
         Assert.Equal({"901"}, mine())
         Assert.Equal("生产部", f.dgvInfo.Rows(Array.IndexOf(Column(f.dgvInfo, "ID"), "901")).Cells("车间").Value)
-        Assert.Equal(1, Answering(DialogResult.OK, Sub() f.CopyBs("", "", "编码")))
+        Assert.Equal(1, Answered(DialogResult.OK, Sub() f.CopyBs("", "", "编码")).Count)
         Assert.Equal("1", Scalar("select DCDDMXState from tb_DCDDOC where DCDDMXNo='DD902'"))
         Assert.Equal(1, CInt(Scalar("select count(*) from tb_DCDDMX where DCDDMXNo='DD902'")))
         f.Close()

@@ -14,21 +14,6 @@ Public Class StockTests
         ZalbeRa.Startup()
     End Sub
 
-    ''' <summary>Clicks b while a timer closes the modal box it opens (Mono's MsgBox blocks); True when one was shown.</summary>
-    Private Shared Function ClickPastMsgBox(ByVal b As Button) As Boolean
-        Dim shown As Boolean = False
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
-                               If box IsNot Nothing Then shown = True : box.Close()
-                           End Sub
-        t.Start()
-        b.PerformClick()
-        t.Stop()
-        t.Dispose()
-        Return shown
-    End Function
-
     Private Shared Function Column(ByVal dgv As DataGridView, ByVal col As String) As String()
         Return dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(If(IsDBNull(r.Cells(col).Value), "", r.Cells(col).Value))).ToArray()
     End Function
@@ -86,7 +71,7 @@ Public Class StockTests
         f.txtDJH.Text = dh
         For Each entry As String() In {New String() {"毛坯一", ""}, New String() {"毛坯一", "0"}, New String() {"", "3"}}
             f.txtCP.Text = entry(0) : f.txtSL.Text = entry(1)
-            Assert.True(ClickPastMsgBox(f.btnAdd))
+            Assert.True(Answered(DialogResult.OK, Sub() f.btnAdd.PerformClick()).Count = 1)
             Assert.Equal(entry(0), f.txtCP.Text)
         Next
         Assert.Equal(0, SQLHelper.ExecuteDataTable("select * from 出库表 where 单号=@dh", New SqlParameter("@dh", dh)).Rows.Count)
