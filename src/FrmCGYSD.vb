@@ -71,7 +71,7 @@ Public Class FrmCGYSD
 
     Private Sub RefreshQuery()
         Dim parts As New List(Of String)
-        If rdbID.Checked Then parts.Add("单号 like '" & System.Text.RegularExpressions.Regex.Replace(txtDDH.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "%'")
+        If rdbID.Checked Then parts.Add("单号 like '" & LikeText(txtDDH.Text) & "%'")
         If rdbDate.Checked Then parts.Add("日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'")
         If cboStatus.SelectedIndex >= 0 Then parts.Add("状态='" & cboStatus.Text & "'")
         GroupBox1.Enabled = rdbDate.Checked

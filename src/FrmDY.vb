@@ -33,7 +33,7 @@ Public Class FrmDY
 
     Private Sub FilterData()
         strPY = txtPY.Text
-        Dim s As String = System.Text.RegularExpressions.Regex.Replace(strPY.Replace("'", "''"), "[*%\[\]]", "[$0]")
+        Dim s As String = LikeText(strPY)
         Dim lst As New List(Of String)
         For Each col As DataColumn In dvInfo.Table.Columns
             If col.DataType Is GetType(String) Then lst.Add("[" & col.ColumnName & "] like '%" & s & "%'")

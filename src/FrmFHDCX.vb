@@ -58,7 +58,7 @@ Public Class FrmFHDCX
         dtDispatch = dbo.GetDataTable("select * from 发货单表 order by 单号")
         dvDispatch = New DataView(dtDispatch)
         If rdbID.Checked Then
-            dvDispatch.RowFilter = "单号 like '" & System.Text.RegularExpressions.Regex.Replace(txtDDH.Text, "[\[\]*%]", "[$0]").Replace("'", "''") & "%'"
+            dvDispatch.RowFilter = "单号 like '" & LikeText(txtDDH.Text) & "%'"
         ElseIf rdbDate.Checked Then
             dvDispatch.RowFilter = "日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
         End If

@@ -60,7 +60,7 @@ Public Class FrmWLDW
         dtRefresh = db.GetDataTable("select * from tb_DWXX order by DWBH")
         dv = New DataView(dtRefresh)
         If strFilter = "" And tstPY.Text <> "" Then
-            Dim t As String = System.Text.RegularExpressions.Regex.Replace(tstPY.Text, "[\[\]*%]", "[$0]").Replace("'", "''")
+            Dim t As String = LikeText(tstPY.Text)
             strFilter = "DWPY like '" & t & "%' or DWMC like '%" & t & "%'"
         End If
         dv.RowFilter = strFilter

@@ -20,7 +20,7 @@ Public Class FrmZDY
     End Sub
 
     Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
-        Dim s As String = System.Text.RegularExpressions.Regex.Replace(txtNR.Text.Replace("'", "''"), "[*%\[\]]", "[$0]")
+        Dim s As String = LikeText(txtNR.Text)
         dv.RowFilter = If(txtNR.Text = "", "", "Convert([" & cboZD.Text & "],'System.String') like '%" & s & "%'")
     End Sub
 

@@ -118,6 +118,13 @@ Module Module1
     End Sub
 
     ''' <summary>
+    ''' strText as a literal inside a DataView RowFilter's like '...': quotes doubled, * % [ ] bracketed.
+    ''' </summary>
+    Public Function LikeText(ByVal strText As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(strText, "[\[\]*%]", "[$0]").Replace("'", "''")
+    End Function
+
+    ''' <summary>
     ''' Writes one value under HKEY_CURRENT_USER\strPath.
     ''' </summary>
     Public Sub SetKey(ByVal strName As String, ByVal strValue As String, ByVal strPath As String)
