@@ -83,6 +83,13 @@ Public Class FrmCGYSD
         dgvMX.DataSource = dvDetail
     End Sub
 
+    Private Sub dgvMX_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dgvMX.SelectionChanged
+        If dgvMX.CurrentRow Is Nothing Then Exit Sub
+        txtYSSL.Text = dgvMX.CurrentRow.Cells("验收数量").Value & ""
+        txtYSDJ.Text = dgvMX.CurrentRow.Cells("验收单价").Value & ""
+        txtBZ.Text = dgvMX.CurrentRow.Cells("备注").Value & ""
+    End Sub
+
     Private Sub SaveItem(ByVal sender As Object, ByVal e As EventArgs)
         If dgvMX.CurrentRow Is Nothing Then Exit Sub
         SQLHelper.ExecuteNonQuery("update 验收明细表 set 验收数量=@sl,验收单价=@dj,备注=@bz where ID=@id", New SqlClient.SqlParameter("@sl", Val(txtYSSL.Text)), _

@@ -189,6 +189,10 @@ Public Class FrmJJLR
 
     End Sub
 
+    Private Sub tsbPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPrint.Click
+        Call PrintInfo()
+    End Sub
+
     Private Sub PrintInfo()                                      '打印
         Call CreatDataTable()
     End Sub

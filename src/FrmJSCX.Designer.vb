@@ -26,8 +26,9 @@ Partial Class FrmJSCX
         Me.dtpBegin = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(50, 18), .Size = New Size(130, 21)}
         Me.Label2 = New System.Windows.Forms.Label With {.Text = "至", .Location = New Point(190, 22), .AutoSize = True}
         Me.dtpEnd = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(215, 18), .Size = New Size(130, 21)}
-        Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(370, 17)}
-        Me.GroupBox1.Controls.AddRange(New Control() {Me.lblTime, Me.dtpBegin, Me.Label2, Me.dtpEnd, Me.btnQuit})
+        Me.btnFind = New System.Windows.Forms.Button With {.Text = "查询", .Location = New Point(370, 17)}
+        Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New Point(455, 17)}
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.lblTime, Me.dtpBegin, Me.Label2, Me.dtpEnd, Me.btnFind, Me.btnQuit})
         Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False}
         For Each c As String() In {({"进库日期", "进库日期"}), ({"人员", "人员"}), ({"编码", "编码"}), ({"sl", "数量"}), ({"HGS", "合格数"})}
             Me.dgvInfo.Columns.Add(New DataGridViewTextBoxColumn With {.Name = c(0), .DataPropertyName = c(0), .HeaderText = c(1)})

@@ -37,6 +37,11 @@ Public Class FrmJSCX
 
         dv.RowFilter = filter
     End Sub
+
+    Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
+        Call Query()
+    End Sub
+
     Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         dgvNo(dgvInfo, e)
     End Sub

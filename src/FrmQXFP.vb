@@ -37,9 +37,11 @@ Public Class FrmQXFP
             strBM = dv(0)("用户编码") & ""
         End If
         dvList = New DataView(SQLHelper.ExecuteDataTable("select 权限名称 from 权限表 where 用户编码=@bm order by 权限名称", New SqlParameter("@bm", strBM)))
+        clbList.BeginUpdate()
         clbList.Items.Clear()
         For Each drv As DataRowView In dvList
             clbList.Items.Add(drv("权限名称") & "", True)
         Next
+        clbList.EndUpdate()
     End Sub
 End Class

@@ -73,6 +73,7 @@ Public Class FrmSJZD
         If MsgBox("确定要删除该类别吗？", MsgBoxStyle.YesNo, "系统提示:") <> MsgBoxResult.Yes Then Exit Sub
         Dim dr As DataRow = CType(dgvLB.CurrentRow.DataBoundItem, DataRowView).Row
         If dr.RowState <> DataRowState.Added Then SQLHelper.ExecuteNonQuery("delete from 字典类别表 where ID=@id", New SqlClient.SqlParameter("@id", dr("ID")))
+        dgvLB.EndEdit()
         dvMain.Table.Rows.Remove(dr)
     End Sub
 End Class

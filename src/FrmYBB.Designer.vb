@@ -44,12 +44,13 @@ Partial Class FrmYBB
         Me.cboLB.Items.Add("全部")
         Me.chkCJ = New CheckBox With {.Text = "车间", .Location = New Point(514, 10), .Size = New Size(52, 20)}
         Me.cboCJ = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(568, 9), .Size = New Size(100, 21)}
-        Me.btnQuit = New Button With {.Text = "退出", .Location = New Point(678, 7), .Size = New Size(60, 25)}
+        Me.btnFind = New Button With {.Text = "查询", .Location = New Point(674, 7), .Size = New Size(50, 25)}
+        Me.btnQuit = New Button With {.Text = "退出", .Location = New Point(726, 7), .Size = New Size(50, 25)}
         Me.Panel1 = New Panel With {.Dock = DockStyle.Top, .Height = 40}
-        Me.Panel1.Controls.AddRange(New Control() {Me.lblTime, Me.dtpBegin, Me.Label2, Me.dtpEnd, Me.Label1, Me.cboLB, Me.chkCJ, Me.cboCJ, Me.btnQuit})
+        Me.Panel1.Controls.AddRange(New Control() {Me.lblTime, Me.dtpBegin, Me.Label2, Me.dtpEnd, Me.Label1, Me.cboLB, Me.chkCJ, Me.cboCJ, Me.btnFind, Me.btnQuit})
         Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
         Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.Panel1})
-        Me.ClientSize = New Size(760, 440)
+        Me.ClientSize = New Size(780, 440)
         Me.Text = "月报表"
     End Sub
 End Class

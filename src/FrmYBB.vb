@@ -57,6 +57,10 @@ Public Class FrmYBB
     End Sub
 
 
+    Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
+        cxdg()
+    End Sub
+
     Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         Module1.dgvNo(dgvInfo, e)
     End Sub

@@ -97,6 +97,15 @@ Public Class MainTests
         SQLHelper.ExecuteNonQuery("delete from 用户表 where 用户编码='901'")
     End Sub
 
+    ''' <summary>How many of clb's items the screen shows ticked.</summary>
+    Private Shared Function TicksOnScreen(ByVal clb As CheckedListBox) As Integer
+        Dim bmp As New Drawing.Bitmap(clb.Width, clb.Height)
+        Using g As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
+            g.CopyFromScreen(clb.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, clb.Size)
+        End Using
+        Return Enumerable.Range(0, clb.Items.Count).Count(Function(i) bmp.GetPixel(6, clb.GetItemRectangle(i).Y + 8).GetBrightness() < 0.5)
+    End Function
+
     <Fact>
     Public Sub PermissionListFollowsTheSelectedUser()
         AddUser("902", "")
@@ -108,8 +117,16 @@ Public Class MainTests
         Assert.Equal({"测试权限"}, f.clbList.CheckedItems.Cast(Of String).ToArray())
         f.dgvInfo.CurrentCell = f.dgvInfo.Rows(0).Cells(0)
         Assert.DoesNotContain("测试权限", f.clbList.Items.Cast(Of String))
+        AddUser("903", "")
+        SQLHelper.ExecuteNonQuery("insert into 权限表 values ('903','甲'); insert into 权限表 values ('903','乙'); insert into 权限表 values ('902','丁')")
+        f.dgvInfo.DataSource = SQLHelper.ExecuteDataTable("select 用户编码,用户名 from 用户表 order by 用户编码")
+        For Each bm As String In {"902", "903"}
+            f.dgvInfo.CurrentCell = f.dgvInfo.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("用户编码").Value) = bm).Cells(0)
+            Application.DoEvents()
+            Assert.Equal(2, TicksOnScreen(f.clbList))
+        Next
         f.Close()
-        SQLHelper.ExecuteNonQuery("delete from 用户表 where 用户编码='902'; delete from 权限表 where 用户编码='902'")
+        SQLHelper.ExecuteNonQuery("delete from 用户表 where 用户编码 in ('902','903'); delete from 权限表 where 用户编码 in ('902','903')")
     End Sub
 
     <Fact>
@@ -149,6 +166,11 @@ Public Class MainTests
         Answered(DialogResult.Yes, Sub() f.tsbDel.PerformClick())
         Assert.Equal(0, SQLHelper.ExecuteDataTable(sql).Rows.Count)
         Assert.DoesNotContain("Z901", f.dgvLB.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("编码").Value)))
+        f.tsbAdd.PerformClick()
+        f.dgvLB.EditingControl.Text = "Z902"
+        Answered(DialogResult.Yes, Sub() f.tsbDel.PerformClick())
+        f.tsbAdd.PerformClick()
+        Assert.True(f.dgvLB.IsCurrentCellInEditMode)
         f.Close()
     End Sub
 

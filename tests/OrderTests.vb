@@ -99,6 +99,9 @@ Public Class OrderTests
         Assert.Equal({"FH001"}, Column(PrintViewTests.PreviewGrid("PrintView"), "单号"))
         Assert.Equal({"CP001"}, Column(PrintViewTests.PreviewGrid("PrintDetail"), "产品编码"))
         PrintViewTests.Preview().Close()
+        f.txtDDH.Text = "无此单"
+        f.rdbDate.Checked = True : f.rdbID.Checked = True
+        f.tsmBD.PerformClick()
         f.Close()
     End Sub
 
@@ -152,14 +155,14 @@ Public Class OrderTests
 
     <Fact>
     Public Sub SavingAndDeletingAnAcceptanceLine()
-        SQLHelper.ExecuteNonQuery("insert into 验收单表 values (903, 'YS903', '2023-06-10', '供应商一', '未审核'); insert into 验收明细表 values (903, 'YS903', 'HP001', '原料一', 5, 5, 2, ''); insert into 验收明细表 values (904, 'YS903', 'HP002', '原料二', 3, 3, 1, '')")
+        SQLHelper.ExecuteNonQuery("insert into 验收单表 values (903, 'YS903', '2023-06-10', '供应商一', '未审核'); insert into 验收明细表 values (903, 'YS903', 'HP001', '原料一', 5, 5, 2.5, '破损'); insert into 验收明细表 values (904, 'YS903', 'HP002', '原料二', 3, 3, 1, '')")
         Dim f As FrmCGYSD = Shown(Of FrmCGYSD)()
         f.txtDDH.Text = "YS903"
         Pick(f.dgvMX, "ID", "903")
-        f.txtYSSL.Text = "8" : f.txtYSDJ.Text = "3.5" : f.txtBZ.Text = "破损"
+        f.txtYSSL.Text = "8"
         f.btnSave.PerformClick()
         Dim r As DataRow = SQLHelper.ExecuteDataTable("select 验收数量, 验收单价, 备注 from 验收明细表 where ID=903").Rows(0)
-        Assert.Equal({8.0, 3.5}, {CDbl(r(0)), CDbl(r(1))})
+        Assert.Equal({8.0, 2.5}, {CDbl(r(0)), CDbl(r(1))})
         Assert.Equal("破损", r(2))
         Pick(f.dgvMX, "ID", "904")
         Assert.Equal(1, Answered(DialogResult.No, Sub() f.btnDelete.PerformClick()).Count)
@@ -205,6 +208,9 @@ Public Class OrderTests
         f.chkCJ.Checked = True
         Assert.Equal({"901"}, mine())
         Assert.Equal("生产部", f.dgvInfo.Rows(Array.IndexOf(Column(f.dgvInfo, "ID"), "901")).Cells("车间").Value)
+        f.dtpBegin.Value = d.AddDays(-1)
+        f.btnFind.PerformClick()
+        Assert.Equal({"901", "903"}, mine())
         Assert.Equal(1, Answered(DialogResult.OK, Sub() f.CopyBs("", "", "编码")).Count)
         Assert.Equal("1", Scalar("select DCDDMXState from tb_DCDDOC where DCDDMXNo='DD902'"))
         Assert.Equal(1, CInt(Scalar("select count(*) from tb_DCDDMX where DCDDMXNo='DD902'")))

@@ -36,6 +36,19 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub SemiFinishedReceiptsNumberTheirRows()
+        SQLHelper.ExecuteNonQuery(Seed)
+        Dim f As New FrmBCPRK
+        f.Show()
+        f.dgvInfo.Refresh()
+        Application.DoEvents()
+        Dim n As Integer = f.dgvInfo.Rows.Count
+        Assert.Equal(Enumerable.Range(1, n).Select(Function(i) CStr(i)).ToArray(), f.dgvInfo.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.HeaderCell.Value)).ToArray())
+        f.Close()
+        SQLHelper.ExecuteNonQuery(Rows)
+    End Sub
+
+    <Fact>
     Public Sub MpckAddsLinesToTheSlipAndItsQueryListsThem()
         Dim dh As String = "MP" & Now.ToString("HHmmssfff")
         Dim f As New FrmMPCK

@@ -84,6 +84,9 @@ Public Class WageTests
             Assert.True(f.tsbPrint.Enabled)
             Assert.False(f.tsbSave.Enabled)
             Assert.False(f.tsbDel.Enabled)
+            f.tsbPrint.PerformClick()
+            Assert.Equal({"9511"}, Column(PrintViewTests.PreviewGrid("PrintView"), "ID"))
+            PrintViewTests.Preview().Close()
             f.txtBZ.Text = "备注"
             f.tsbEdit.PerformClick()
             Assert.Equal("", f.txtBZ.Text)
@@ -103,6 +106,9 @@ Public Class WageTests
             Assert.Equal({"进库日期", "人员", "编码", "sl", "HGS"}, f.dgvInfo.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.DataPropertyName).ToArray())
             Dim mine = f.dgvInfo.Rows.Cast(Of DataGridViewRow).Where(Function(r) Convert.ToString(r.Cells("编码").Value).StartsWith("B95")).ToArray()
             Assert.Equal({"B9521|张三|5|4", "B9522|李四|5|4"}, mine.Select(Function(r) String.Join("|", r.Cells("编码").Value, r.Cells("人员").Value, r.Cells("sl").Value, r.Cells("HGS").Value)).OrderBy(Function(x) x).ToArray())
+            f.dtpBegin.Value = d.AddDays(-1)
+            f.btnFind.PerformClick()
+            Assert.Contains("B9523", Column(f.dgvInfo, "编码"))
             f.btnQuit.PerformClick()
             Assert.True(f.IsDisposed)
         Finally
