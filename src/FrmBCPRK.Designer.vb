@@ -69,11 +69,38 @@ Partial Class FrmBCPRK
     Friend WithEvents tsbDel As System.Windows.Forms.ToolStripButton
 
     Private Sub InitializeComponent()
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel With {.Text = "仓库"}
+        Me.cboCK = New System.Windows.Forms.ToolStripComboBox
+        Me.tsbSave = New System.Windows.Forms.ToolStripButton With {.Text = "保存"}
+        Me.tsbClear = New System.Windows.Forms.ToolStripButton With {.Text = "清屏"}
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.ToolStripLabel1, Me.cboCK, Me.tsbSave, Me.tsbClear})
+        Me.lblID = New System.Windows.Forms.Label With {.Text = "单号", .Location = New Point(10, 22), .AutoSize = True}
+        Me.txtPZH = New System.Windows.Forms.TextBox With {.Location = New Point(50, 18), .Width = 120}
+        Me.lblDate = New System.Windows.Forms.Label With {.Text = "日期", .Location = New Point(190, 22), .AutoSize = True}
+        Me.dtpDate = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(230, 18), .Width = 120}
+        Me.Label1 = New System.Windows.Forms.Label With {.Text = "人员", .Location = New Point(370, 22), .AutoSize = True}
+        Me.txtRY = New System.Windows.Forms.TextBox With {.Location = New Point(410, 18), .Width = 120}
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.lblID, Me.txtPZH, Me.lblDate, Me.dtpDate, Me.Label1, Me.txtRY})
+        Me.lblBM = New System.Windows.Forms.Label With {.Text = "编码", .Location = New Point(10, 22), .AutoSize = True}
+        Me.txtBM = New System.Windows.Forms.TextBox With {.Location = New Point(50, 18), .Width = 120}
+        Me.lblName = New System.Windows.Forms.Label With {.Text = "名称", .Location = New Point(190, 22), .AutoSize = True}
+        Me.txtMC = New System.Windows.Forms.TextBox With {.Location = New Point(230, 18), .Width = 120}
+        Me.lblGG = New System.Windows.Forms.Label With {.Text = "规格", .Location = New Point(370, 22), .AutoSize = True}
+        Me.txtGG = New System.Windows.Forms.TextBox With {.Location = New Point(410, 18), .Width = 120}
+        Me.lblUnit = New System.Windows.Forms.Label With {.Text = "单位", .Location = New Point(10, 52), .AutoSize = True}
+        Me.txtDW = New System.Windows.Forms.TextBox With {.Location = New Point(50, 48), .Width = 120}
+        Me.lblNum = New System.Windows.Forms.Label With {.Text = "数量", .Location = New Point(190, 52), .AutoSize = True}
+        Me.txtSL = New System.Windows.Forms.TextBox With {.Location = New Point(230, 48), .Width = 120}
+        Me.Label2 = New System.Windows.Forms.Label With {.Text = "备注", .Location = New Point(370, 52), .AutoSize = True}
+        Me.txtBZ = New System.Windows.Forms.TextBox With {.Location = New Point(410, 48), .Width = 120}
+        Me.gbHW = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 80}
+        Me.gbHW.Controls.AddRange(New Control() {Me.lblBM, Me.txtBM, Me.lblName, Me.txtMC, Me.lblGG, Me.txtGG, Me.lblUnit, Me.txtDW, Me.lblNum, Me.txtSL, Me.Label2, Me.txtBZ})
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.dgvRY = New System.Windows.Forms.DataGridView With {.Visible = False}
-        Me.Controls.Add(Me.dgvInfo)
-        Me.Controls.Add(Me.dgvRY)
-        Me.ClientSize = New System.Drawing.Size(640, 400)
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.dgvRY, Me.gbHW, Me.GroupBox1, Me.ToolStrip1})
+        Me.ClientSize = New System.Drawing.Size(640, 460)
         Me.Text = "半成品入库"
     End Sub
 End Class

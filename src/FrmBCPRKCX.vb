@@ -22,6 +22,18 @@ Public Class FrmBCPRKCX
         Close()
     End Sub
 
+    Private Sub rdbDate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbDate.CheckedChanged
+        GroupBox1.Enabled = rdbDate.Checked
+    End Sub
+
+    Private Sub tsbBegin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBegin.Click
+        If rdbID.Checked Then
+            dv.RowFilter = "单号 like '" & LikeText(tbBegin.Text) & "%'"
+        Else
+            dv.RowFilter = "日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+        End If
+    End Sub
+
     Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         dgvNo(dgvInfo, e)
     End Sub

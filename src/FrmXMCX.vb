@@ -24,4 +24,26 @@ Public Class FrmXMCX
         dv = New DataView(dt)
         dgvInfo.DataSource = dv
     End Sub
+
+    Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
+        dv.RowFilter = "日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+    End Sub
+
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        OpenPrintView(dv, "项目.rdlc", "PrintView", Nothing)
+    End Sub
+
+    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
+        If dgvInfo.CurrentRow Is Nothing Then Exit Sub
+        Clipboard.SetDataObject(dgvInfo.GetClipboardContent())
+    End Sub
+
+    Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
+        If dgvInfo.CurrentRow Is Nothing Then Exit Sub
+        If MsgBox("确定要删除该项目吗？", MsgBoxStyle.YesNo, "系统提示:") <> MsgBoxResult.Yes Then Exit Sub
+        SQLHelper.ExecuteNonQuery("delete from 项目表 where ID=@id", New SqlParameter("@id", dgvInfo.CurrentRow.Cells("ID").Value))
+        dt = db.GetDataTable("select * from 项目表")
+        dv = New DataView(dt, dv.RowFilter, "", DataViewRowState.CurrentRows)
+        dgvInfo.DataSource = dv
+    End Sub
 End Class

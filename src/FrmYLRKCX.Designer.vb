@@ -41,11 +41,22 @@
 
     Private Sub InitializeComponent()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbBegin = New System.Windows.Forms.ToolStripButton With {.Text = "查询"}
         Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
-        Me.ToolStrip1.Items.Add(Me.tsbClose)
-        Me.Controls.Add(Me.dgvInfo)
-        Me.Controls.Add(Me.ToolStrip1)
+        Me.rdbID = New System.Windows.Forms.RadioButton With {.Text = "按单号", .Checked = True, .Location = New Point(12, 32), .Size = New Size(70, 20)}
+        Me.tbBegin = New System.Windows.Forms.TextBox With {.Location = New Point(84, 31), .Size = New Size(120, 21)}
+        Me.rdbDate = New System.Windows.Forms.RadioButton With {.Text = "按日期", .Location = New Point(12, 58), .Size = New Size(70, 20)}
+        Me.lblDate = New System.Windows.Forms.Label With {.Text = "日期", .Location = New Point(10, 22), .Size = New Size(32, 20)}
+        Me.dtpBegin = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(44, 18), .Size = New Size(120, 21)}
+        Me.lblD = New System.Windows.Forms.Label With {.Text = "至", .Location = New Point(172, 22), .Size = New Size(20, 20)}
+        Me.dtpEnd = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(194, 18), .Size = New Size(120, 21)}
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Location = New Point(220, 28), .Size = New Size(330, 50), .Enabled = False}
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.lblDate, Me.dtpBegin, Me.lblD, Me.dtpEnd})
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Location = New Point(0, 84), .Size = New Size(640, 316), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right, .ReadOnly = True, .AllowUserToAddRows = False}
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel With {.Text = "仓库"}
+        Me.cboCK = New System.Windows.Forms.ToolStripComboBox
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.ToolStripLabel1, Me.cboCK, Me.tsbBegin, Me.tsbClose})
+        Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.GroupBox1, Me.rdbDate, Me.tbBegin, Me.rdbID, Me.ToolStrip1})
         Me.ClientSize = New System.Drawing.Size(640, 400)
         Me.Text = "原料入库查询"
     End Sub

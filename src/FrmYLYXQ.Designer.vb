@@ -35,9 +35,12 @@
 
     Private Sub InitializeComponent()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel With {.Text = "有效期至"}
+        Me.dtpDate = New System.Windows.Forms.DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 120}
+        Me.tsbBegin = New System.Windows.Forms.ToolStripButton With {.Text = "查询"}
         Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
-        Me.ToolStrip1.Items.Add(Me.tsbClose)
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
+        Me.ToolStrip1.Items.AddRange(New ToolStripItem() {Me.ToolStripLabel1, New ToolStripControlHost(Me.dtpDate), Me.tsbBegin, Me.tsbClose})
         Me.Controls.Add(Me.dgvInfo)
         Me.Controls.Add(Me.ToolStrip1)
         Me.ClientSize = New System.Drawing.Size(640, 400)

@@ -14,6 +14,10 @@ Public Class FrmYLYXQ
         dgvInfo.DataSource = DVInfo
     End Sub
 
+    Private Sub tsbBegin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBegin.Click
+        DVInfo.RowFilter = "有效期 < '" & Format(dtpDate.Value.AddDays(1), "yyyy-MM-dd") & "'"
+    End Sub
+
     Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub

@@ -29,9 +29,14 @@ Partial Class FrmYWZD
     Friend WithEvents Button2 As System.Windows.Forms.Button
 
     Private Sub InitializeComponent()
-        Me.btnClose = New Button With {.Text = "关闭", .Location = New Point(12, 18), .Size = New Size(75, 25)}
+        Me.lblTime = New Label With {.Text = "日期", .Location = New Point(12, 23), .AutoSize = True}
+        Me.dtpBeginDate = New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(46, 19), .Size = New Size(110, 21)}
+        Me.Label2 = New Label With {.Text = "至", .Location = New Point(162, 23), .AutoSize = True}
+        Me.dtpEndDate = New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Location = New Point(184, 19), .Size = New Size(110, 21)}
+        Me.btnFind = New Button With {.Text = "查询", .Location = New Point(304, 18), .Size = New Size(75, 25)}
+        Me.btnClose = New Button With {.Text = "关闭", .Location = New Point(385, 18), .Size = New Size(75, 25)}
         Me.GroupBox1 = New GroupBox With {.Dock = DockStyle.Top, .Height = 52}
-        Me.GroupBox1.Controls.Add(Me.btnClose)
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.lblTime, Me.dtpBeginDate, Me.Label2, Me.dtpEndDate, Me.btnFind, Me.btnClose})
         Me.dgvInfo = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
         Me.Controls.AddRange(New Control() {Me.dgvInfo, Me.GroupBox1})
         Me.ClientSize = New Size(640, 400)

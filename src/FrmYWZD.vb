@@ -18,6 +18,10 @@ Public Class FrmYWZD
         Me.Close()
     End Sub
 
+    Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
+        CType(dgvInfo.DataSource, DataTable).DefaultView.RowFilter = "业务日期 >= '" & Format(dtpBeginDate.Value, "yyyy-MM-dd") & "' and 业务日期 < '" & Format(dtpEndDate.Value.AddDays(1), "yyyy-MM-dd") & "'"
+    End Sub
+
     Private Sub DGV_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
 
     End Sub

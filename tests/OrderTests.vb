@@ -43,6 +43,17 @@ Public Class OrderTests
     End Sub
 
     <Fact>
+    Public Sub BusinessBillsListByDate()
+        SQLHelper.ExecuteNonQuery("insert into 业务帐单表 values (901, 'YW901', '2024-03-01', '销售', '客户一', 100); insert into 业务帐单表 values (902, 'YW902', '2024-05-01', '采购', '供应商一', 50)")
+        Dim f As FrmYWZD = Shown(Of FrmYWZD)()
+        f.dtpBeginDate.Value = #4/1/2024# : f.dtpEndDate.Value = #5/1/2024#
+        f.btnFind.PerformClick()
+        Assert.Equal({"YW902"}, Column(f.dgvInfo, "单号").Where(Function(v) v.StartsWith("YW9")).ToArray())
+        f.Close()
+        SQLHelper.ExecuteNonQuery("delete from 业务帐单表 where ID in (901, 902)")
+    End Sub
+
+    <Fact>
     Public Sub ApprovingViewingAndCancellingAnOrder()
         SQLHelper.ExecuteNonQuery("insert into tb_DDB values ('DD901', '2024-02-01', '本地', ''); insert into tb_DDMX values ('DD901', 'CP001', '李四', 2, 4); insert into tb_DDMX values ('DD901', 'CP001', '李四', 1, 6)")
         Dim f As FrmXSDDGL = Shown(Of FrmXSDDGL)()

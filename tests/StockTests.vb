@@ -29,23 +29,94 @@ Public Class StockTests
         Dim f As Form = CType(Activator.CreateInstance(GetType(FrmCPKC).Assembly.GetType("企业管理系统." & form)), Form)
         f.Show()
         Application.DoEvents()
-        Dim dgv As DataGridView = f.Controls.OfType(Of DataGridView).Single(Function(g) g.Dock = DockStyle.Fill)
+        Dim dgv As DataGridView = CType(f.GetType.GetProperty("dgvInfo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DataGridView)
         Assert.Equal({mine}, Column(dgv, col).Where(Function(v) v.StartsWith("D9")).ToArray())
         f.Close()
         SQLHelper.ExecuteNonQuery(Rows)
     End Sub
 
     <Fact>
-    Public Sub SemiFinishedReceiptsNumberTheirRows()
+    Public Sub SemiFinishedReceiptSavesItsItemsRefusesAnEmptyOneAndNumbersItsRows()
         SQLHelper.ExecuteNonQuery(Seed)
         Dim f As New FrmBCPRK
         f.Show()
+        Application.DoEvents()
+        f.cboCK.SelectedItem = "原料库" : f.txtPZH.Text = "BR901" : f.txtRY.Text = "张三"
+        f.txtBM.Text = "B1" : f.txtMC.Text = "半成品一" : f.txtSL.Text = "2"
+        f.tsbSave.PerformClick()
+        Assert.Equal("", f.txtBM.Text & f.txtMC.Text & f.txtSL.Text)
+        f.txtBM.Text = "B2" : f.txtSL.Text = "0"
+        Assert.Equal(1, Answered(DialogResult.OK, Sub() f.tsbSave.PerformClick()).Count)
+        f.txtSL.Text = "3"
+        f.tsbSave.PerformClick()
+        Dim dt As DataTable = SQLHelper.ExecuteDataTable("select 类型, 仓库, 人员, 编码, 名称, 数量 from 入库表 where 单号='BR901' order by ID")
+        Assert.Equal({"半成品|原料库|张三|B1|半成品一|2", "半成品|原料库|张三|B2||3"}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+        Assert.Equal(2, Column(f.dgvInfo, "单号").Count(Function(v) v = "BR901"))
         f.dgvInfo.Refresh()
         Application.DoEvents()
         Dim n As Integer = f.dgvInfo.Rows.Count
         Assert.Equal(Enumerable.Range(1, n).Select(Function(i) CStr(i)).ToArray(), f.dgvInfo.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.HeaderCell.Value)).ToArray())
+        f.tsbClear.PerformClick()
+        Assert.Equal("", f.cboCK.Text & f.txtPZH.Text & f.txtRY.Text & f.txtBM.Text)
         f.Close()
-        SQLHelper.ExecuteNonQuery(Rows)
+        SQLHelper.ExecuteNonQuery(Rows & "delete from 入库表 where 单号='BR901'")
+    End Sub
+
+    Private Const Receipts As String = "insert into 入库表 (ID,类型,单号,日期,仓库) values (4921,'半成品','Q901','2024-03-01','原料库'); insert into 入库表 (ID,类型,单号,日期,仓库) values (4922,'半成品','Q902','2024-05-01','成品库'); " & _
+        "insert into 入库表 (ID,类型,单号,日期,仓库) values (4923,'原料','Q903','2024-03-01','原料库'); insert into 入库表 (ID,类型,单号,日期,仓库) values (4924,'原料','Q904','2024-05-01','成品库')"
+
+    Private Shared Function Shown(Of T As {Form, New})() As T
+        Dim f As New T
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub SemiFinishedReceiptQueryFiltersByNumberOrDate()
+        SQLHelper.ExecuteNonQuery(Receipts)
+        Dim f As FrmBCPRKCX = Shown(Of FrmBCPRKCX)()
+        Assert.False(f.GroupBox1.Enabled)
+        f.tbBegin.Text = "Q901"
+        f.tsbBegin.PerformClick()
+        Assert.Equal({"Q901"}, Column(f.dgvInfo, "单号"))
+        f.rdbDate.Checked = True
+        Assert.True(f.GroupBox1.Enabled)
+        f.dtpBegin.Value = #4/1/2024# : f.dtpEnd.Value = #5/1/2024#
+        f.tsbBegin.PerformClick()
+        Assert.Equal({"Q902"}, Column(f.dgvInfo, "单号").Where(Function(v) v.StartsWith("Q9")).ToArray())
+        f.Close()
+        SQLHelper.ExecuteNonQuery("delete from 入库表 where ID between 4921 and 4924")
+    End Sub
+
+    <Fact>
+    Public Sub RawReceiptQueryFiltersByNumberDateAndWarehouse()
+        SQLHelper.ExecuteNonQuery(Receipts)
+        Dim f As FrmYLRKCX = Shown(Of FrmYLRKCX)()
+        f.tbBegin.Text = "Q90"
+        f.tsbBegin.PerformClick()
+        Assert.Equal({"Q904", "Q903"}, Column(f.dgvInfo, "单号"))
+        f.cboCK.SelectedItem = "原料库"
+        f.tsbBegin.PerformClick()
+        Assert.Equal({"Q903"}, Column(f.dgvInfo, "单号"))
+        f.cboCK.Text = ""
+        f.rdbDate.Checked = True
+        f.dtpBegin.Value = #4/1/2024# : f.dtpEnd.Value = #5/1/2024#
+        f.tsbBegin.PerformClick()
+        Assert.Equal({"Q904"}, Column(f.dgvInfo, "单号").Where(Function(v) v.StartsWith("Q9")).ToArray())
+        f.Close()
+        SQLHelper.ExecuteNonQuery("delete from 入库表 where ID between 4921 and 4924")
+    End Sub
+
+    <Fact>
+    Public Sub RawStockByExpiryShowsWhatExpiresByThePickedDay()
+        SQLHelper.ExecuteNonQuery("insert into 冷库管理 (ID,编码,名称,类型,有效期) values (4931,'E1','效期一',3,'2025-01-01'); insert into 冷库管理 (ID,编码,名称,类型,有效期) values (4932,'E2','效期二',3,'2025-03-01')")
+        Dim f As FrmYLYXQ = Shown(Of FrmYLYXQ)()
+        f.dtpDate.Value = #1/1/2025#
+        f.tsbBegin.PerformClick()
+        Assert.Equal({"效期一"}, Column(f.dgvInfo, "名称").Where(Function(v) v.StartsWith("效期")).ToArray())
+        f.Close()
+        SQLHelper.ExecuteNonQuery("delete from 冷库管理 where ID in (4931, 4932)")
     End Sub
 
     <Fact>

@@ -157,6 +157,31 @@ Public Class WageTests
     End Sub
 
     <Fact>
+    Public Sub ProjectQueryFiltersPrintsCopiesAndDeletes()
+        SQLHelper.ExecuteNonQuery("insert into 项目表 values (9551, '2024-03-01', 'X9551', '项目甲', 'DD001'); insert into 项目表 values (9552, '2024-05-01', 'X9552', '项目乙', 'DD001')")
+        Try
+            Dim f As FrmXMCX = Shown(New FrmXMCX)
+            f.dtpBegin.Value = #4/1/2024# : f.dtpEnd.Value = #5/1/2024#
+            f.btnFind.PerformClick()
+            Assert.Equal({"X9552"}, Column(f.dgvInfo, "编码").Where(Function(v) v.StartsWith("X95")).ToArray())
+            f.btnPrint.PerformClick()
+            Assert.Equal(Column(f.dgvInfo, "编码"), Column(PrintViewTests.PreviewGrid("PrintView"), "编码"))
+            PrintViewTests.Preview().Close()
+            f.dgvInfo.CurrentCell = f.dgvInfo.Rows(Array.IndexOf(Column(f.dgvInfo, "编码"), "X9552")).Cells("编码")
+            f.btnCopy.PerformClick()
+            Assert.Contains("项目乙", Clipboard.GetText())
+            Assert.Equal(1, Answered(DialogResult.No, Sub() f.btnDel.PerformClick()).Count)
+            Assert.Contains("X9552", Column(f.dgvInfo, "编码"))
+            Answered(DialogResult.Yes, Sub() f.btnDel.PerformClick())
+            Assert.Empty(Column(f.dgvInfo, "编码").Where(Function(v) v.StartsWith("X95")))
+            Assert.Empty(SQLHelper.ExecuteDataTable("select * from 项目表 where ID=9552").Rows)
+            f.Close()
+        Finally
+            SQLHelper.ExecuteNonQuery("delete from 项目表 where ID in (9551, 9552)")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PopupGridsHideOnTheirWiredEvents()
         Dim j As FrmJJLR = Shown(New FrmJJLR)
         PrintViewTests.Preview().Close()
