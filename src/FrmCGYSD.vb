@@ -70,16 +70,21 @@ Public Class FrmCGYSD
     End Sub
 
     Private Sub RefreshQuery()
-        Dim parts As New List(Of String)
-        If rdbID.Checked Then parts.Add("单号 like '" & LikeText(txtDDH.Text) & "%'")
-        If rdbDate.Checked Then parts.Add("日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'")
-        If cboStatus.SelectedIndex >= 0 Then parts.Add("状态='" & cboStatus.Text & "'")
+        Dim filter As String = ""
+        If rdbID.Checked Then filter = "单号 like '" & LikeText(txtDDH.Text) & "%'"
+        If rdbDate.Checked Then filter = "日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+        If cboStatus.SelectedIndex >= 0 Then
+            If filter <> "" Then filter = filter & " and "
+            filter = filter & "状态='" & cboStatus.Text & "'"
+        End If
         GroupBox1.Enabled = rdbDate.Checked
         dtList = db.GetDataTable("select * from 验收单表 order by 单号")
-        dvList = New DataView(dtList) With {.RowFilter = String.Join(" and ", parts)}
+        dvList = New DataView(dtList)
+        dvList.RowFilter = filter
         dgvLB.DataSource = dvList
         dtDetail = db.GetDataTable("select m.*, h.日期, h.状态 from 验收明细表 as m, 验收单表 as h where m.单号=h.单号")
-        dvDetail = New DataView(dtDetail) With {.RowFilter = String.Join(" and ", parts)}
+        dvDetail = New DataView(dtDetail)
+        dvDetail.RowFilter = filter
         dgvMX.DataSource = dvDetail
     End Sub
 

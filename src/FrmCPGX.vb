@@ -9,16 +9,16 @@ Public Class FrmCPGX
     Dim Mstrsumtable As String
     Dim mgx_dr As DataRow
 
-    ''' <summary>
-    ''' RowPostPaint fires after each row is drawn, so dgvNo runs again on every repaint of that
-    ''' row, such as after scrolling or resizing.
-    ''' </summary>
     Private Sub FrmCPGX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         G_cn = New DataBase
         mCP_dt = G_cn.GetDataTable("select * from tb_ZLCP order by CPDM")
         dgvCP.DataSource = mCP_dt
     End Sub
 
+    ''' <summary>
+    ''' RowPostPaint fires after each row is drawn, so dgvNo runs again on every repaint of that
+    ''' row, such as after scrolling or resizing.
+    ''' </summary>
     Private Sub dgvCP_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvCP.RowPostPaint
         Call dgvNo(dgvCP, e)
     End Sub

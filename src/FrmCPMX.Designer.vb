@@ -38,7 +38,7 @@ Partial Class FrmCPMX
         Me.Label1 = New System.Windows.Forms.Label With {.Text = "产品", .AutoSize = True, .Location = New System.Drawing.Point(10, 22)}
         Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New System.Drawing.Point(60, 17)}
         Me.dgvCP = New System.Windows.Forms.DataGridView With {.Visible = False}
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.GroupBox1.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.btnQuit})
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.dgvInfo, Me.dgvCP, Me.GroupBox1})
         Me.ClientSize = New System.Drawing.Size(640, 400)

@@ -91,7 +91,7 @@ Partial Class FrmCPRK
         Me.txtName = New System.Windows.Forms.TextBox With {.Location = New System.Drawing.Point(230, 18), .Width = 160}
         Me.dgvName = New System.Windows.Forms.DataGridView With {.Visible = False}
         Me.dgvCP = New System.Windows.Forms.DataGridView With {.Visible = False}
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.ToolStrip1.Items.Add(Me.tsbClose)
         Me.GroupBox2.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblBM, Me.txtBM, Me.lblName, Me.txtName})
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.dgvInfo, Me.dgvName, Me.dgvCP, Me.GroupBox2, Me.ToolStrip1})

@@ -37,7 +37,7 @@ Partial Class FrmCPTK
     Private Sub InitializeComponent()
         Me.Panel1 = New System.Windows.Forms.Panel With {.Dock = DockStyle.Top, .Height = 40}
         Me.btnClose = New System.Windows.Forms.Button With {.Text = "关闭", .Location = New System.Drawing.Point(10, 8)}
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.Panel1.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.dgvInfo)
         Me.Controls.Add(Me.Panel1)

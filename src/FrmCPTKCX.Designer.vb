@@ -44,7 +44,7 @@ Partial Class FrmCPTKCX
     Private Sub InitializeComponent()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.tsbClose = New System.Windows.Forms.ToolStripButton With {.Text = "关闭"}
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.ToolStrip1.Items.Add(Me.tsbClose)
         Me.Controls.Add(Me.dgvInfo)
         Me.Controls.Add(Me.ToolStrip1)

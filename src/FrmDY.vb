@@ -34,11 +34,16 @@ Public Class FrmDY
     Private Sub FilterData()
         strPY = txtPY.Text
         Dim s As String = LikeText(strPY)
-        Dim lst As New List(Of String)
-        For Each col As DataColumn In dvInfo.Table.Columns
-            If col.DataType Is GetType(String) Then lst.Add("[" & col.ColumnName & "] like '%" & s & "%'")
-        Next
-        dvInfo.RowFilter = If(strPY = "", "", String.Join(" or ", lst.ToArray()))
+        Dim filter As String = ""
+        If strPY <> "" Then
+            For Each col As DataColumn In dvInfo.Table.Columns
+                If col.DataType Is GetType(String) Then
+                    If filter <> "" Then filter = filter & " or "
+                    filter = filter & "[" & col.ColumnName & "] like '%" & s & "%'"
+                End If
+            Next
+        End If
+        dvInfo.RowFilter = filter
     End Sub
 
     Private Sub ConfirmSelection(ByVal sender As Object, ByVal e As EventArgs) Handles btnEnter.Click

@@ -69,7 +69,7 @@ Public Class FrmFHDCX
     Private Sub ReprintBill(ByVal sender As Object, ByVal e As EventArgs)
         If dgvInfo.CurrentRow Is Nothing Then Exit Sub
         Dim dh As String = dgvInfo.CurrentRow.Cells("单号").Value & ""
-        Dim view As New DataView(dtDispatch, "单号 = '" & dh.Replace("'", "''") & "'", "", DataViewRowState.CurrentRows)
+        Dim view As New DataView(dtDispatch, "单号 = '" & Replace(dh, "'", "''") & "'", "", DataViewRowState.CurrentRows)
         OpenPrintView(view, "发货单.rdlc", "PrintView", SQLHelper.ExecuteDataTable("select * from 发货明细表 where 单号=@dh", New SqlClient.SqlParameter("@dh", dh)))
     End Sub
 

@@ -64,8 +64,7 @@ Public Class FrmHPXX
         If m_strID = "" Then Exit Sub
         SQLHelper.ExecuteNonQuery("update 货品表 set 编码=@bm,名称=@mc,拼音=@py,规格=@gg,单位=@dw where ID=@id", New SqlParameter("@bm", txtBM.Text), _
             New SqlParameter("@mc", txtName.Text), New SqlParameter("@py", txtPY.Text), New SqlParameter("@gg", txtGG.Text), New SqlParameter("@dw", cboDW.Text), New SqlParameter("@id", m_strID))
-        dvMain = db.GetDataView("select * from 货品表 order by 编码")
-        dgvInfo.DataSource = dvMain
+        FrmHPXX_Load(Nothing, Nothing)
         grpYD.Visible = False
         m_strID = ""
     End Sub

@@ -37,7 +37,7 @@ Partial Class FrmMPCKCX
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox With {.Dock = DockStyle.Top, .Height = 50}
         Me.btnQuit = New System.Windows.Forms.Button With {.Text = "退出", .Location = New System.Drawing.Point(10, 17)}
-        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True}
+        Me.dgvInfo = New System.Windows.Forms.DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         Me.dgvCP = New System.Windows.Forms.DataGridView With {.Visible = False}
         Me.GroupBox1.Controls.Add(Me.btnQuit)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.dgvInfo, Me.dgvCP, Me.GroupBox1})

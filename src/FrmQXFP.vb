@@ -33,7 +33,7 @@ Public Class FrmQXFP
         Dim strBM As String = ""
         If dgvInfo.CurrentRow IsNot Nothing Then
             strBM = dgvInfo.CurrentRow.Cells("用户编码").Value & ""
-        ElseIf dv IsNot Nothing AndAlso dv.Count > 0 Then
+        ElseIf dv.Count > 0 Then
             strBM = dv(0)("用户编码") & ""
         End If
         dvList = New DataView(SQLHelper.ExecuteDataTable("select 权限名称 from 权限表 where 用户编码=@bm order by 权限名称", New SqlParameter("@bm", strBM)))

@@ -239,13 +239,16 @@ Public Class FrmRYSZ
     ''' 1 inserts a new employee, 2 updates the one in Dqduxh.
     ''' </summary>
     Private Sub SaveData(ByVal intFlag As Integer)
-        Dim ps As New List(Of SqlParameter) From {New SqlParameter("@bm", txtBM.Text), New SqlParameter("@mc", txtXM.Text), New SqlParameter("@py", txtPY.Text), _
-            New SqlParameter("@tm", txtBarcode.Text), New SqlParameter("@hy", cboHY.Text), New SqlParameter("@gw", cboRYGW.Text), New SqlParameter("@bmid", If(cboBM.SelectedValue, DBNull.Value))}
+        Dim bmid As Object = cboBM.SelectedValue
+        If bmid Is Nothing Then bmid = DBNull.Value
         If intFlag = 1 Then
-            SQLHelper.ExecuteNonQuery("insert into 员工信息表 (ID,编码,名称,拼音,条码,婚姻,岗位,职位部门ID,状态) select coalesce(max(ID),0)+1,@bm,@mc,@py,@tm,@hy,@gw,@bmid,'L' from 员工信息表", ps.ToArray)
+            SQLHelper.ExecuteNonQuery("insert into 员工信息表 (ID,编码,名称,拼音,条码,婚姻,岗位,职位部门ID,状态) select coalesce(max(ID),0)+1,@bm,@mc,@py,@tm,@hy,@gw,@bmid,'L' from 员工信息表", _
+                New SqlParameter("@bm", txtBM.Text), New SqlParameter("@mc", txtXM.Text), New SqlParameter("@py", txtPY.Text), New SqlParameter("@tm", txtBarcode.Text), _
+                New SqlParameter("@hy", cboHY.Text), New SqlParameter("@gw", cboRYGW.Text), New SqlParameter("@bmid", bmid))
         Else
-            ps.Add(New SqlParameter("@id", Dqduxh))
-            SQLHelper.ExecuteNonQuery("update 员工信息表 set 编码=@bm,名称=@mc,拼音=@py,条码=@tm,婚姻=@hy,岗位=@gw,职位部门ID=@bmid where ID=@id", ps.ToArray)
+            SQLHelper.ExecuteNonQuery("update 员工信息表 set 编码=@bm,名称=@mc,拼音=@py,条码=@tm,婚姻=@hy,岗位=@gw,职位部门ID=@bmid where ID=@id", _
+                New SqlParameter("@bm", txtBM.Text), New SqlParameter("@mc", txtXM.Text), New SqlParameter("@py", txtPY.Text), New SqlParameter("@tm", txtBarcode.Text), _
+                New SqlParameter("@hy", cboHY.Text), New SqlParameter("@gw", cboRYGW.Text), New SqlParameter("@bmid", bmid), New SqlParameter("@id", Dqduxh))
         End If
         Call RefreshData()
         Call btnClose_Click(Nothing, Nothing)

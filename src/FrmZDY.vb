@@ -20,8 +20,11 @@ Public Class FrmZDY
     End Sub
 
     Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
-        Dim s As String = LikeText(txtNR.Text)
-        dv.RowFilter = If(txtNR.Text = "", "", "Convert([" & cboZD.Text & "],'System.String') like '%" & s & "%'")
+        If txtNR.Text = "" Then
+            dv.RowFilter = ""
+        Else
+            dv.RowFilter = "Convert([" & cboZD.Text & "],'System.String') like '%" & LikeText(txtNR.Text) & "%'"
+        End If
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click

@@ -12,7 +12,6 @@ Module MdlStart
             MsgBox("程序已经在运行！", MsgBoxStyle.OkOnly, "系统提示:")
             Exit Sub
         End If
-        Application.EnableVisualStyles()
         Dim f As New FrmLogin
         f.ShowDialog()
         If f.bResult Then Application.Run(FrmMain)

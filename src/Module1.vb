@@ -35,14 +35,13 @@ Module Module1
     End Sub
 
     ''' <summary>
-    ''' The list style: read-only, whole rows selected one at a time, alternate rows shaded.
+    ''' The list style: read-only, whole rows selected one at a time.
     ''' </summary>
     Public Sub dgvStyle1(ByVal dgv As DataGridView)
         dgv.ReadOnly = True
         dgv.AllowUserToAddRows = False
         dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         dgv.MultiSelect = False
-        dgv.AlternatingRowsDefaultCellStyle.BackColor = Color.AliceBlue
     End Sub
 
     ''' <summary>

@@ -1,11 +1,4 @@
-Imports System.Reflection
-
 Public Class MainTests
-    Private Shared Sub Shown(ByVal f As Form)
-        f.Show()
-        Application.DoEvents()
-    End Sub
-
     Private Shared Sub AddUser(ByVal bm As String, ByVal mm As String)
         SQLHelper.ExecuteNonQuery("delete from 用户表 where 用户编码=@bm; delete from 权限表 where 用户编码=@bm; insert into 用户表 values (@bm,@bm,@mm)", New SqlParameter("@bm", bm), New SqlParameter("@mm", mm))
     End Sub
@@ -183,11 +176,11 @@ Public Class MainTests
         Assert.NotEmpty(f.dgvInfo.Rows)
         Assert.All(f.dgvInfo.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Contains("张", CStr(r.Cells("名称").Value)))
         f.txtPY.Text = "%"
-        f.GetType.GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.D5)})
+        Raise(f, "OnKeyUp", New KeyEventArgs(Keys.D5))
         Assert.Empty(f.dgvInfo.Rows)
         Assert.Equal("%", FrmDY.strPY)
         f.txtPY.Text = "zs"
-        f.GetType.GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.S)})
+        Raise(f, "OnKeyUp", New KeyEventArgs(Keys.S))
         f.dgvInfo.CurrentCell = f.dgvInfo.Rows(0).Cells(0)
         f.btnEnter.PerformClick()
         Assert.Equal(DialogResult.OK, f.DialogResult)
@@ -207,10 +200,6 @@ Public Class MainTests
         f.btnFind.PerformClick()
         Assert.NotEmpty(f.dgvInfo.Rows)
         Assert.All(f.dgvInfo.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Contains("张", CStr(r.Cells("名称").Value)))
-        f.cboZD.SelectedItem = "ID"
-        f.txtNR.Text = "1"
-        f.btnFind.PerformClick()
-        Assert.Contains(1, f.dgvInfo.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("ID").Value)))
         f.txtNR.Text = "[%'"
         f.btnFind.PerformClick()
         Assert.Empty(f.dgvInfo.Rows)

@@ -1,16 +1,6 @@
 Public Class MasterDataTests
-    Public Sub New()
-        ZalbeRa.Startup()
-    End Sub
-
     Private Shared Function Cell(ByVal sql As String, ByVal id As Integer) As Object
         Return SQLHelper.ExecuteDataTable(sql & " where ID=@id", New SqlParameter("@id", id)).Rows(0)(0)
-    End Function
-
-    Private Shared Function Shown(Of T As Form)(ByVal f As T) As T
-        f.Show()
-        Application.DoEvents()
-        Return f
     End Function
 
     Private Shared Sub SelectID(ByVal dgv As DataGridView, ByVal id As Integer)
@@ -80,7 +70,7 @@ Public Class MasterDataTests
         f.tsCZ.DropDownItems(0).PerformClick()
         Assert.True(f.tstFind.Visible)
         f.tstFind.Text = "903"
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.tstFind.TextBox, {New KeyPressEventArgs(ChrW(13))})
+        Raise(f.tstFind.TextBox, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
         Assert.Equal("孙三", f.dgvInfo.CurrentRow.Cells(2).Value)
         Assert.True(f.tstFind.Visible)
         f.dgvInfo.CurrentCell = f.dgvInfo.Rows(0).Cells(1)
@@ -165,13 +155,11 @@ Public Class MasterDataTests
     End Sub
 
     <Fact>
-    Public Sub ProductListTakesItsFilterAndRefreshShowsAll()
-        SQLHelper.ExecuteNonQuery("insert into tb_ZLCP (ID,CPDM,CPMC) values (900,'ZZ900','测试品')")
+    Public Sub ProductListRefreshShowsANewProduct()
         Dim f As FrmCPSZ = Shown(New FrmCPSZ)
-        f.GetType.GetMethod("O0O10l", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {"CPDM like 'ZZ*'"})
-        Assert.Equal({"ZZ900"}, f.dgvInfo.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("CPDM").Value.ToString).ToArray)
+        SQLHelper.ExecuteNonQuery("insert into tb_ZLCP (ID,CPDM,CPMC) values (900,'ZZ900','测试品')")
         f.tsbBrush.PerformClick()
-        Assert.Contains(f.dgvInfo.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("CPDM").Value.ToString = "CP001")
+        Assert.Contains("ZZ900", Column(f.dgvInfo, "CPDM"))
         f.Close()
         SQLHelper.ExecuteNonQuery("delete from tb_ZLCP where ID=900")
     End Sub

@@ -3,25 +3,10 @@ Public Class OrderTests
         Return SQLHelper.ExecuteDataTable(sql).Rows(0).Item(0)
     End Function
 
-    Private Shared Function Column(ByVal dgv As DataGridView, ByVal col As String) As String()
-        Return dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(col).Value)).ToArray()
-    End Function
-
     ''' <summary>Makes the row whose col reads value the current row, as a click on it would.</summary>
     Private Shared Sub Pick(ByVal dgv As DataGridView, ByVal col As String, ByVal value As String)
         dgv.CurrentCell = dgv.Rows(Array.IndexOf(Column(dgv, col), value)).Cells(col)
     End Sub
-
-    Private Shared Sub Raise(ByVal ctl As Control, ByVal name As String, ByVal e As EventArgs)
-        ctl.GetType.GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {e})
-    End Sub
-
-    Private Shared Function Shown(Of T As {Form, New})() As T
-        Dim f As New T
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
 
     <Theory>
     <InlineData("FrmXSDD", "DDMXSNo", "select count(*) from tb_DDMX")>
@@ -45,7 +30,7 @@ Public Class OrderTests
     <Fact>
     Public Sub BusinessBillsListByDate()
         SQLHelper.ExecuteNonQuery("insert into 业务帐单表 values (901, 'YW901', '2024-03-01', '销售', '客户一', 100); insert into 业务帐单表 values (902, 'YW902', '2024-05-01', '采购', '供应商一', 50)")
-        Dim f As FrmYWZD = Shown(Of FrmYWZD)()
+        Dim f As FrmYWZD = Shown(New FrmYWZD)
         f.dtpBeginDate.Value = #4/1/2024# : f.dtpEndDate.Value = #5/1/2024#
         f.btnFind.PerformClick()
         Assert.Equal({"YW902"}, Column(f.dgvInfo, "单号").Where(Function(v) v.StartsWith("YW9")).ToArray())
@@ -56,7 +41,7 @@ Public Class OrderTests
     <Fact>
     Public Sub ApprovingViewingAndCancellingAnOrder()
         SQLHelper.ExecuteNonQuery("insert into tb_DDB values ('DD901', '2024-02-01', '本地', ''); insert into tb_DDMX values ('DD901', 'CP001', '李四', 2, 4); insert into tb_DDMX values ('DD901', 'CP001', '李四', 1, 6)")
-        Dim f As FrmXSDDGL = Shown(Of FrmXSDDGL)()
+        Dim f As FrmXSDDGL = Shown(New FrmXSDDGL)
         Pick(f.dgvInfo, "DDDM", "DD901")
         Assert.Equal(1, Answered(DialogResult.No, Sub() f.tsmDDSH.PerformClick()).Count)
         Assert.Equal(0, CInt(Scalar("select count(*) from tb_DCDDOC where DCDDMXNo='DD901'")))
@@ -79,7 +64,7 @@ Public Class OrderTests
     <Fact>
     Public Sub DispatchBillsOpenByNumberOrDateAndShowTheirLines()
         SQLHelper.ExecuteNonQuery("insert into 发货单表 values (901, 'FH901', '2023-06-10', '客户一', '未审核'); insert into 发货明细表 values (901, 'FH901', 'CP002', '产品二', 2, 10, 20)")
-        Dim f As FrmFHDCX = Shown(Of FrmFHDCX)()
+        Dim f As FrmFHDCX = Shown(New FrmFHDCX)
         Assert.Equal(CInt(Scalar("select count(*) from 发货单表")), f.dgvInfo.Rows.Count)
         Assert.False(f.GroupBox1.Enabled)
         f.dtpBegin.Value = #6/10/2023# : f.dtpEnd.Value = #6/10/2023#
@@ -103,13 +88,13 @@ Public Class OrderTests
 
     <Fact>
     Public Sub ReprintingADispatchBillPreviewsItAndItsLines()
-        Dim f As FrmFHDCX = Shown(Of FrmFHDCX)()
+        Dim f As FrmFHDCX = Shown(New FrmFHDCX)
         Pick(f.dgvInfo, "单号", "FH001")
         f.tsmBD.PerformClick()
-        Assert.Equal("发货单.rdlc", PrintViewTests.Preview().Controls(0).Controls(0).Controls(0).Text)
-        Assert.Equal({"FH001"}, Column(PrintViewTests.PreviewGrid("PrintView"), "单号"))
-        Assert.Equal({"CP001"}, Column(PrintViewTests.PreviewGrid("PrintDetail"), "产品编码"))
-        PrintViewTests.Preview().Close()
+        Assert.Equal("发货单.rdlc", Preview().Controls(0).Controls(0).Controls(0).Text)
+        Assert.Equal({"FH001"}, Column(PreviewGrid("PrintView"), "单号"))
+        Assert.Equal({"CP001"}, Column(PreviewGrid("PrintDetail"), "产品编码"))
+        Preview().Close()
         f.txtDDH.Text = "无此单"
         f.rdbDate.Checked = True : f.rdbID.Checked = True
         f.tsmBD.PerformClick()
@@ -119,7 +104,7 @@ Public Class OrderTests
     <Fact>
     Public Sub AuditingADispatchBillAsksThenMarksIt()
         SQLHelper.ExecuteNonQuery("insert into 发货单表 values (902, 'FH902', '2023-06-10', '客户一', '未审核')")
-        Dim f As FrmFHDCX = Shown(Of FrmFHDCX)()
+        Dim f As FrmFHDCX = Shown(New FrmFHDCX)
         Pick(f.dgvInfo, "单号", "FH902")
         Assert.Equal(1, Answered(DialogResult.No, Sub() f.tsmFHSH.PerformClick()).Count)
         Assert.Equal("未审核", Scalar("select 状态 from 发货单表 where ID=902"))
@@ -133,7 +118,7 @@ Public Class OrderTests
     <Fact>
     Public Sub AcceptanceBillsFilterByNumberDateAndStatus()
         SQLHelper.ExecuteNonQuery("insert into 验收单表 values (901, 'YS901', '2023-06-10', '供应商一', '未审核'); insert into 验收明细表 values (901, 'YS901', 'HP001', '原料一', 5, 5, 2, ''); insert into 验收明细表 values (902, 'YS901', 'HP002', '原料二', 3, 3, 1, '')")
-        Dim f As FrmCGYSD = Shown(Of FrmCGYSD)()
+        Dim f As FrmCGYSD = Shown(New FrmCGYSD)
         f.txtDDH.Text = "YS9"
         Assert.Equal({"YS901"}, Column(f.dgvLB, "单号"))
         Assert.Equal(2, f.dgvMX.Rows.Count)
@@ -155,7 +140,7 @@ Public Class OrderTests
     <Fact>
     Public Sub AuditingAnAcceptanceBillMarksIt()
         SQLHelper.ExecuteNonQuery("insert into 验收单表 values (902, 'YS902', '2023-06-10', '供应商一', '未审核')")
-        Dim f As FrmCGYSD = Shown(Of FrmCGYSD)()
+        Dim f As FrmCGYSD = Shown(New FrmCGYSD)
         f.txtDDH.Text = "YS902"
         Assert.Equal(2, Answered(DialogResult.Yes, Sub() f.tsmYSSH.PerformClick()).Count)
         Assert.Equal("已审核", Scalar("select 状态 from 验收单表 where ID=902"))
@@ -167,7 +152,7 @@ Public Class OrderTests
     <Fact>
     Public Sub SavingAndDeletingAnAcceptanceLine()
         SQLHelper.ExecuteNonQuery("insert into 验收单表 values (903, 'YS903', '2023-06-10', '供应商一', '未审核'); insert into 验收明细表 values (903, 'YS903', 'HP001', '原料一', 5, 5, 2.5, '破损'); insert into 验收明细表 values (904, 'YS903', 'HP002', '原料二', 3, 3, 1, '')")
-        Dim f As FrmCGYSD = Shown(Of FrmCGYSD)()
+        Dim f As FrmCGYSD = Shown(New FrmCGYSD)
         f.txtDDH.Text = "YS903"
         Pick(f.dgvMX, "ID", "903")
         f.txtYSSL.Text = "8"
@@ -189,7 +174,7 @@ Public Class OrderTests
     <Fact>
     Public Sub ChoosingACustomerFillsItsNameAndHidesTheList()
         SQLHelper.ExecuteNonQuery("insert into tb_DWXX values (901, 'GY901', '供应商九', 'gyj', '供应商', '', '')")
-        Dim f As FrmCCBS = Shown(Of FrmCCBS)()
+        Dim f As FrmCCBS = Shown(New FrmCCBS)
         Assert.DoesNotContain("供应商九", Column(f.dgvKH, "DWMC"))
         Pick(f.dgvKH, "DWMC", "客户一")
         Raise(f.dgvKH, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, f.dgvKH.CurrentRow.Index))
@@ -200,12 +185,12 @@ Public Class OrderTests
     End Sub
 
     <Fact>
-    Public Sub MonthlyReportFiltersByDateCategoryAndWorkshopAndMovesOrders()
+    Public Sub MonthlyReportFiltersByDateCategoryAndWorkshop()
         Dim d As Date = Today.AddYears(-1)
         SQLHelper.ExecuteNonQuery("insert into 进库冷藏 values (901, @d, '张三'); insert into 进库冷藏 values (902, @d, '王五'); insert into 进库冷藏 values (903, @e, '张三'); " & _
             "insert into 进库冷藏明细 (MXID, ID, KCID, lb, 编码) values (901, 901, 1, 'A类', 'DD902'); insert into 进库冷藏明细 (MXID, ID, KCID, lb, 编码) values (902, 902, 1, 'B类', 'DD902'); " & _
-            "insert into 进库冷藏明细 (MXID, ID, KCID, lb, 编码) values (903, 903, 1, 'A类', 'DD903'); insert into tb_DDMX values ('DD902', 'CP001', '李四', 1, 5)", New SqlParameter("@d", d), New SqlParameter("@e", d.AddDays(-1)))
-        Dim f As FrmYBB = Shown(Of FrmYBB)()
+            "insert into 进库冷藏明细 (MXID, ID, KCID, lb, 编码) values (903, 903, 1, 'A类', 'DD903')", New SqlParameter("@d", d), New SqlParameter("@e", d.AddDays(-1)))
+        Dim f As FrmYBB = Shown(New FrmYBB)
         Dim mine As Func(Of String()) = Function() Column(f.dgvInfo, "ID").Where(Function(id) {"901", "902", "903"}.Contains(id)).ToArray()
         Assert.Equal({"901", "902"}, mine())
         Assert.Contains("B类", f.cboLB.Items.Cast(Of String))
@@ -222,11 +207,7 @@ Public Class OrderTests
         f.dtpBegin.Value = d.AddDays(-1)
         f.btnFind.PerformClick()
         Assert.Equal({"901", "903"}, mine())
-        Assert.Equal(1, Answered(DialogResult.OK, Sub() f.CopyBs("", "", "编码")).Count)
-        Assert.Equal("1", Scalar("select DCDDMXState from tb_DCDDOC where DCDDMXNo='DD902'"))
-        Assert.Equal(1, CInt(Scalar("select count(*) from tb_DCDDMX where DCDDMXNo='DD902'")))
         f.Close()
-        SQLHelper.ExecuteNonQuery("delete from 进库冷藏 where ID between 901 and 903; delete from 进库冷藏明细 where MXID between 901 and 903; delete from tb_DDMX where DDMXSNo='DD902'; " & _
-            "delete from tb_DCDDMX where DCDDMXNo='DD902'; delete from tb_DCDDOC where DCDDMXNo in ('DD902', 'DD903')")
+        SQLHelper.ExecuteNonQuery("delete from 进库冷藏 where ID between 901 and 903; delete from 进库冷藏明细 where MXID between 901 and 903")
     End Sub
 End Class

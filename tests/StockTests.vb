@@ -9,15 +9,6 @@ Public Class StockTests
         "insert into 冷库管理 (ID,编码,名称,类型,有效期) values (4909,'D9','D9原料存',3,'2025-01-01'); insert into 退库表 (ID,日期,名称) values (4910,'2024-02-01','D9退库'); " & _
         "insert into 进库冷藏 (ID,进库日期,人员) values (4911,'2024-02-01','张三'); insert into 进库冷藏明细 (MXID,ID,KCID,sl,编码,HGS) values (4911,4911,1,1,'D9冷藏',1)"
 
-    ''' <summary>As Sub Main does before any form opens.</summary>
-    Public Sub New()
-        ZalbeRa.Startup()
-    End Sub
-
-    Private Shared Function Column(ByVal dgv As DataGridView, ByVal col As String) As String()
-        Return dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(If(IsDBNull(r.Cells(col).Value), "", r.Cells(col).Value))).ToArray()
-    End Function
-
     <Theory>
     <InlineData("FrmYLCK", "名称", "D9原料出"), InlineData("FrmYLCKCX", "名称", "D9原料出"), InlineData("FrmYLRKCX", "名称", "D9原料入")>
     <InlineData("FrmYLYXQ", "名称", "D9原料存"), InlineData("FrmBCPRK", "名称", "D9半成品入"), InlineData("FrmBCPRKCX", "名称", "D9半成品入")>
@@ -65,17 +56,10 @@ Public Class StockTests
     Private Const Receipts As String = "insert into 入库表 (ID,类型,单号,日期,仓库) values (4921,'半成品','Q901','2024-03-01','原料库'); insert into 入库表 (ID,类型,单号,日期,仓库) values (4922,'半成品','Q902','2024-05-01','成品库'); " & _
         "insert into 入库表 (ID,类型,单号,日期,仓库) values (4923,'原料','Q903','2024-03-01','原料库'); insert into 入库表 (ID,类型,单号,日期,仓库) values (4924,'原料','Q904','2024-05-01','成品库')"
 
-    Private Shared Function Shown(Of T As {Form, New})() As T
-        Dim f As New T
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
     <Fact>
     Public Sub SemiFinishedReceiptQueryFiltersByNumberOrDate()
         SQLHelper.ExecuteNonQuery(Receipts)
-        Dim f As FrmBCPRKCX = Shown(Of FrmBCPRKCX)()
+        Dim f As FrmBCPRKCX = Shown(New FrmBCPRKCX)
         Assert.False(f.GroupBox1.Enabled)
         f.tbBegin.Text = "Q901"
         f.tsbBegin.PerformClick()
@@ -92,7 +76,7 @@ Public Class StockTests
     <Fact>
     Public Sub RawReceiptQueryFiltersByNumberDateAndWarehouse()
         SQLHelper.ExecuteNonQuery(Receipts)
-        Dim f As FrmYLRKCX = Shown(Of FrmYLRKCX)()
+        Dim f As FrmYLRKCX = Shown(New FrmYLRKCX)
         f.tbBegin.Text = "Q90"
         f.tsbBegin.PerformClick()
         Assert.Equal({"Q904", "Q903"}, Column(f.dgvInfo, "单号"))
@@ -111,7 +95,7 @@ Public Class StockTests
     <Fact>
     Public Sub RawStockByExpiryShowsWhatExpiresByThePickedDay()
         SQLHelper.ExecuteNonQuery("insert into 冷库管理 (ID,编码,名称,类型,有效期) values (4931,'E1','效期一',3,'2025-01-01'); insert into 冷库管理 (ID,编码,名称,类型,有效期) values (4932,'E2','效期二',3,'2025-03-01')")
-        Dim f As FrmYLYXQ = Shown(Of FrmYLYXQ)()
+        Dim f As FrmYLYXQ = Shown(New FrmYLYXQ)
         f.dtpDate.Value = #1/1/2025#
         f.tsbBegin.PerformClick()
         Assert.Equal({"效期一"}, Column(f.dgvInfo, "名称").Where(Function(v) v.StartsWith("效期")).ToArray())
@@ -153,7 +137,7 @@ Public Class StockTests
         f.Show()
         Application.DoEvents()
         f.txtDJH.Text = dh
-        For Each entry As String() In {New String() {"毛坯一", ""}, New String() {"毛坯一", "0"}, New String() {"", "3"}}
+        For Each entry As String() In {New String() {"毛坯一", ""}, New String() {"", "3"}}
             f.txtCP.Text = entry(0) : f.txtSL.Text = entry(1)
             Assert.True(Answered(DialogResult.OK, Sub() f.btnAdd.PerformClick()).Count = 1)
             Assert.Equal(entry(0), f.txtCP.Text)

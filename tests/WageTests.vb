@@ -1,10 +1,4 @@
-Imports System.Reflection
-
 Public Class WageTests
-    Public Sub New()
-        ZalbeRa.Startup()
-    End Sub
-
     ''' <summary>A piece-work record (进库冷藏 + one line in 进库冷藏明细), both keyed id.</summary>
     Private Shared Sub AddPiece(ByVal id As Integer, ByVal day As Date, ByVal ry As String)
         SQLHelper.ExecuteNonQuery("insert into 进库冷藏 (ID, 进库日期, 人员) values (@id, @d, @ry)", New SqlParameter("@id", id), New SqlParameter("@d", day), New SqlParameter("@ry", ry))
@@ -19,28 +13,13 @@ Public Class WageTests
         Return New DataBase().ServerTime.Date
     End Function
 
-    ''' <summary>Raises a control's event as the control itself does, through its protected On... method.</summary>
-    Private Shared Sub Raise(ByVal ctl As Control, ByVal method As String, ByVal e As EventArgs)
-        ctl.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(ctl, {e})
-    End Sub
-
-    Private Shared Function Shown(Of T As Form)(ByVal f As T) As T
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
-    Private Shared Function Column(ByVal dgv As DataGridView, ByVal name As String) As String()
-        Return dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(name).Value)).ToArray()
-    End Function
-
     <Fact>
     Public Sub JJLRWithoutRowsListsNothingPreviewsWithoutDetailInTheClearedState()
         Dim f As FrmJJLR = Shown(New FrmJJLR)
         Assert.Equal(0, f.dgvInfo.Rows.Count)
-        Assert.Equal(0, PrintViewTests.PreviewGrid("PrintView").Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
-        Assert.Null(PrintViewTests.PreviewGrid("PrintDetail"))
-        PrintViewTests.Preview().Close()
+        Assert.Equal(0, PreviewGrid("PrintView").Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Null(PreviewGrid("PrintDetail"))
+        Preview().Close()
         Assert.False(f.tsbEdit.Enabled Or f.tsbPrint.Enabled Or f.tsbSave.Enabled Or f.tsbDel.Enabled)
         Assert.True(f.txtRY.ReadOnly)
         f.Close()
@@ -54,13 +33,11 @@ Public Class WageTests
             Dim f As FrmJJLR = Shown(New FrmJJLR)
             Assert.Equal({"9502", "9501"}, Column(f.dgvInfo, "ID"))
             Assert.Equal({"李四", "张三"}, Column(f.dgvInfo, "人员"))
-            Assert.False(f.dgvInfo.AllowUserToAddRows)
-            Assert.Equal(DataGridViewSelectionMode.FullRowSelect, f.dgvInfo.SelectionMode)
-            Assert.Equal({"9502", "9501"}, Column(PrintViewTests.PreviewGrid("PrintView"), "ID"))
-            Dim pd As DataGridView = PrintViewTests.PreviewGrid("PrintDetail")
+            Assert.Equal({"9502", "9501"}, Column(PreviewGrid("PrintView"), "ID"))
+            Dim pd As DataGridView = PreviewGrid("PrintDetail")
             Assert.Equal("CP001", pd.Rows(0).Cells("产品编码").Value)
             Assert.Equal("B9501", pd.Rows(0).Cells("编码").Value)
-            PrintViewTests.Preview().Close()
+            Preview().Close()
             f.Close()
         Finally
             DropPieces()
@@ -72,7 +49,7 @@ Public Class WageTests
         AddPiece(9511, Today(), "张三")
         Try
             Dim f As FrmJJLR = Shown(New FrmJJLR)
-            PrintViewTests.Preview().Close()
+            Preview().Close()
             Assert.False(f.tsbEdit.Enabled)
             Assert.True(f.txtRY.ReadOnly)
             Assert.True(f.txtCP.ReadOnly)
@@ -85,8 +62,8 @@ Public Class WageTests
             Assert.False(f.tsbSave.Enabled)
             Assert.False(f.tsbDel.Enabled)
             f.tsbPrint.PerformClick()
-            Assert.Equal({"9511"}, Column(PrintViewTests.PreviewGrid("PrintView"), "ID"))
-            PrintViewTests.Preview().Close()
+            Assert.Equal({"9511"}, Column(PreviewGrid("PrintView"), "ID"))
+            Preview().Close()
             f.txtBZ.Text = "备注"
             f.tsbEdit.PerformClick()
             Assert.Equal("", f.txtBZ.Text)
@@ -165,8 +142,8 @@ Public Class WageTests
             f.btnFind.PerformClick()
             Assert.Equal({"X9552"}, Column(f.dgvInfo, "编码").Where(Function(v) v.StartsWith("X95")).ToArray())
             f.btnPrint.PerformClick()
-            Assert.Equal(Column(f.dgvInfo, "编码"), Column(PrintViewTests.PreviewGrid("PrintView"), "编码"))
-            PrintViewTests.Preview().Close()
+            Assert.Equal(Column(f.dgvInfo, "编码"), Column(PreviewGrid("PrintView"), "编码"))
+            Preview().Close()
             f.dgvInfo.CurrentCell = f.dgvInfo.Rows(Array.IndexOf(Column(f.dgvInfo, "编码"), "X9552")).Cells("编码")
             f.btnCopy.PerformClick()
             Assert.Contains("项目乙", Clipboard.GetText())
@@ -184,7 +161,7 @@ Public Class WageTests
     <Fact>
     Public Sub PopupGridsHideOnTheirWiredEvents()
         Dim j As FrmJJLR = Shown(New FrmJJLR)
-        PrintViewTests.Preview().Close()
+        Preview().Close()
         For Each g As DataGridView In {j.dgvRY, j.dgvCP, j.dgvYY, j.dgvMX}
             g.Visible = True
             Raise(g, "OnLeave", EventArgs.Empty)

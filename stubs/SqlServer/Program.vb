@@ -19,7 +19,6 @@ Module Program
     ' TDS packet types
     Private Const SqlBatch As Byte = &H1
     Private Const Rpc As Byte = &H3
-    Private Const Attention As Byte = &H6
     Private Const Login7 As Byte = &H10
     Private Const Prelogin As Byte = &H12
 
@@ -67,8 +66,6 @@ Module Program
                                 Run(reply, Encoding.Unicode.GetString(message, headers, message.Length - headers), Nothing)
                             Case Rpc
                                 RunRpc(reply, message)
-                            Case Attention
-                                reply.Done(&H20, 0, 0)
                             Case Else
                                 reply.Done(0, 0, 0)
                         End Select
@@ -169,26 +166,19 @@ Module Program
         Run(reply, CStr(values(0)), parameters)
     End Sub
 
-    ' One parameter's TYPE_INFO and value, for the types SqlClient sends.
+    ' One parameter's TYPE_INFO and value, for the types SqlClient sends for this program's values.
     Private Function ReadValue(reader As BinaryReader) As Object
         Dim type = reader.ReadByte()
-        Dim scale = 0
         Select Case type
-            Case &HE7, &HEF  ' NVARCHAR, NCHAR: max length, collation, then a 2-byte length or PLP chunks
+            Case &HE7  ' NVARCHAR: max length, collation, then a 2-byte length or PLP chunks
                 Dim max = reader.ReadUInt16()
                 reader.ReadBytes(5)
                 If max = &HFFFF Then Return ReadPlp(reader)
                 Dim size = reader.ReadUInt16()
                 If size = &HFFFF Then Return DBNull.Value
                 Return Encoding.Unicode.GetString(reader.ReadBytes(size))
-            Case &H26, &H6D, &H6F, &H68  ' INTN, FLTN, DATETIMN, BITN
+            Case &H26, &H6D, &H6F  ' INTN, FLTN, DATETIMN
                 reader.ReadByte()
-            Case &H6A, &H6C  ' DECIMALN, NUMERICN
-                reader.ReadBytes(2)
-                scale = reader.ReadByte()
-            Case &H2A  ' DATETIME2N
-                scale = reader.ReadByte()
-            Case &H28  ' DATEN
             Case Else
                 Throw New NotSupportedException("parameter type 0x" & type.ToString("X2") & " is not served")
         End Select
@@ -205,24 +195,10 @@ Module Program
                 End Select
             Case &H6D
                 Return If(length = 4, CDbl(BitConverter.ToSingle(b, 0)), BitConverter.ToDouble(b, 0))
-            Case &H68
-                Return b(0) <> 0
-            Case &H6F
+            Case Else  ' DATETIMN: days since 1900-01-01, then 1/300 seconds (or days and minutes in 4 bytes)
                 Dim base As New DateTime(1900, 1, 1)
                 If length = 4 Then Return base.AddDays(BitConverter.ToUInt16(b, 0)).AddMinutes(BitConverter.ToUInt16(b, 2))
                 Return base.AddDays(BitConverter.ToInt32(b, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(b, 4) / 0.3))
-            Case &H6A, &H6C
-                Dim magnitude(15) As Byte
-                Array.Copy(b, 1, magnitude, 0, length - 1)
-                Return New Decimal(BitConverter.ToInt32(magnitude, 0), BitConverter.ToInt32(magnitude, 4),
-                                   BitConverter.ToInt32(magnitude, 8), b(0) = 0, CByte(scale))
-            Case Else  ' DATETIME2N, DATEN: time in 10^-scale seconds, then 3 bytes of days since 0001-01-01
-                Dim days = b(length - 3) + (CInt(b(length - 2)) << 8) + (CInt(b(length - 1)) << 16)
-                Dim time As Long = 0
-                For i = length - 4 To 0 Step -1
-                    time = time * 256 + b(i)
-                Next
-                Return New DateTime(1, 1, 1).AddDays(days).AddTicks(time * CLng(Math.Pow(10, 7 - scale)))
         End Select
     End Function
 
