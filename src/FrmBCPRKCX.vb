@@ -30,7 +30,7 @@ Public Class FrmBCPRKCX
         If rdbID.Checked Then
             dv.RowFilter = "单号 like '" & LikeText(tbBegin.Text) & "%'"
         Else
-            dv.RowFilter = "日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+            dv.RowFilter = DayRange("日期", dtpBegin.Value, dtpEnd.Value)
         End If
     End Sub
 

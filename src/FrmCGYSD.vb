@@ -72,7 +72,7 @@ Public Class FrmCGYSD
     Private Sub RefreshQuery()
         Dim filter As String = ""
         If rdbID.Checked Then filter = "单号 like '" & LikeText(txtDDH.Text) & "%'"
-        If rdbDate.Checked Then filter = "日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+        If rdbDate.Checked Then filter = DayRange("日期", dtpBegin.Value, dtpEnd.Value)
         If cboStatus.SelectedIndex >= 0 Then
             If filter <> "" Then filter = filter & " and "
             filter = filter & "状态='" & cboStatus.Text & "'"

@@ -60,7 +60,7 @@ Public Class FrmFHDCX
         If rdbID.Checked Then
             dvDispatch.RowFilter = "单号 like '" & LikeText(txtDDH.Text) & "%'"
         ElseIf rdbDate.Checked Then
-            dvDispatch.RowFilter = "日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+            dvDispatch.RowFilter = DayRange("日期", dtpBegin.Value, dtpEnd.Value)
         End If
         GroupBox1.Enabled = rdbDate.Checked
         dgvInfo.DataSource = dvDispatch

@@ -75,7 +75,7 @@ Public Class FrmYBB
     Private Sub cxdg()
         ds = DB.GetDataTable("select k.*, b.名称 as 车间 from 检索冷藏 as k left join 员工信息表 as y on k.人员=y.名称 left join 部门表 as b on y.职位部门ID=b.ID")
         dv.Table = ds
-        Dim filter As String = "进库日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 进库日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+        Dim filter As String = DayRange("进库日期", dtpBegin.Value, dtpEnd.Value)
         If cboLB.SelectedIndex > 0 Then filter &= " and lb='" & Replace(cboLB.Text, "'", "''") & "'"
         If chkCJ.Checked Then filter &= " and 车间='" & Replace(cboCJ.Text, "'", "''") & "'"
         dv.RowFilter = filter

@@ -27,7 +27,7 @@ Public Class FrmYLRKCX
         If rdbID.Checked Then
             filter = "单号 like '" & LikeText(tbBegin.Text) & "%'"
         Else
-            filter = "日期 >= '" & Format(dtpBegin.Value, "yyyy-MM-dd") & "' and 日期 < '" & Format(dtpEnd.Value.AddDays(1), "yyyy-MM-dd") & "'"
+            filter = DayRange("日期", dtpBegin.Value, dtpEnd.Value)
         End If
         If cboCK.Text <> "" Then filter = filter & " and 仓库 = '" & Replace(cboCK.Text, "'", "''") & "'"
         DVInfo.RowFilter = filter

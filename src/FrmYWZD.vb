@@ -19,7 +19,7 @@ Public Class FrmYWZD
     End Sub
 
     Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
-        CType(dgvInfo.DataSource, DataTable).DefaultView.RowFilter = "业务日期 >= '" & Format(dtpBeginDate.Value, "yyyy-MM-dd") & "' and 业务日期 < '" & Format(dtpEndDate.Value.AddDays(1), "yyyy-MM-dd") & "'"
+        CType(dgvInfo.DataSource, DataTable).DefaultView.RowFilter = DayRange("业务日期", dtpBeginDate.Value, dtpEndDate.Value)
     End Sub
 
     Private Sub DGV_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)

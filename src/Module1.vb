@@ -124,6 +124,13 @@ Module Module1
     End Function
 
     ''' <summary>
+    ''' A DataView RowFilter on the date column col, from the day of dBegin through the whole day of dEnd.
+    ''' </summary>
+    Public Function DayRange(ByVal col As String, ByVal dBegin As Date, ByVal dEnd As Date) As String
+        Return col & " >= '" & Format(dBegin, "yyyy-MM-dd") & "' and " & col & " < '" & Format(dEnd.AddDays(1), "yyyy-MM-dd") & "'"
+    End Function
+
+    ''' <summary>
     ''' Writes one value under HKEY_CURRENT_USER\strPath.
     ''' </summary>
     Public Sub SetKey(ByVal strName As String, ByVal strValue As String, ByVal strPath As String)
