@@ -26,12 +26,12 @@ Module Module1
     Public tsbtClear, tsbtSave, tsbtEdit, tsbtDel As Boolean
 
     ''' <summary>
-    ''' Puts the row number in the row header; called from RowPostPaint.
+    ''' Draws the row number in the row header, at its right so that the current-row arrow stays
+    ''' visible; called from RowPostPaint, after the row itself is painted.
     ''' </summary>
     Public Sub dgvNo(ByVal dgv As DataGridView, ByVal e As DataGridViewRowPostPaintEventArgs)
-        Dim strNo As String = (e.RowIndex + 1).ToString()
-        Dim cell As DataGridViewRowHeaderCell = dgv.Rows(e.RowIndex).HeaderCell
-        If strNo <> CStr(cell.Value) Then cell.Value = strNo
+        Dim rect As New Rectangle(e.RowBounds.Left, e.RowBounds.Top, dgv.RowHeadersWidth - 4, e.RowBounds.Height)
+        TextRenderer.DrawText(e.Graphics, (e.RowIndex + 1).ToString(), dgv.Font, rect, dgv.RowHeadersDefaultCellStyle.ForeColor, TextFormatFlags.Right Or TextFormatFlags.VerticalCenter)
     End Sub
 
     ''' <summary>

@@ -92,10 +92,7 @@ Public Class MainTests
 
     ''' <summary>How many of clb's items the screen shows ticked.</summary>
     Private Shared Function TicksOnScreen(ByVal clb As CheckedListBox) As Integer
-        Dim bmp As New Drawing.Bitmap(clb.Width, clb.Height)
-        Using g As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
-            g.CopyFromScreen(clb.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, clb.Size)
-        End Using
+        Dim bmp As Drawing.Bitmap = OnScreen(clb)
         Return Enumerable.Range(0, clb.Items.Count).Count(Function(i) bmp.GetPixel(6, clb.GetItemRectangle(i).Y + 8).GetBrightness() < 0.5)
     End Function
 

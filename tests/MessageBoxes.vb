@@ -42,6 +42,15 @@ Friend Module MessageBoxes
         ctl.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(ctl, {e})
     End Sub
 
+    ''' <summary>What the screen shows of ctl, read off the screen.</summary>
+    Friend Function OnScreen(ByVal ctl As Control) As Drawing.Bitmap
+        Dim bmp As New Drawing.Bitmap(ctl.Width, ctl.Height)
+        Using g As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
+            g.CopyFromScreen(ctl.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, ctl.Size)
+        End Using
+        Return bmp
+    End Function
+
     Friend Function Preview() As Form
         Return Application.OpenForms.Cast(Of Form).Last(Function(f) f.Text = "打印预览")
     End Function

@@ -26,6 +26,14 @@ Public Class StockTests
         SQLHelper.ExecuteNonQuery(Rows)
     End Sub
 
+    ''' <summary>Each row header's dark pixels right of the current-row arrow, as a string of # and . marks.</summary>
+    Private Shared Function NumbersOnScreen(ByVal dgv As DataGridView) As String()
+        Dim bmp As Drawing.Bitmap = OnScreen(dgv)
+        Return Enumerable.Range(0, dgv.Rows.Count).Select(Function(i) dgv.GetRowDisplayRectangle(i, False)).Select(Function(r) _
+            String.Concat(From y In Enumerable.Range(r.Top + 1, r.Height - 2) From x In Enumerable.Range(r.Left + 16, dgv.RowHeadersWidth - 18) _
+                          Select If(bmp.GetPixel(x, y).GetBrightness() < 0.5, "#", "."))).ToArray()
+    End Function
+
     <Fact>
     Public Sub SemiFinishedReceiptSavesItsItemsRefusesAnEmptyOneAndNumbersItsRows()
         SQLHelper.ExecuteNonQuery(Seed)
@@ -43,10 +51,9 @@ Public Class StockTests
         Dim dt As DataTable = SQLHelper.ExecuteDataTable("select 类型, 仓库, 人员, 编码, 名称, 数量 from 入库表 where 单号='BR901' order by ID")
         Assert.Equal({"半成品|原料库|张三|B1|半成品一|2", "半成品|原料库|张三|B2||3"}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
         Assert.Equal(2, Column(f.dgvInfo, "单号").Count(Function(v) v = "BR901"))
-        f.dgvInfo.Refresh()
         Application.DoEvents()
         Dim n As Integer = f.dgvInfo.Rows.Count
-        Assert.Equal(Enumerable.Range(1, n).Select(Function(i) CStr(i)).ToArray(), f.dgvInfo.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.HeaderCell.Value)).ToArray())
+        Assert.Equal(n, NumbersOnScreen(f.dgvInfo).Where(Function(h) h.Contains("#")).Distinct().Count())
         f.tsbClear.PerformClick()
         Assert.Equal("", f.cboCK.Text & f.txtPZH.Text & f.txtRY.Text & f.txtBM.Text)
         f.Close()
