@@ -112,8 +112,6 @@ Public Class FrmJJLR
 
         dv.RowFilter = filter
         dv.Sort = OrderStr
-
-        Call CreatDataTable()
     End Sub
 
     Private Sub CreatDataTable()   '创建datatable
@@ -132,9 +130,10 @@ Public Class FrmJJLR
 
         Dim ryfor As Integer
 
-        ' Copies one header row for each row left visible by the current filter, in the view's
-        ' order.
+        ' Copies one header row for each ID left visible by the current filter, in the view's
+        ' order; dv has a row per detail line, sorted by ID, so a repeated ID is skipped.
         For ryfor = 0 To dv.Count - 1  '循环行
+            If ryfor > 0 AndAlso dv.Item(ryfor).Item("ID").Equals(dv.Item(ryfor - 1).Item("ID")) Then Continue For
 
             Dim drR As DataRow
 
@@ -150,11 +149,12 @@ Public Class FrmJJLR
             dtC = db.GetDataTable("select a.lb 产品类别,a.KCID,a.MXID,a.sl 数量,a.ZL 重量,a.QSRQ 保质期,a.编码,c.编码 产品编码,a.HGS 合格数 from 进库冷藏明细 as a,进库冷藏 as b,冷库管理 as c where a.ID=b.ID and a.KCID=c.ID and b.ID='" & dv.Item(ryfor).Item("ID") & "' ")
             dataC.Table = dtC
             dataC.Sort = "MXID asc"
-            ' The upper bound is evaluated once, so rows added inside the loop are not visited
-            ' again.
+            ' Each header's detail lines are copied, in MXID order, into dataM, which takes its
+            ' columns from the first detail query.
+            If ryfor = 0 Then dataM = dtC.Clone
             For j As Integer = 0 To dataC.Count - 1
                 Dim drC As DataRow
-                drC = dtC.NewRow
+                drC = dataM.NewRow
 
 
                 drC("产品编码") = dataC(j).Item("产品编码")
@@ -164,12 +164,12 @@ Public Class FrmJJLR
                 drC("编码") = dataC(j).Item("编码")
 
 
-                dtC.Rows.Add(drC)
+                dataM.Rows.Add(drC)
             Next
         Next
 
-        ' When dv has no rows the loop never runs, and dtC is still Nothing here.
-        OpenPrintView(dataV, "进库冷藏.rdlc", "PrintView", dtC)
+        ' When dv has no rows the loop never runs, and dataM is still the empty 进库冷藏明细 table.
+        OpenPrintView(dataV, "进库冷藏.rdlc", "PrintView", dataM)
 
     End Sub
 

@@ -47,7 +47,7 @@ Public Class FrmJSCX
     End Sub
 
 
-    Private Sub dgvRY_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvRY.GotFocus
+    Private Sub dgvRY_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvRY.LostFocus
         dgvRY.Visible = False
     End Sub
 End Class

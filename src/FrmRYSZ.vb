@@ -75,7 +75,7 @@ Public Class FrmRYSZ
             Dim ff As String
             Dim gg As Integer
 
-            If e.Node.Text.Substring(0, 4) = "附属单位" Then
+            If Strings.Left(e.Node.Text, 4) = "附属单位" Then
                 ff = e.Node.Text.Replace("附属单位--", "")
                 ' Keeps only the text after the last "]", e.g. "[01]Name" gives "Name"; with no
                 ' "]" LastIndexOf is -1 and the whole text is kept.
@@ -94,7 +94,8 @@ Public Class FrmRYSZ
                 DV.RowFilter = "名称='" & ff.Replace("'", "''") & "'"
 
                 ' Column 0 of the first match becomes the current ID and column 2 the name, both
-                ' mirrored into RYDR.
+                ' mirrored into RYDR; a caption that names no row leaves the selection as it was.
+                If DV.Count = 0 Then Exit Sub
                 Dqduxh = DV.Item(0).Item(0).ToString
 
                 RYDR.strYGXM = DV.Item(0).Item(2).ToString

@@ -68,8 +68,9 @@ Partial Class FrmXSDDGL
         Me.tsmSHDD = New ToolStripMenuItem With {.Text = "审核定单"}
         Me.tsmCKMX = New ToolStripMenuItem With {.Text = "查看明细"}
         Me.tsmBD = New ToolStripMenuItem With {.Text = "定单取消"}
+        Me.tsmClose = New ToolStripMenuItem With {.Text = "关闭"}
         Me.cmsInfo = New ContextMenuStrip
-        Me.cmsInfo.Items.AddRange(New ToolStripItem() {Me.tsmSHDD, Me.tsmCKMX, Me.tsmBD})
+        Me.cmsInfo.Items.AddRange(New ToolStripItem() {Me.tsmSHDD, Me.tsmCKMX, Me.tsmBD, Me.tsmClose})
         Me.dgvInfo = New DataGridView With {.ContextMenuStrip = Me.cmsInfo, .Location = New Point(0, 84), .Size = New Size(760, 200), .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
         Me.dgvMX = New DataGridView With {.Location = New Point(0, 290), .Size = New Size(760, 168), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
         Me.tslSL = New ToolStripStatusLabel With {.Text = "数量："}

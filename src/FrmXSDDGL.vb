@@ -100,7 +100,7 @@ Public Class FrmXSDDGL
     End Sub
 
     '关闭窗体
-    Private Sub tsmClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
+    Private Sub tsmClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click, tsmClose.Click
         Me.Close()
     End Sub
     '审核定单

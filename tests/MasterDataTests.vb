@@ -64,6 +64,22 @@ Public Class MasterDataTests
     End Sub
 
     <Fact>
+    Public Sub ClickingATreeNodeSelectsItsEmployeeAndOneOfNoRowKeepsTheSelection()
+        SQLHelper.ExecuteNonQuery("insert into 员工信息表 (ID,编码,名称,状态) values (904,'','王','L'); insert into 员工信息表 (ID,编码,名称,状态) values (905,'905','[实习]周五','L')")
+        Try
+            Dim f As FrmRYSZ = Shown(New FrmRYSZ)
+            For Each caption As String In {"[]王", "[905][实习]周五"}
+                Dim node As TreeNode = f.TreeView1.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = caption)
+                Raise(f.TreeView1, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
+                Assert.Equal({"904", "王"}, {RYDR.strBH, RYDR.strYGXM})
+            Next
+            f.Close()
+        Finally
+            SQLHelper.ExecuteNonQuery("delete from 员工信息表 where ID in (904, 905)")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FindEmployeeFromTheMenuEnterAndTheButton()
         SQLHelper.ExecuteNonQuery("insert into 员工信息表 (ID,编码,名称,状态) values (903,'903','孙三','L')")
         Dim f As FrmRYSZ = Shown(New FrmRYSZ)

@@ -14,29 +14,31 @@ Public Class WageTests
     End Function
 
     <Fact>
-    Public Sub JJLRWithoutRowsListsNothingPreviewsWithoutDetailInTheClearedState()
+    Public Sub JJLRWithoutRowsListsNothingInTheClearedState()
         Dim f As FrmJJLR = Shown(New FrmJJLR)
         Assert.Equal(0, f.dgvInfo.Rows.Count)
-        Assert.Equal(0, PreviewGrid("PrintView").Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
-        Assert.Null(PreviewGrid("PrintDetail"))
-        Preview().Close()
         Assert.False(f.tsbEdit.Enabled Or f.tsbPrint.Enabled Or f.tsbSave.Enabled Or f.tsbDel.Enabled)
         Assert.True(f.txtRY.ReadOnly)
         f.Close()
     End Sub
 
     <Fact>
-    Public Sub JJLRListsThePickerDayToTheServerDayNewestFirstAndPreviewsThem()
+    Public Sub JJLRListsThePickerDayToTheServerDayNewestFirstAndPrintsEachRecordOnce()
         Dim d As Date = Today()
         AddPiece(9501, d, "张三") : AddPiece(9502, d, "李四") : AddPiece(9503, d.AddDays(-1), "张三") : AddPiece(9504, d.AddDays(1), "张三")
+        SQLHelper.ExecuteNonQuery("insert into 进库冷藏明细 (MXID, ID, KCID, lb, sl, ZL, 编码, HGS) values (9505, 9501, 1, '成品', 3, 1, 'B9505', 3)")
         Try
+            Dim previews As Integer = Application.OpenForms.Cast(Of Form).Count(Function(x) x.Text = "打印预览")
             Dim f As FrmJJLR = Shown(New FrmJJLR)
-            Assert.Equal({"9502", "9501"}, Column(f.dgvInfo, "ID"))
-            Assert.Equal({"李四", "张三"}, Column(f.dgvInfo, "人员"))
+            Assert.Equal(previews, Application.OpenForms.Cast(Of Form).Count(Function(x) x.Text = "打印预览"))
+            Assert.Equal({"9502", "9501", "9501"}, Column(f.dgvInfo, "ID"))
+            Assert.Equal({"李四", "张三", "张三"}, Column(f.dgvInfo, "人员"))
+            Raise(f.dgvInfo, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, 0))
+            f.tsbPrint.PerformClick()
             Assert.Equal({"9502", "9501"}, Column(PreviewGrid("PrintView"), "ID"))
             Dim pd As DataGridView = PreviewGrid("PrintDetail")
-            Assert.Equal("CP001", pd.Rows(0).Cells("产品编码").Value)
-            Assert.Equal("B9501", pd.Rows(0).Cells("编码").Value)
+            Assert.Equal({"B9502", "B9501", "B9505"}, Column(pd, "编码"))
+            Assert.Equal({"CP001", "CP001", "CP001"}, Column(pd, "产品编码"))
             Preview().Close()
             f.Close()
         Finally
@@ -49,7 +51,6 @@ Public Class WageTests
         AddPiece(9511, Today(), "张三")
         Try
             Dim f As FrmJJLR = Shown(New FrmJJLR)
-            Preview().Close()
             Assert.False(f.tsbEdit.Enabled)
             Assert.True(f.txtRY.ReadOnly)
             Assert.True(f.txtCP.ReadOnly)
@@ -161,7 +162,6 @@ Public Class WageTests
     <Fact>
     Public Sub PopupGridsHideOnTheirWiredEvents()
         Dim j As FrmJJLR = Shown(New FrmJJLR)
-        Preview().Close()
         For Each g As DataGridView In {j.dgvRY, j.dgvCP, j.dgvYY, j.dgvMX}
             g.Visible = True
             Raise(g, "OnLeave", EventArgs.Empty)
@@ -188,9 +188,11 @@ Public Class WageTests
         Raise(q.dgvRY, "OnLeave", EventArgs.Empty)
         Assert.False(q.dgvRY.Visible)
         q.Close()
-        For Each g As DataGridView In {New FrmJSLR().dgvRY, New FrmLRCX().dgvCP}
+        For Each g As DataGridView In {New FrmJSLR().dgvRY, New FrmLRCX().dgvCP, New FrmJSCX().dgvRY}
             Dim f As Form = Shown(g.FindForm())
             g.Visible = True
+            Raise(g, "OnGotFocus", EventArgs.Empty)
+            Assert.True(g.Visible)
             Raise(g, "OnLostFocus", EventArgs.Empty)
             Assert.False(g.Visible)
             f.Close()
