@@ -14,7 +14,7 @@ Public Class FrmCPSZ
     End Sub
 
     Private Sub FrmCPSZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        db = New DataBase : O0O10l("")
+        db = New DataBase : LoadData("")
     End Sub
 
     Private Sub Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbClose.Click
@@ -25,7 +25,7 @@ Public Class FrmCPSZ
     ''' Both arguments are Nothing, so the called routine must not rely on sender or e.
     ''' </summary>
     Private Sub dgvInfo_CellEvent(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvInfo.CellDoubleClick
-        Call Ol0l1l1O00l1O(Nothing, Nothing)
+        Call tsbEdit_Click(Nothing, Nothing)
 
     End Sub
 
@@ -38,11 +38,11 @@ Public Class FrmCPSZ
     End Sub
 
     Private Sub LoadAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbBrush.Click
-        Call O0O10l("")
+        Call LoadData("")
 
     End Sub
 
-    Private Sub Ol0l1l1O00l1O(ByVal sender As Object, ByVal e As EventArgs) Handles tsbEdit.Click
+    Private Sub tsbEdit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbEdit.Click
         If dgvInfo.CurrentRow Is Nothing Then Exit Sub
         With dgvInfo.CurrentRow
             txtBM.Text = .Cells("CPDM").Value.ToString
@@ -55,7 +55,7 @@ Public Class FrmCPSZ
         End With
     End Sub
 
-    Private Sub O0O10l(ByVal strFilter As String)
+    Private Sub LoadData(ByVal strFilter As String)
         dtInfo = db.GetDataTable("select * from tb_ZLCP order by CPDM")
         dvInfo = New DataView(dtInfo)
         dvInfo.RowFilter = strFilter
@@ -67,7 +67,7 @@ Public Class FrmCPSZ
         SQLHelper.ExecuteNonQuery("update tb_ZLCP set CPDM=@dm,CPMC=@mc,CPPY=@py,CPGG=@gg,CPDW=@dw,CPDJ=@dj where ID=@id", New SqlClient.SqlParameter("@dm", txtBM.Text), _
             New SqlClient.SqlParameter("@mc", txtMC.Text), New SqlClient.SqlParameter("@py", txtPY.Text), New SqlClient.SqlParameter("@gg", txtGG.Text), _
             New SqlClient.SqlParameter("@dw", cboDW.Text), New SqlClient.SqlParameter("@dj", Val(txtDJ.Text)), New SqlClient.SqlParameter("@id", gbInfo.Tag))
-        O0O10l("")
+        LoadData("")
         MsgBox("保存成功！")
     End Sub
 End Class
