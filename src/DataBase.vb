@@ -4,10 +4,10 @@ Imports System.Data.SqlClient
 ''' A form's own connection to the database of start.ini.
 ''' </summary>
 Public Class DataBase
-    Private cn As New SqlConnection(ZalbeRa.ConnectionString)
+    Private cn As New SqlConnection(MdlIni.ConnectionString)
 
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     ''' <summary>

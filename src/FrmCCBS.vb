@@ -11,7 +11,7 @@ Partial Public Class FrmCCBS
     Dim str4 As String
 
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     Private Sub FrmCCBS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

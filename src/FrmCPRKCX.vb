@@ -9,7 +9,7 @@ Public Class FrmCPRKCX
     ''' Runs once, before this form type is first used.
     ''' </summary>
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     Private Sub FrmCPRKCX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -6,7 +6,7 @@ Partial Class FrmCPSZ
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         mDispose(disposing, components)
-        ZalbeRa.IniUnique(MdlStart.Ini只运行一个程序, False)
+        MdlIni.IniUnique(MdlStart.Ini只运行一个程序, False)
         MyBase.Dispose(disposing)
     End Sub
 

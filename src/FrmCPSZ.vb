@@ -10,7 +10,7 @@ Public Class FrmCPSZ
     Dim strFlag As String
 
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     Private Sub FrmCPSZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -10,7 +10,7 @@ Public Class FrmDDRK
     Dim intRow As Integer
 
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     Private Sub FrmDDRK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -9,7 +9,7 @@ Public Class FrmDY
     Public Shared dtXX As New DataTable
 
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     Private Sub FrmDY_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp

@@ -21,10 +21,10 @@ Public Class FrmMPCK
 
     ''' <summary>
     ''' Shared constructor: runs once per class, before the first form instance is created, so
-    ''' ZalbeRa.Startup is called only once however many forms open.
+    ''' MdlIni.Startup is called only once however many forms open.
     ''' </summary>
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     Private Sub FrmMPCK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

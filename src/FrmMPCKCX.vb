@@ -15,11 +15,11 @@ Public Class FrmMPCKCX
     End Sub
 
     ''' <summary>
-    ''' Runs once per class before the first instance, so ZalbeRa.Startup is not repeated for each
+    ''' Runs once per class before the first instance, so MdlIni.Startup is not repeated for each
     ''' form opened.
     ''' </summary>
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     ''' <summary>

@@ -11,7 +11,7 @@ Partial Public Class FrmMain
     ''' the type cannot be initialised and no FrmMain can be created afterwards.
     ''' </summary>
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     ''' <summary>

@@ -7,8 +7,8 @@ Module MdlStart
 
     <STAThread()> _
     Sub Main()
-        ZalbeRa.Startup()
-        If Not ZalbeRa.IniUnique(Ini只运行一个程序, True) Then
+        MdlIni.Startup()
+        If Not MdlIni.IniUnique(Ini只运行一个程序, True) Then
             MsgBox("程序已经在运行！", MsgBoxStyle.OkOnly, "系统提示:")
             Exit Sub
         End If

@@ -154,7 +154,7 @@ Module Module1
         Dim frm As New Form With {.Text = "打印预览", .Size = New Size(800, 600)}
         Dim rv As New Microsoft.Reporting.WinForms.ReportViewer With {.Dock = DockStyle.Fill}
         frm.Controls.Add(rv)
-        rv.LocalReport.ReportPath = IO.Path.Combine(ZalbeRa.AppFolder, rdlc)
+        rv.LocalReport.ReportPath = IO.Path.Combine(MdlIni.AppFolder, rdlc)
         rv.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource(strName, view))
         If detail IsNot Nothing Then rv.LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource("PrintDetail", detail))
         rv.RefreshReport()

@@ -5,12 +5,12 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class SQLHelper
     Shared Sub New()
-        ZalbeRa.Startup()
+        MdlIni.Startup()
     End Sub
 
     Public Shared Function ExecuteDataTable(ByVal sql As String, ByVal ParamArray ps() As SqlParameter) As DataTable
         Dim dt As New DataTable("Table")
-        Using cn As New SqlConnection(ZalbeRa.ConnectionString), da As New SqlDataAdapter(sql, cn)
+        Using cn As New SqlConnection(MdlIni.ConnectionString), da As New SqlDataAdapter(sql, cn)
             da.SelectCommand.Parameters.AddRange(ps)
             da.Fill(dt)
         End Using
@@ -18,7 +18,7 @@ Public Class SQLHelper
     End Function
 
     Public Shared Function ExecuteNonQuery(ByVal sql As String, ByVal ParamArray ps() As SqlParameter) As Integer
-        Using cn As New SqlConnection(ZalbeRa.ConnectionString), cmd As New SqlCommand(sql, cn)
+        Using cn As New SqlConnection(MdlIni.ConnectionString), cmd As New SqlCommand(sql, cn)
             cmd.Parameters.AddRange(ps)
             cn.Open()
             Return cmd.ExecuteNonQuery()

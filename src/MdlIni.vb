@@ -5,7 +5,7 @@ Imports System.Threading
 ''' Reads start.ini beside the exe once: the database connection, the two database codes and the
 ''' single-copy setting.
 ''' </summary>
-Module ZalbeRa
+Module MdlIni
     Friend ConnectionString As String
     Private blnRead As Boolean
     Private mtxUnique As Mutex
