@@ -23,35 +23,35 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The entry points get no sender or event data, so ShowFeature1 to ShowFeature7 must not read
-    ''' their arguments.
+    ''' The toolbar buttons pass no sender or event data on, so the menu handlers they call must not
+    ''' read their arguments.
     ''' </summary>
-    Private Sub RunFeature1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbJJLR.Click
-        ShowFeature1(Nothing, Nothing)
+    Private Sub tsbJJLR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbJJLR.Click
+        tsmSJLR_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub RunFeature2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRBB.Click
-        ShowFeature2(Nothing, Nothing)
+    Private Sub tsbRBB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRBB.Click
+        tsmRBB_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub RunFeature3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCPSZ.Click
-        ShowFeature3(Nothing, Nothing)
+    Private Sub tsbCPSZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCPSZ.Click
+        tsmCPSZ_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub RunFeature4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRYSZ.Click
-        ShowFeature4(Nothing, Nothing)
+    Private Sub tsbRYSZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRYSZ.Click
+        tsmRYSZ_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub RunFeature5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbJGMX.Click
-        ShowFeature5(Nothing, Nothing)
+    Private Sub tsbJGMX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbJGMX.Click
+        tsmJGMX_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub RunFeature6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbQJLR.Click
-        ShowFeature6(Nothing, Nothing)
+    Private Sub tsbQJLR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbQJLR.Click
+        tsmJJKJ_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub RunFeature7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCPGX.Click
-        ShowFeature7(Nothing, Nothing)
+    Private Sub tsbCPGX_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCPGX.Click
+        tsmCPGX_Click(Nothing, Nothing)
     End Sub
 
     ''' <summary>
@@ -77,118 +77,118 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' A tree node and its menu item call the same OpenSelection method, so a change there affects
+    ''' A tree node and its menu item call the same Open method, so a change there affects
     ''' both routes.
     ''' </summary>
-    Private Sub TreeNode1_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvDD.AfterSelect
-        OpenSelection1()
+    Private Sub trvDD_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvDD.AfterSelect
+        OpenDDGL()
     End Sub
 
-    Private Sub TreeNode2_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvCG.AfterSelect
-        OpenSelection2()
+    Private Sub trvCG_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvCG.AfterSelect
+        OpenCGGL()
     End Sub
 
-    Private Sub TreeNode3_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvYL.AfterSelect
-        OpenSelection3()
+    Private Sub trvYL_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvYL.AfterSelect
+        OpenYLGL()
     End Sub
 
-    Private Sub TreeNode4_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvBCP.AfterSelect
-        OpenSelection4()
+    Private Sub trvBCP_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvBCP.AfterSelect
+        OpenBCP()
     End Sub
 
-    Private Sub TreeNode5_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvJJ.AfterSelect
-        OpenSelection5()
+    Private Sub trvJJ_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvJJ.AfterSelect
+        OpenJJGL()
     End Sub
 
-    Private Sub TreeNode6_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvCP.AfterSelect
-        OpenSelection6()
+    Private Sub trvCP_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvCP.AfterSelect
+        OpenCPGL()
     End Sub
 
-    Private Sub TreeNode7_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvGL.AfterSelect
-        OpenSelection7()
+    Private Sub trvGL_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvGL.AfterSelect
+        OpenJCSZ()
     End Sub
 
-    Private Sub MenuSelection6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmCPGL.Click
-        OpenSelection6()
+    Private Sub tsmCPGL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmCPGL.Click
+        OpenCPGL()
     End Sub
 
-    Private Sub MenuSelection1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmDDGL.Click
-        OpenSelection1()
+    Private Sub tsmDDGL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmDDGL.Click
+        OpenDDGL()
     End Sub
 
-    Private Sub MenuSelection2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmCGGL.Click
-        OpenSelection2()
+    Private Sub tsmCGGL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmCGGL.Click
+        OpenCGGL()
     End Sub
 
-    Private Sub MenuSelection3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmYLGL.Click
-        OpenSelection3()
+    Private Sub tsmYLGL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmYLGL.Click
+        OpenYLGL()
     End Sub
 
-    Private Sub MenuSelection4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
-        OpenSelection4()
+    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
+        OpenBCP()
     End Sub
 
-    Private Sub MenuSelection5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmGZ.Click
-        OpenSelection5()
+    Private Sub tsmGZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmGZ.Click
+        OpenJJGL()
     End Sub
 
-    Private Sub MenuSelection7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmJCSZ.Click
-        OpenSelection7()
+    Private Sub tsmJCSZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmJCSZ.Click
+        OpenJCSZ()
     End Sub
 
-    Private Sub ShowFeature1(ByVal sender As Object, ByVal e As EventArgs) Handles tsmSJLR.Click
+    Private Sub tsmSJLR_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmSJLR.Click
         OpenChild("FrmJJLR")
     End Sub
 
-    Private Sub ShowFeature2(ByVal sender As Object, ByVal e As EventArgs) Handles tsmRBB.Click
+    Private Sub tsmRBB_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmRBB.Click
         OpenChild("FrmRBB")
     End Sub
 
-    Private Sub ShowFeature3(ByVal sender As Object, ByVal e As EventArgs) Handles tsmCPSZ.Click
+    Private Sub tsmCPSZ_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmCPSZ.Click
         OpenChild("FrmCPSZ")
     End Sub
 
-    Private Sub ShowFeature4(ByVal sender As Object, ByVal e As EventArgs) Handles tsmRYSZ.Click
+    Private Sub tsmRYSZ_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmRYSZ.Click
         OpenChild("FrmRYSZ")
     End Sub
 
-    Private Sub ShowFeature5(ByVal sender As Object, ByVal e As EventArgs) Handles tsmJGMX.Click
+    Private Sub tsmJGMX_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmJGMX.Click
         OpenChild("FrmJGMX")
     End Sub
 
-    Private Sub ShowFeature6(ByVal sender As Object, ByVal e As EventArgs) Handles tsmJJKJ.Click
+    Private Sub tsmJJKJ_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmJJKJ.Click
         OpenChild("FrmKJLR")
     End Sub
 
-    Private Sub ShowFeature7(ByVal sender As Object, ByVal e As EventArgs) Handles tsmCPGX.Click
+    Private Sub tsmCPGX_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmCPGX.Click
         OpenChild("FrmCPGX")
     End Sub
 
-    Private Sub OpenSelection1()
+    Private Sub OpenDDGL()
         OpenNode(TabDDGL, trvDD)
     End Sub
 
-    Private Sub OpenSelection2()
+    Private Sub OpenCGGL()
         OpenNode(TabCGGL, trvCG)
     End Sub
 
-    Private Sub OpenSelection3()
+    Private Sub OpenYLGL()
         OpenNode(TabYLGL, trvYL)
     End Sub
 
-    Private Sub OpenSelection4()
+    Private Sub OpenBCP()
         OpenNode(TabBCP, trvBCP)
     End Sub
 
-    Private Sub OpenSelection5()
+    Private Sub OpenJJGL()
         OpenNode(TabJJGL, trvJJ)
     End Sub
 
-    Private Sub OpenSelection6()
+    Private Sub OpenCPGL()
         OpenNode(TabCPGL, trvCP)
     End Sub
 
-    Private Sub OpenSelection7()
+    Private Sub OpenJCSZ()
         OpenNode(TabJCSZ, trvGL)
     End Sub
 
