@@ -63,8 +63,7 @@ Public Class FrmBCPRK
         Me.Close()
     End Sub
 
-    Private Sub dgvA_PostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
-        ' Always draws on dgvInfo, whichever grid raised the paint event.
+    Private Sub dgvInfo_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvInfo.RowPostPaint
         dgvNo(dgvInfo, e)
     End Sub
 

@@ -27,10 +27,7 @@ Public Class FrmCPGX
         Call dgvNo(dgvGX, e)
     End Sub
 
-    ''' <summary>
-    ''' Only closes the form; nothing is saved here.
-    ''' </summary>
-    Private Sub btnSave_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
@@ -65,7 +62,7 @@ Public Class FrmCPGX
         Call btun_del_CCBCP(Nothing, Nothing)
     End Sub
 
-    Private Sub tsmclose_cp_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmClose_CP.Click
+    Private Sub tsmClose_CP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmClose_CP.Click
         Call btun_select(Nothing, Nothing)
     End Sub
 

@@ -15,7 +15,7 @@ Public Class FrmCPKC
         dgvInfo.DataSource = dv
     End Sub
 
-    Private Sub tsbexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
+    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
 

@@ -23,10 +23,7 @@ Public Class FrmCPMX
         dgvInfo.DataSource = dv
     End Sub
 
-    ''' <summary>
-    ''' Bound to btnQuit despite its name. Renaming that designer field breaks this Handles clause.
-    ''' </summary>
-    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
+    Private Sub btnQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
         Me.Close()
     End Sub
 

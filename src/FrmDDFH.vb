@@ -8,7 +8,7 @@ Public Class FrmDDFH
     Private iNum As Integer
     Private mvBH, MvCG, mvCX As String
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
+    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click
         Me.Close()
     End Sub
 
@@ -30,7 +30,7 @@ Public Class FrmDDFH
         dgvKH.Visible = False
     End Sub
 
-    Private Sub DataGridView1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvCP.LostFocus
+    Private Sub dgvCP_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvCP.LostFocus
         dgvCP.Visible = False
     End Sub
 

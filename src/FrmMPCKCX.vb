@@ -22,10 +22,7 @@ Public Class FrmMPCKCX
         MdlIni.Startup()
     End Sub
 
-    ''' <summary>
-    ''' Wired to btnQuit, not a toolbar button.
-    ''' </summary>
-    Private Sub tsbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
+    Private Sub btnQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
         Me.Close()
     End Sub
 

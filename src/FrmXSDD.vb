@@ -29,10 +29,7 @@ Partial Public Class FrmXSDD
         Me.dgvKH.Visible = False
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this hides the goods grid dgvCP, not dgvKH.
-    ''' </summary>
-    Private Sub dgvKH_Copy_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCP.Leave
+    Private Sub dgvCP_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCP.Leave
         Me.dgvCP.Visible = False
     End Sub
 

@@ -11,10 +11,7 @@ Public Class FrmYWZD
         Call db.Binddata(dgvInfo, "业务帐单表", mysql)
     End Sub
 
-    ''' <summary>
-    ''' Wired to btnClose by its Handles clause, not to anything named btnExit.
-    ''' </summary>
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
