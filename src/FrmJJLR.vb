@@ -104,14 +104,10 @@ Public Class FrmJJLR
         If strWhereMX <> "" Then filter = filter & " and " & strWhereMX
         If strWhereCP <> "" Then filter = filter & " and " & strWhereCP
 
-        Dim OrderStr As String
-
+        dv.RowFilter = filter
         ' Newest entry first, with its detail rows in entry order. This replaces the 进库日期 sort set
         ' at load.
-        OrderStr = "ID DESC,明细ID ASC"
-
-        dv.RowFilter = filter
-        dv.Sort = OrderStr
+        dv.Sort = "ID DESC,明细ID ASC"
     End Sub
 
     Private Sub CreatDataTable()   '创建datatable

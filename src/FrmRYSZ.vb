@@ -20,7 +20,6 @@ Public Class FrmRYSZ
     End Sub
 
     Private Sub FrmRYSZ_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim custStylesbm As DataGridViewCellStyle
         DB = New DataBase
         ' Column 11 is counted in the column order these two binding calls produce, so changing
         ' either call can shift which column gets hidden.
@@ -31,8 +30,7 @@ Public Class FrmRYSZ
         Call dgvStyle1(dgvInfo)
         BindBMCbo(Me.cboBM, DB)
 
-        custStylesbm = dgvInfo.ColumnHeadersDefaultCellStyle
-        custStylesbm.Font = New Font("楷体", 13, FontStyle.Bold)
+        dgvInfo.ColumnHeadersDefaultCellStyle.Font = New Font("楷体", 13, FontStyle.Bold)
 
         DT = DB.GetDataTable(mysql)
         DV = DB.GetDataView(mysql)
@@ -72,26 +70,26 @@ Public Class FrmRYSZ
     '单击员工姓名,把该员工的信息显示在人员信息中
     Private Sub TreeView1_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
         If e.Node.Text <> "" Then
-            Dim ff As String
-            Dim gg As Integer
+            Dim strName As String
+            Dim intPos As Integer
 
             If Strings.Left(e.Node.Text, 4) = "附属单位" Then
-                ff = e.Node.Text.Replace("附属单位--", "")
+                strName = e.Node.Text.Replace("附属单位--", "")
                 ' Keeps only the text after the last "]", e.g. "[01]Name" gives "Name"; with no
                 ' "]" LastIndexOf is -1 and the whole text is kept.
-                gg = ff.LastIndexOf("]")
-                ff = ff.Substring(gg + 1, CInt(ff.Length - gg - 1))
+                intPos = strName.LastIndexOf("]")
+                strName = strName.Substring(intPos + 1, strName.Length - intPos - 1)
             Else
-                ff = e.Node.Text
-                gg = ff.LastIndexOf("]")
-                ff = ff.Substring(gg + 1, CInt(ff.Length - gg - 1))
+                strName = e.Node.Text
+                intPos = strName.LastIndexOf("]")
+                strName = strName.Substring(intPos + 1, strName.Length - intPos - 1)
             End If
 
 
-            If ff <> "" Then
+            If strName <> "" Then
                 ' This replaces the 状态='L' filter set at load, so the name is matched across all
                 ' rows.
-                DV.RowFilter = "名称='" & ff.Replace("'", "''") & "'"
+                DV.RowFilter = "名称='" & strName.Replace("'", "''") & "'"
 
                 ' Column 0 of the first match becomes the current ID and column 2 the name, both
                 ' mirrored into RYDR; a caption that names no row leaves the selection as it was.
@@ -131,7 +129,7 @@ Public Class FrmRYSZ
     Private Sub tstFind_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tstFind.KeyPress
         ' Enter runs the same search as the button, with the mode chosen by tsbFind's caption, but
         ' leaves the find box visible.
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             If Me.tsbFind.Text = "快速查找" Then
                 QuickFindRec(dgvInfo, tstFind.Text, 1)
             Else

@@ -48,13 +48,13 @@ Public Class FrmReg
     End Sub
 
     Private Sub txtDWMC_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDWMC.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Me.txtXLH.Focus()
         End If
     End Sub
 
     Private Sub txtXLH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtXLH.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Me.txtReg.Focus()
         End If
     End Sub
