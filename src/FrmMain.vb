@@ -77,8 +77,8 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' A tree node and its menu item call the same Open method, so a change there affects
-    ''' both routes.
+    ''' A tree node and its menu item call the same opener (OpenDDGL and the others), so a change
+    ''' there affects both routes.
     ''' </summary>
     Private Sub trvDD_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvDD.AfterSelect
         OpenDDGL()
